@@ -1,0 +1,59 @@
+Namespace CommandObjects
+''' <summary>
+''' 所管行政庁の検索(ホームページを開く)のコマンドオブジェクト
+''' </summary>
+Public Class AgencySearchCommand
+    Inherits Command
+
+    ''' <summary>
+    ''' コンストラクタ
+    ''' </summary>
+    ''' <param name="ownerCollection">所有者のコマンドオブジェクトコレクション</param>
+    ''' <param name="image">ボタンに表示するイメージ</param>
+    Public Sub New(ByVal ownerCollection As Commands, ByVal image As System.Drawing.Image)
+        MyBase.New(ownerCollection, image)
+    End Sub
+
+    ''' <summary>
+    ''' コマンドの表示名
+    ''' </summary>
+    ''' <returns></returns>
+    Public Overrides ReadOnly Property Text() As String
+        Get
+            Return "所管行政庁の検索サイト"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' コマンドの実行処理
+    ''' </summary>
+    Public Overrides Sub Click()
+        Dim oMainWindow As Windows.Forms.Form = Root.MainWindow
+        ' MainWindow can be Nothing, so the cursor is changed only when a main window exists.
+        If (oMainWindow IsNot Nothing) Then
+            oMainWindow.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        End If
+        'URL
+        Const sURL As String = "http://www.hyoukakyoukai.or.jp/chouki/gyosei.php"
+        ' Process.Start passes the URL to the shell, which opens it in the default browser. Errors
+        ' are caught here so a failure is shown to the user and not thrown from Click.
+        Try
+            'URLを開く
+            System.Diagnostics.Process.Start(sURL)
+        Catch ex As System.Exception
+            ' Reset the cursor before the message box so the wait cursor is not left showing over
+            ' the dialog.
+            If (oMainWindow IsNot Nothing) Then
+                oMainWindow.Cursor = System.Windows.Forms.Cursors.Default
+            End If
+            System.Windows.Forms.MessageBox.Show("'" & sURL & "' を開くことができませんでした。" & _
+                        Environment.NewLine & Environment.NewLine & ex.Message, System.Windows.Forms.Application.ProductName, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
+        End Try
+        ' Runs after both success and failure, so the cursor is always restored.
+        If (oMainWindow IsNot Nothing) Then
+            oMainWindow.Cursor = System.Windows.Forms.Cursors.Default
+        End If
+    End Sub
+
+End Class
+End Namespace

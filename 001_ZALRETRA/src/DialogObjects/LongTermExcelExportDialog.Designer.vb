@@ -1,0 +1,169 @@
+Namespace DialogObjects
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class LongTermExcelExportDialog
+    Inherits DialogBase
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me._itemTree = New System.Windows.Forms.TreeView()
+        Me._exportButton = New System.Windows.Forms.Button()
+        Me._openOutputFolderCheckBox = New System.Windows.Forms.CheckBox()
+        Me._folderGroupBox = New System.Windows.Forms.GroupBox()
+        Me._exportFolderPathRefButton = New System.Windows.Forms.Button()
+        Me._exportFolderPathTextBox = New System.Windows.Forms.TextBox()
+        Me._closeButton = New System.Windows.Forms.Button()
+        Me.GroupBox1.SuspendLayout()
+        Me._folderGroupBox.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.Controls.Add(Me._itemTree)
+        Me.GroupBox1.Location = New System.Drawing.Point(9, 63)
+        Me.GroupBox1.Margin = New System.Windows.Forms.Padding(3, 8, 3, 3)
+        Me.GroupBox1.MaximumSize = New System.Drawing.Size(400, 450)
+        Me.GroupBox1.MinimumSize = New System.Drawing.Size(480, 200)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(480, 450)
+        Me.GroupBox1.TabIndex = 9
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "出力帳票一覧:"
+        '
+        '_itemTree
+        '
+        Me._itemTree.CheckBoxes = True
+        Me._itemTree.ItemHeight = 18
+        Me._itemTree.Location = New System.Drawing.Point(15, 23)
+        Me._itemTree.Margin = New System.Windows.Forms.Padding(12, 8, 12, 12)
+        Me._itemTree.Name = "_itemTree"
+        Me._itemTree.Size = New System.Drawing.Size(450, 412)
+        Me._itemTree.TabIndex = 0
+        '
+        '_exportButton
+        '
+        Me._exportButton.Image = Global.My.Resources.Resources.Excel
+        Me._exportButton.Location = New System.Drawing.Point(512, 63)
+        Me._exportButton.Margin = New System.Windows.Forms.Padding(12, 8, 3, 3)
+        Me._exportButton.Name = "_exportButton"
+        Me._exportButton.Padding = New System.Windows.Forms.Padding(12, 0, 0, 0)
+        Me._exportButton.Size = New System.Drawing.Size(148, 39)
+        Me._exportButton.TabIndex = 10
+        Me._exportButton.Text = " チェックしたファイルを作成する"
+        Me._exportButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        '
+        '_openOutputFolderCheckBox
+        '
+        Me._openOutputFolderCheckBox.AutoSize = True
+        Me._openOutputFolderCheckBox.Checked = True
+        Me._openOutputFolderCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
+        Me._openOutputFolderCheckBox.Location = New System.Drawing.Point(512, 113)
+        Me._openOutputFolderCheckBox.Name = "_openOutputFolderCheckBox"
+        Me._openOutputFolderCheckBox.Size = New System.Drawing.Size(155, 16)
+        Me._openOutputFolderCheckBox.TabIndex = 11
+        Me._openOutputFolderCheckBox.Text = "作成後に出力フォルダを開く"
+        Me._openOutputFolderCheckBox.UseVisualStyleBackColor = True
+        '
+        '_folderGroupBox
+        '
+        Me._folderGroupBox.Controls.Add(Me._exportFolderPathRefButton)
+        Me._folderGroupBox.Controls.Add(Me._exportFolderPathTextBox)
+        Me._folderGroupBox.Location = New System.Drawing.Point(9, 6)
+        Me._folderGroupBox.Margin = New System.Windows.Forms.Padding(3, 8, 3, 3)
+        Me._folderGroupBox.Name = "_folderGroupBox"
+        Me._folderGroupBox.Size = New System.Drawing.Size(669, 46)
+        Me._folderGroupBox.TabIndex = 8
+        Me._folderGroupBox.TabStop = False
+        Me._folderGroupBox.Text = "出力フォルダ"
+        '
+        '_exportFolderPathRefButton
+        '
+        Me._exportFolderPathRefButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me._exportFolderPathRefButton.Location = New System.Drawing.Point(637, 18)
+        Me._exportFolderPathRefButton.Margin = New System.Windows.Forms.Padding(3, 3, 8, 3)
+        Me._exportFolderPathRefButton.Name = "_exportFolderPathRefButton"
+        Me._exportFolderPathRefButton.Size = New System.Drawing.Size(21, 19)
+        Me._exportFolderPathRefButton.TabIndex = 1
+        Me._exportFolderPathRefButton.Text = "..."
+        Me._exportFolderPathRefButton.UseVisualStyleBackColor = True
+        '
+        '_exportFolderPathTextBox
+        '
+        Me._exportFolderPathTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me._exportFolderPathTextBox.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me._exportFolderPathTextBox.Location = New System.Drawing.Point(11, 18)
+        Me._exportFolderPathTextBox.Margin = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me._exportFolderPathTextBox.MaxLength = 255
+        Me._exportFolderPathTextBox.Name = "_exportFolderPathTextBox"
+        Me._exportFolderPathTextBox.Size = New System.Drawing.Size(623, 19)
+        Me._exportFolderPathTextBox.TabIndex = 0
+        '
+        '_closeButton
+        '
+        Me._closeButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me._closeButton.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me._closeButton.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me._closeButton.Location = New System.Drawing.Point(590, 520)
+        Me._closeButton.Name = "_closeButton"
+        Me._closeButton.Size = New System.Drawing.Size(88, 32)
+        Me._closeButton.TabIndex = 18
+        Me._closeButton.Text = "閉じる"
+        Me._closeButton.UseVisualStyleBackColor = True
+        '
+        'LongTermExcelExportDialog
+        '
+        Me.AcceptButton = Me._closeButton
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(724, 564)
+        Me.Controls.Add(Me._closeButton)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me._exportButton)
+        Me.Controls.Add(Me._openOutputFolderCheckBox)
+        Me.Controls.Add(Me._folderGroupBox)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "LongTermExcelExportDialog"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "長期優良住宅　設計内容説明書出力"
+        Me.GroupBox1.ResumeLayout(False)
+        Me._folderGroupBox.ResumeLayout(False)
+        Me._folderGroupBox.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents _itemTree As System.Windows.Forms.TreeView
+    Friend WithEvents _exportButton As System.Windows.Forms.Button
+    Friend WithEvents _openOutputFolderCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _folderGroupBox As System.Windows.Forms.GroupBox
+    Private WithEvents _exportFolderPathRefButton As System.Windows.Forms.Button
+    Private WithEvents _exportFolderPathTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents _closeButton As System.Windows.Forms.Button
+End Class
+End Namespace

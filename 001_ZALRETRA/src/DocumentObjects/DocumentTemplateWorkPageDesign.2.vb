@@ -1,0 +1,272 @@
+Namespace DocumentObjects
+Partial Public Class DocumentTemplateWorkPageDesign
+    Inherits SimpleDocumentBase
+
+    ''' <summary>工種別のシートに転記　劣化</summary>
+    Private Sub AfterEdit3(ByVal construction As ConstructionTypes)
+        ' Copies the durability entries of the design sheet into the second-page fields of the
+        ' long-term sheet for one construction type. Each value from GetValue goes to
+        ' TemplateLongTerm.SetValue with no check or conversion, so an empty entry is copied like
+        ' any other value. This method writes only to TemplateLongTerm. Each assignment replaces
+        ' val before it is used, so nothing carries over from one pair to the next.
+        Dim val As String = ""
+
+        ' Only these three types are handled. There is no Case Else, so any other
+        ' ConstructionTypes value writes nothing. Fields filled by an earlier call for a different
+        ' type are not cleared here.
+        Select Case construction
+            ' The pairs are listed one by one because source and target key names don't follow one
+            ' fixed rule. The prefix 戸建併用木造劣化_ becomes 木造第二面_, but several middle parts are
+            ' renamed, so the mapping can't be built from the names. When a field is added to
+            ' either sheet, add its pair here explicitly, or this method will never write that
+            ' target field.
+            Case ConstructionTypes.木造
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_3_1_認定書等品確法の活用)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_劣化_認定書等の活用, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_外壁通気構造等)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_外壁通気構造等, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_柱_製材集成材等_薬剤処理)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_柱_製材集成材等_薬剤処理, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_柱_製材集成材等_小径135)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_柱_製材集成材等_小径135, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_柱_製材集成材等_耐久性区分Ｄ1_小径120以上)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_柱_製材集成材等_Ｄ1_小径120, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_柱_ヒノキ等の高耐久樹種)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_柱_ヒノキ等の高耐久樹種, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_軸材下地材_薬剤処理)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_軸材下地材_薬剤処理, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_軸材下地材_ヒノキ等の高耐久樹種)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_軸材下地材_ヒノキ等の高耐久樹種, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_合板_構造用合板等_薬剤処理)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_合板_構造用合板等_薬剤処理, val)
+                ' The source key has no 外壁の構造等 part but the target key does. The two are paired by
+                ' position in the form, not by name.
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_Ｋ３以上の薬剤処理)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_外壁の構造等_Ｋ３以上の薬剤処理, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_外壁の構造等_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_外壁の構造等_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防腐防蟻処理_外壁下端水切り)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防腐防蟻処理_外壁下端水切り, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防腐防蟻処理Ｋ３以上の薬剤処理)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防腐防蟻処理_Ｋ３以上の薬剤処理, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防腐防蟻処理_ヒノキ等の高耐久樹種)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防腐防蟻処理_ヒノキ等の高耐久樹種, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防腐防蟻処理_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防腐防蟻処理_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_浴室_浴室ユニット)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_浴室_浴室ユニット, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_浴室_外壁軸組等の防腐措置等)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_浴室_外壁軸組等の防腐措置等, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_浴室_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_浴室_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_脱衣室_防水上有効な仕上げ)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_脱衣室_防水上有効な仕上げ, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_脱衣室_外壁軸組等の防腐措置等)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_脱衣室_外壁軸組等の防腐措置等, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_脱衣室_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_脱衣室_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防蟻措置_有)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防蟻措置_有, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防蟻措置_対象区域外)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防蟻措置_対象区域外, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防蟻措置_べた基礎等)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防蟻措置_べた基礎等, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防蟻措置_土壌処理)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防蟻措置_土壌処理, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防蟻措置_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防蟻措置_その他, val)
+                ' Source 基礎高さ_さが400mm以上 feeds target 地面から高さが400mm以上. The names differ, so if
+                ' either key is renamed, keep this pairing as written.
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_基礎高さ_さが400mm以上)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_地面から高さが400mm以上, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防湿方法)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防湿方法, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防湿方法_コンクリート)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防湿方法_コンクリート, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防湿方法_防湿フィルム)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防湿方法_防湿フィルム, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_防湿方法_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_防湿方法_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_換気措置)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_換気措置, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_換気措置_換気口)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_換気措置_換気口, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_換気措置_ねこ土台)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_換気措置_ねこ土台, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_換気措置_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_換気措置_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_基礎断熱工法)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_基礎断熱工法, val)
+                ' 小屋裏換気_小屋裏_有 and _無 feed 小屋裏換気措置_有 and _無 on the wooden page.
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_小屋裏換気_小屋裏_有)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_小屋裏換気措置_有, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_小屋裏換気_小屋裏_無)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_小屋裏換気措置_無, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_仕上表)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_劣化_仕上表, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_仕様書)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_劣化_仕様書, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_立面図)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_劣化_立面図, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_矩計図)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_劣化_矩計図, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_伏図等)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_劣化_伏図等, val)
+                ' The check field and its free text are separate keys. They stay consistent on the
+                ' long-term sheet only because both are copied here one after the other.
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_自由記載箇所チェック)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_劣化_自由記載箇所チェック, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_自由記載箇所)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.木造第二面_劣化_自由記載箇所, val)
+
+            ' Steel page. Its targets use the 鉄骨第二面_ prefix, and most sources use 戸建併用鉄骨劣化_.
+            Case ConstructionTypes.S造
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_3_1_認定書等品確法の活用)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_劣化_認定書等の活用, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_一般部_講じられている)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_一般部_講じられている, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_一般部_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_一般部_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_柱脚部_講じられている)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_柱脚部_講じられている, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_柱脚部_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_柱脚部_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_その他_講じられている)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_その他_講じられている, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_その他_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_その他_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_防湿方法)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_防湿方法, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_防湿方法_コンクリート)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_防湿方法_コンクリート, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_防湿方法_防湿フィルム)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_防湿方法_防湿フィルム, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_防湿方法_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_防湿方法_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_換気措置)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_換気措置, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_換気措置_換気口)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_換気措置_換気口, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_換気措置_ねこ土台)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_換気措置_ねこ土台, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_換気措置_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_換気措置_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_基礎断熱工法)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_基礎断熱工法, val)
+                ' On the steel page the target keys drop 換気措置 (鉄骨第二面_小屋裏_有 and _無), unlike the
+                ' wooden page, while the source keys keep the same shape as in the wooden case.
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_小屋裏換気_小屋裏_有)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_小屋裏_有, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨劣化_小屋裏換気_小屋裏_無)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_小屋裏_無, val)
+                ' The 戸建併用鉄骨RC_構造計算_ source keys are shared by the steel and reinforced-concrete
+                ' cases. The same six design fields feed both pages, so renaming or changing one
+                ' of these source keys affects both cases.
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_限界耐力計算)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_構造計算_限界耐力計算, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_ルート３)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_構造計算_ルート３, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_ルート２)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_構造計算_ルート２, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_ルート１)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_構造計算_ルート１, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_構造計算_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_大臣認定書)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_構造計算_大臣認定書, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_仕上表)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_劣化_仕上表, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_仕様書)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_劣化_仕様書, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_立面図)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_劣化_立面図, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_矩計図)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_劣化_矩計図, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_伏図等)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_劣化_伏図等, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_自由記載箇所チェック)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_劣化_自由記載箇所チェック, val)
+                val = GetValue(DocumentDesignKeys.戸建併用木造劣化_自由記載箇所)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.鉄骨第二面_劣化_自由記載箇所, val)
+
+            ' Reinforced-concrete page. Its targets use the ＲＣ第二面_ prefix with a full-width ＲＣ,
+            ' while the sources use 戸建併用RC劣化_ with a half-width RC. Keep each form as it is when
+            ' adding keys.
+            Case ConstructionTypes.RC造
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_3_1_認定書等品確法の活用)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_認定書等の活用, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_コンクリート種類_普通)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_コンクリートの種類_普通, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_セメントの種類_普通)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_セメントの種類_普通, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_セメントの種類_フライアッシュ)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_セメントの種類_フライアッシュ, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_セメントの種類_中庸熱低熱)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_セメントの種類_中庸熱低熱, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_セメントの種類_高炉)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_セメントの種類_高炉, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_セメントの種類_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_セメントの種類_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_水セメント比_50以下)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_水セメント比_50以下, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_最小かぶり厚さ_かぶり厚さを確保)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_最小かぶり厚さ_かぶり厚さを確保, val)
+                ' Source 設計かぶり厚さ_設定している maps to target 設計かぶり厚さを設定している, with を in place of the
+                ' underscore.
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_設計かぶり厚さ_設定している)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_設計かぶり厚さを設定している, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_スランプ_１８cm以下)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_スランプ_１８cm以下, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_スランプ_２１cm以下)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_スランプ_２１cm以下, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_スランプ_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_スランプ_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_単位水量_１８５以下)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_単位水量_１８５以下, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_単位水量_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_単位水量_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_空気量_４_６)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_空気量_４_６, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_空気量_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_空気量_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_充填方法等_JASSに準拠)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_充填方法等_JASSに準拠, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_充填方法等_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_充填方法等_その他, val)
+                ' These are the same structural-calculation source keys read in the steel case,
+                ' written here to the ＲＣ第二面_ targets.
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_限界耐力計算)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_構造計算_限界耐力計算, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_ルート３)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_構造計算_ルート３, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_ルート２)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_構造計算_ルート２, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_ルート１)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_構造計算_ルート１, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_その他)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_構造計算_その他, val)
+                val = GetValue(DocumentDesignKeys.戸建併用鉄骨RC_構造計算_大臣認定書)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_構造計算_大臣認定書, val)
+                ' The reinforced-concrete drawing list has its own keys, including 平面図 and 断面図,
+                ' and no 仕上表 field is copied for this page.
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_仕様書)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_仕様書, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_平面図)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_平面図, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_立面図)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_立面図, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_断面図)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_断面図, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_矩計図)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_矩計図, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_伏図等)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_伏図等, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_自由記載箇所チェック)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_自由記載箇所チェック, val)
+                val = GetValue(DocumentDesignKeys.戸建併用RC劣化_自由記載箇所)
+                _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.ＲＣ第二面_劣化_自由記載箇所, val)
+        End Select
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace ZALRETRA
+Partial Class AboutPersonsWorkPage
+    Inherits ZALRETRA.WorkPageFormBase
+
+End Class
+End Namespace

@@ -1,0 +1,82 @@
+Namespace ZALRETRA
+Partial Class MeasurementWorkPage
+    Inherits ZALRETRA.WorkPageFormBase
+
+    Friend WithEvents _header6_2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox47 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number6_2_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number6_2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox39 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank6_1t_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank6_1t_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank6_1t_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents _container6_1 As System.Windows.Forms.Panel
+    Friend WithEvents _header6_1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox41 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank6_1n_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank6_1n_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank6_1n_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank6_1n_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox43 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number6_1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number6_1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container7 As System.Windows.Forms.Panel
+    Friend WithEvents _header7 As System.Windows.Forms.Label
+    Friend WithEvents _container7_details As System.Windows.Forms.Panel
+    Friend WithEvents _container7_2 As System.Windows.Forms.Panel
+    Friend WithEvents _header7_2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox51 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number7_2_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number7_2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container7_1 As System.Windows.Forms.Panel
+    Friend WithEvents _header7_1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox54 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number7_1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number7_1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container10 As System.Windows.Forms.Panel
+    Friend WithEvents _header10 As System.Windows.Forms.Label
+    Friend WithEvents _container10_details As System.Windows.Forms.Panel
+    Friend WithEvents _container10_1 As System.Windows.Forms.Panel
+    Friend WithEvents _header10_1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox58 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number10_1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number10_1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container9 As System.Windows.Forms.Panel
+    Friend WithEvents _header9 As System.Windows.Forms.Label
+    Friend WithEvents _container9_details As System.Windows.Forms.Panel
+    Friend WithEvents _container9_1 As System.Windows.Forms.Panel
+    Friend WithEvents _header9_1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox48 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank9_1_5 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank9_1_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank9_1_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank9_1_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank9_1_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox52 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number9_1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number9_1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container8 As System.Windows.Forms.Panel
+    Friend WithEvents _header8 As System.Windows.Forms.Label
+    Friend WithEvents _container8_details As System.Windows.Forms.Panel
+    Friend WithEvents _container8_4 As System.Windows.Forms.Panel
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox68 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank8_4w_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4w_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4w_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4w_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox67 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank8_4s_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4s_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4s_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4s_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox66 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank8_4e_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4e_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4e_2 As System.Windows.Forms.RadioButton
+
+End Class
+End Namespace

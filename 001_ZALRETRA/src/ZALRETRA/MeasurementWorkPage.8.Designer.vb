@@ -1,0 +1,77 @@
+Namespace ZALRETRA
+Partial Class MeasurementWorkPage
+    Inherits ZALRETRA.WorkPageFormBase
+
+    Friend WithEvents _rank8_4e_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox63 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank8_4n_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4n_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4n_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_4n_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents _header8_8 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox65 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number8_4_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number8_4_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents _number8_4_7 As System.Windows.Forms.TextBox
+    Friend WithEvents _number8_4_8 As System.Windows.Forms.TextBox
+    Friend WithEvents _number8_4_5 As System.Windows.Forms.TextBox
+    Friend WithEvents _number8_4_6 As System.Windows.Forms.TextBox
+    Friend WithEvents _number8_4_3 As System.Windows.Forms.TextBox
+    Friend WithEvents _number8_4_4 As System.Windows.Forms.TextBox
+    Friend WithEvents _header1 As System.Windows.Forms.Label
+    Friend WithEvents _container2_2 As System.Windows.Forms.Panel
+    Friend WithEvents _header2_2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox28 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank2_2_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank2_2_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank2_2_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank2_2_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox37 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number2_2_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number2_2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container2_3 As System.Windows.Forms.Panel
+    Friend WithEvents _header2_3 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox38 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank2_3_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox55 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number2_3_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number2_3_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container2_7 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox56 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank2_7_5 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank2_7_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank2_7_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank2_7_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank2_7_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents _header2_7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox60 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number2_7_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number2_7_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container8_1 As System.Windows.Forms.Panel
+    Friend WithEvents _header8_1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox61 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank8_1_4 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_1_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_1_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_1_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox72 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number8_1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number8_1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container8_2 As System.Windows.Forms.Panel
+    Friend WithEvents _header8_2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox73 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank8_2_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_2_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_2_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox75 As System.Windows.Forms.GroupBox
+    Friend WithEvents _number8_2_1 As System.Windows.Forms.TextBox
+    Friend WithEvents _number8_2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents _container8_3 As System.Windows.Forms.Panel
+    Friend WithEvents _header8_3 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox76 As System.Windows.Forms.GroupBox
+    Friend WithEvents _rank8_3_5 As System.Windows.Forms.RadioButton
+    Friend WithEvents _rank8_3_4 As System.Windows.Forms.RadioButton
+End Class
+End Namespace

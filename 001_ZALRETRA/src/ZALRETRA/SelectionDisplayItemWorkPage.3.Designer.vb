@@ -1,0 +1,6 @@
+Namespace ZALRETRA
+Partial Class SelectionDisplayItemWorkPage
+    Inherits WorkPageFormBase
+
+End Class
+End Namespace

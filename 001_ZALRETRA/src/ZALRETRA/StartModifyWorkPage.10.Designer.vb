@@ -1,0 +1,84 @@
+Namespace ZALRETRA
+Partial Class StartModifyWorkPage
+    Inherits WorkPageFormBase
+#Region "Windows-Form-Designer"
+    Friend WithEvents _titleH6_2 As System.Windows.Forms.Label
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents _titleH6_1 As System.Windows.Forms.Label
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents Label150 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling8_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling8_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents Label153 As System.Windows.Forms.Label
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling2_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents Label184 As System.Windows.Forms.Label
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents Label185 As System.Windows.Forms.Label
+    Friend WithEvents Label141 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling1_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling10_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label139 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling9_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling8_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label137 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling7_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label136 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling7_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling6_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling6_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling5_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling5_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling4_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling3_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling2_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents _dwelling2_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label159 As System.Windows.Forms.Label
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents Label160 As System.Windows.Forms.Label
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents Label161 As System.Windows.Forms.Label
+    Friend WithEvents Label162 As System.Windows.Forms.Label
+    Friend WithEvents _baseContainer As System.Windows.Forms.Panel
+    Friend WithEvents _hasModifyPanel As System.Windows.Forms.Panel
+    Friend WithEvents _itemContainer As System.Windows.Forms.Panel
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents _longTermOutline5 As System.Windows.Forms.TextBox
+    Friend WithEvents _longTermPerson As System.Windows.Forms.ComboBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+#End Region
+End Class
+End Namespace

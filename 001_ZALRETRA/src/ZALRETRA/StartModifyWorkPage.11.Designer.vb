@@ -1,0 +1,71 @@
+Namespace ZALRETRA
+Partial Class StartModifyWorkPage
+    Inherits ZALRETRA.WorkPageFormBase
+
+    Friend WithEvents _longTermNumber As System.Windows.Forms.TextBox
+    Friend WithEvents _longTermDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents _longTermOutline1 As System.Windows.Forms.TextBox
+    Friend WithEvents _longTermOutline2 As System.Windows.Forms.TextBox
+    Friend WithEvents _longTermOutline3 As System.Windows.Forms.TextBox
+    Friend WithEvents _longTermOutline4 As System.Windows.Forms.TextBox
+    Friend WithEvents _designPerson As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents _designNumber As System.Windows.Forms.TextBox
+    Friend WithEvents _designDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents _designCompany As System.Windows.Forms.ComboBox
+    Friend WithEvents _designOutline1 As System.Windows.Forms.TextBox
+    Friend WithEvents _designOutline2 As System.Windows.Forms.TextBox
+    Friend WithEvents _designOutline3 As System.Windows.Forms.TextBox
+    Friend WithEvents _designOutline4 As System.Windows.Forms.TextBox
+    Friend WithEvents _liquefactionGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents _offerNo As System.Windows.Forms.RadioButton
+    Friend WithEvents _offerYes As System.Windows.Forms.RadioButton
+    Friend WithEvents _constructionPerson As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents _constructionNumber As System.Windows.Forms.TextBox
+    Friend WithEvents _constructionDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents _constructionCompany As System.Windows.Forms.ComboBox
+    Friend WithEvents _constructionOutline1 As System.Windows.Forms.TextBox
+    Friend WithEvents _constructionOutline2 As System.Windows.Forms.TextBox
+    Friend WithEvents _constructionOutline3 As System.Windows.Forms.TextBox
+    Friend WithEvents _separate5_1del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate2_6del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate7_1del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate2_5del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate2_4del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate2_1del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate1_4del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate1_5del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate1_2del As System.Windows.Forms.CheckBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents _separate10_1del As System.Windows.Forms.CheckBox
+    Friend WithEvents Label151 As System.Windows.Forms.Label
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+    Friend WithEvents _separate9_1del As System.Windows.Forms.CheckBox
+    Friend WithEvents Label208 As System.Windows.Forms.Label
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents Label210 As System.Windows.Forms.Label
+    Friend WithEvents Label211 As System.Windows.Forms.Label
+    Friend WithEvents Label212 As System.Windows.Forms.Label
+    Friend WithEvents _separate8_4del As System.Windows.Forms.CheckBox
+    Friend WithEvents Label214 As System.Windows.Forms.Label
+    Friend WithEvents Label215 As System.Windows.Forms.Label
+    Friend WithEvents Label216 As System.Windows.Forms.Label
+    Friend WithEvents _separate6_2del As System.Windows.Forms.CheckBox
+    Friend WithEvents _separate7_2del As System.Windows.Forms.CheckBox
+    Friend WithEvents Label217 As System.Windows.Forms.Label
+    Friend WithEvents Label218 As System.Windows.Forms.Label
+    Friend WithEvents _separate6_1del As System.Windows.Forms.CheckBox
+End Class
+End Namespace

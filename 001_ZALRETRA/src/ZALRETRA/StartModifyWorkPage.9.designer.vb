@@ -1,0 +1,77 @@
+Namespace ZALRETRA
+Partial Class StartModifyWorkPage
+	Inherits WorkPageFormBase
+
+	Friend WithEvents Label75 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling6_2new As System.Windows.Forms.CheckBox
+	Friend WithEvents Label104 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling6_1new As System.Windows.Forms.CheckBox
+	Friend WithEvents Label105 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling5_2new As System.Windows.Forms.CheckBox
+	Friend WithEvents Label106 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling5_1new As System.Windows.Forms.CheckBox
+	Friend WithEvents Label108 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling4_1new As System.Windows.Forms.CheckBox
+	Friend WithEvents Label183 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling3_1new As System.Windows.Forms.CheckBox
+	Friend WithEvents Label186 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling2_6new As System.Windows.Forms.CheckBox
+	Friend WithEvents Label192 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling2_5new As System.Windows.Forms.CheckBox
+	Friend WithEvents Label193 As System.Windows.Forms.Label
+	Friend WithEvents Label194 As System.Windows.Forms.Label
+	Friend WithEvents Label195 As System.Windows.Forms.Label
+	Friend WithEvents Label196 As System.Windows.Forms.Label
+	Friend WithEvents Label197 As System.Windows.Forms.Label
+	Friend WithEvents Label198 As System.Windows.Forms.Label
+	Friend WithEvents Label199 As System.Windows.Forms.Label
+	Friend WithEvents Label200 As System.Windows.Forms.Label
+	Friend WithEvents Label201 As System.Windows.Forms.Label
+	Friend WithEvents Label202 As System.Windows.Forms.Label
+	Friend WithEvents Label203 As System.Windows.Forms.Label
+	Friend WithEvents Label204 As System.Windows.Forms.Label
+	Friend WithEvents Label205 As System.Windows.Forms.Label
+	Friend WithEvents Label206 As System.Windows.Forms.Label
+	Friend WithEvents Label207 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling2_4 As System.Windows.Forms.CheckBox
+	Friend WithEvents _dwelling2_1 As System.Windows.Forms.CheckBox
+	Friend WithEvents _dwelling1_7 As System.Windows.Forms.CheckBox
+	Friend WithEvents _dwelling1_6 As System.Windows.Forms.CheckBox
+	Friend WithEvents _dwelling1_5 As System.Windows.Forms.CheckBox
+	Friend WithEvents _dwelling1_4 As System.Windows.Forms.CheckBox
+	Friend WithEvents _dwelling1_3 As System.Windows.Forms.CheckBox
+	Friend WithEvents _dwelling1_2 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label36 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling2_3 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label135 As System.Windows.Forms.Label
+	Friend WithEvents Label22 As System.Windows.Forms.Label
+	Friend WithEvents Label134 As System.Windows.Forms.Label
+	Friend WithEvents Label28 As System.Windows.Forms.Label
+	Friend WithEvents Label133 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling4_3 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label132 As System.Windows.Forms.Label
+	Friend WithEvents Label29 As System.Windows.Forms.Label
+	Friend WithEvents Label131 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling4_2 As System.Windows.Forms.CheckBox
+	Friend WithEvents _titleH6 As System.Windows.Forms.Label
+	Friend WithEvents Label30 As System.Windows.Forms.Label
+	Friend WithEvents Label129 As System.Windows.Forms.Label
+	Friend WithEvents Label31 As System.Windows.Forms.Label
+	Friend WithEvents Label128 As System.Windows.Forms.Label
+	Friend WithEvents Label32 As System.Windows.Forms.Label
+	Friend WithEvents Label118 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling9_2 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label80 As System.Windows.Forms.Label
+	Friend WithEvents Label33 As System.Windows.Forms.Label
+	Friend WithEvents Label158 As System.Windows.Forms.Label
+	Friend WithEvents Label34 As System.Windows.Forms.Label
+	Friend WithEvents Label157 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling2_7 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label156 As System.Windows.Forms.Label
+	Friend WithEvents Label35 As System.Windows.Forms.Label
+	Friend WithEvents Label155 As System.Windows.Forms.Label
+	Friend WithEvents Label191 As System.Windows.Forms.Label
+	Friend WithEvents Label154 As System.Windows.Forms.Label
+	Friend WithEvents _dwelling8_4 As System.Windows.Forms.CheckBox
+End Class
+End Namespace
