@@ -1,3 +1,4 @@
+Namespace ZALRETRA
 Public Class ComboBoxEx
     Inherits ComboBox
 
@@ -15,3 +16,4 @@ Public Class ComboBoxEx
     End Sub
 
 End Class
+End Namespace

@@ -1,3 +1,4 @@
+Namespace ZALRETRA
 Public Class DatePickerEx
     Inherits System.Windows.Controls.UserControl
 
@@ -36,3 +37,4 @@ Public Class DatePickerEx
         Me._datePicker.IsEnabled = Me._checkBox.IsChecked
     End Sub
 End Class
+End Namespace

@@ -1,3 +1,4 @@
+Namespace ZALRETRA
 Public Class MaskedTextBoxEx
     Inherits MaskedTextBox
 
@@ -11,3 +12,4 @@ Public Class MaskedTextBoxEx
     End Sub
 
 End Class
+End Namespace

@@ -1,5 +1,6 @@
 Option Compare Text
 
+Namespace ZALRETRA
 Public Class TextBoxEx
     Inherits TextBox
 
@@ -133,3 +134,4 @@ Public Class TextBoxEx
 
 
 End Class
+End Namespace

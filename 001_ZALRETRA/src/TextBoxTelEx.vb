@@ -1,5 +1,6 @@
 Option Compare Text
 
+Namespace ZALRETRA
 Public Class TextBoxTelEx
     Inherits TextBox
 
@@ -46,3 +47,4 @@ Public Class TextBoxTelEx
 #End Region
 
 End Class
+End Namespace

@@ -99,7 +99,7 @@ Public Class OutputPDFSinglePageCommand : Inherits Command
                             isAddInitialSettings = True
                         End If
                         _outputPdf.AddLayout(layoutManager)
-                    ElseIf _templateItem.Type = ZALRETRA.TemplateItem.ItemType.見出し Then
+                    ElseIf _templateItem.Type = ZALRETRA.TemplateItem.ItemType.タイトル行 Then
                         _outputPdf.InsertTitleRow(_templateItem.Text)
                     End If
                 Next

@@ -37,6 +37,28 @@ Public Class RegisteredCompany
         工事監理者 = 5
         工事施工者 = 6
         依頼者 = 7
+        ' 別名と追加 (値は共通データに保存される)
+        Kanri = 工事監理者
+        Sekou = 工事施工者
+        Ira = 依頼者
+        技術者1 = 8
+        代表建設業者 = 9
+        代表建築士 = 10
+        代表調査員 = 11
+        通信事業所 = 12
+        複数建設業者 = 13
+        Setsubi = 14
+        Parts1 = 15
+        Parts3 = 16
+        Parts4 = 17
+        Parts5 = 18
+        Kenchikushi = 19
+        Register1 = 20
+        Register2 = 21
+        Register3 = 22
+        KanriGitsujutsu1 = 23
+        KanriGitsujutsu2 = 24
+        DaijinRegister1 = 25
     End Enum
     ''' <summary>
     ''' Data holder for one registered party; every text field starts as "" rather than Nothing.

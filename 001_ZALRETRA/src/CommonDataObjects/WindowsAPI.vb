@@ -1,7 +1,8 @@
 Imports System.Runtime.InteropServices
 
 Namespace CommonDataObjects
-    Public Delegate Sub CommonDatasEventHandler(ByVal sender As Object, ByVal e As CommonDataEventArgs)
+    ' 同じ宣言が CommonData.vb にあるため除外
+    'Public Delegate Sub CommonDatasEventHandler(ByVal sender As Object, ByVal e As CommonDataEventArgs)
 End Namespace
 
 ''' <summary>

@@ -281,22 +281,22 @@ Public Class LongTermExcelExportDialog
                 '印刷用　2014/03/25
                 If result Then
                     Try
-                        Dim xlsx As New Belnedex.ExcelLateBinding.Excel
+                        Dim xlsx As New Izumi.ExcelLateBinding.Excel
                         ' Alerts and screen updating are turned off so that Save and Close run
                         ' without Excel prompts.
                         xlsx.DisplayAlerts = False
                         xlsx.ScreenUpdating = False
-                        Dim wbs As Belnedex.ExcelLateBinding.WorkBooks = xlsx.WorkBooks
+                        Dim wbs As Izumi.ExcelLateBinding.WorkBooks = xlsx.WorkBooks
 
 
-                        Dim wb As Belnedex.ExcelLateBinding.WorkBook = wbs.Open(tempFile.FullPath)
-                        Dim wss As Belnedex.ExcelLateBinding.WorkSheets = wb.WorkSheets
+                        Dim wb As Izumi.ExcelLateBinding.WorkBook = wbs.Open(tempFile.FullPath)
+                        Dim wss As Izumi.ExcelLateBinding.WorkSheets = wb.WorkSheets
 
                         ' Sheets are renamed by position, and the name set is chosen by the
                         ' workbook's total sheet count, so a template that gains or loses a sheet
                         ' silently gets a different set of names.
                         For i As Integer = 0 To wss.Count - 1
-                            Dim ws As Belnedex.ExcelLateBinding.WorkSheet = wss.Item(i)
+                            Dim ws As Izumi.ExcelLateBinding.WorkSheet = wss.Item(i)
                             Select Case wss.Count
                                 Case 2
                                     '16年度時点の場合(下記に一般住宅　一般認定の部分)

@@ -188,6 +188,8 @@ Public Enum DocumentMeasurementKeys
     認証書7 = 370020
     確認書7 = 370030
     証明書7 = 370040
+    認定書番号5_1_10 = 50111
+    認定書番号5_2_10 = 50211
 
 End Enum
 End Namespace

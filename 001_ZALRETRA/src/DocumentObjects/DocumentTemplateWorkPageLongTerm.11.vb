@@ -572,7 +572,7 @@ Partial Public Class DocumentTemplateWorkPageLongTerm
         Select Case _document.Properties.ApplicationDtStyle
             ' For 型式住宅 and both 長期プレ申請 styles, the equipment overview is left exactly as it is,
             ' whether empty or not.
-            Case ApplicationDtStyle.型式住宅, ApplicationDtStyle.長期プレ申請（型式）, ApplicationDtStyle.長期プレ申請（性能）
+            Case ApplicationDtStyle.型式住宅, ApplicationDtStyle.長期プレ申請_型式, ApplicationDtStyle.長期プレ申請_性能
                 '何もしない
             Case Else
                 '手動入力があればそこに書き込み、なければ判定

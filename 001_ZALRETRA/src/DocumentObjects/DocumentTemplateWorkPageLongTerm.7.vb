@@ -15,7 +15,7 @@ Partial Public Class DocumentTemplateWorkPageLongTerm
     ''' </summary>
     Private Sub SyncLongTermExaminationRequestReportAfterH280401()
 
-        Dim constType As ConstructionTypeKeys = Me._document.Overview.GetConstructionType()
+        Dim constType As ConstructionTypes = Me._document.Overview.GetConstructionType()
 
         '依頼書データ
         Dim sValue As String = ""

@@ -126,7 +126,7 @@ Namespace DocumentObjects
         ''' <summary>
         ''' 説明書き
         ''' </summary>
-        Public Default ReadOnly Property DescriptionGroups(Optional ByVal key As DescriptionGroupKeys = DescriptionGroupKeys.グループ1) As Dictionary(Of DescriptionItemKeys, String)
+        Public ReadOnly Property Description(Optional ByVal key As DescriptionGroupKeys = DescriptionGroupKeys.グループ1) As Dictionary(Of DescriptionItemKeys, String)
             Get
                 ' Throws KeyNotFoundException for a group that isn't present. After Import, only
                 ' the source's groups are present.

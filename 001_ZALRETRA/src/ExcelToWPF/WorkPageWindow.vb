@@ -2037,6 +2037,62 @@ Namespace ExcelToWPF
 
 #End Region
 
+#Region "リアルタイム連携"
+        ''' <summary>チェック変更時のリアルタイム連携</summary>
+        Protected Sub OnCheckBoxCell_CheckChanged(sender As Object, e As RoutedEventArgs)
+            If Me._dataLoading Then Return
+            Dim c As CheckBox = DirectCast(sender, CheckBox)
+            Me.SyncRealtime(c, c.IsChecked.GetValueOrDefault)
+        End Sub
+
+        ''' <summary>入力確定（フォーカス移動）時のリアルタイム連携</summary>
+        Protected Sub OnCell_LostFocus(sender As Object, e As RoutedEventArgs)
+            Dim elem As FrameworkElement = DirectCast(sender, FrameworkElement)
+            Dim val As Object = ""
+            Select Case Me.GetCellType(elem)
+                Case ExcelCellTypes.テキストボックス
+                    val = DirectCast(elem, TextBox).Text
+                Case ExcelCellTypes.コンボボックス
+                    val = DirectCast(elem, ComboBox).Text
+                Case ExcelCellTypes.チェックボックス
+                    val = DirectCast(elem, CheckBox).IsChecked.GetValueOrDefault
+                Case ExcelCellTypes.日付ピッカー
+                    If DirectCast(elem, DatePickerEx).IsChecked Then val = DirectCast(elem, DatePickerEx).SelectedDate.ToString
+                Case Else
+                    Return
+            End Select
+            Me.SyncRealtime(elem, val)
+        End Sub
+
+        ''' <summary>
+        ''' 画面の値を書類へ書き戻し、モードごとのリアルタイム連携を行う。連携で他の項目が変わったら読み直す。
+        ''' </summary>
+        Private Sub SyncRealtime(elem As FrameworkElement, val As Object)
+            If Me._root Is Nothing OrElse Me._root.ActiveDocument Is Nothing OrElse Me.DataDictionaries.Count = 0 Then Return
+            If elem.Tag Is Nothing OrElse Not TypeOf elem.Tag Is CellBase Then Return
+            Dim dataKey As Integer = DirectCast(elem.Tag, CellBase).DataKey
+            If dataKey <= 0 Then Return
+            Me.SaveData(Me.DataDictionaries(0))
+            Dim changed As Boolean = False
+            With Me._root.ActiveDocument
+                Select Case Me._root.MainWindow.OperationMode
+                    Case MainWindow.OperationModeKeys.設計評価
+                        changed = .TemplateDesign.SyncDesignRealtime(dataKey, val)
+                    Case MainWindow.OperationModeKeys.建設評価
+                        changed = .TemplateConstruction.SyncConstructionRealtime(dataKey, val)
+                    Case MainWindow.OperationModeKeys.長期優良
+                        changed = .TemplateLongTerm.SyncLongRealtime(dataKey, val)
+                End Select
+            End With
+            If changed Then
+                For Each dictionary As Dictionary(Of Integer, String) In Me.DataDictionaries.ToArray
+                    Me.LoadData(dictionary)
+                Next
+            End If
+        End Sub
+
+#End Region
+
 #Region "破棄"
 
 

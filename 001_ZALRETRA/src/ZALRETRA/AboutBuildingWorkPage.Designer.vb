@@ -1651,10 +1651,11 @@ Partial Class AboutBuildingWorkPage
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents _startDate As System.Windows.Forms.Integration.ElementHost
-    Friend DatePickerEx1 As ZALRETRA.DatePickerEx
-    Friend WithEvents _applicationDate As System.Windows.Forms.Integration.ElementHost
-    Friend DatePickerEx2 As ZALRETRA.DatePickerEx
+    ' ElementHost / DatePickerEx are declared As Object so the class loads where WPF is absent (Mono); members are late-bound.
+    Friend WithEvents _startDate As Object
+    Friend DatePickerEx1 As Object
+    Friend WithEvents _applicationDate As Object
+    Friend DatePickerEx2 As Object
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -24,7 +24,7 @@ Partial Public Class AboutPersonsWorkPage
                                    ByRef Telephone As TextBox)
 
         ' mode is passed straight to the dialog and is not otherwise read by this method.
-        Dim dlg As New DialogObjects.PersonDialog(_root, ZALRETRA.DialogObjects.PersonDialog.ReferenceModes.参照, mode)
+        Dim dlg As New DialogObjects.PersonDialog(_root, DialogObjects.PersonDialog.ReferenceModes.参照, mode)
 
         ' The page changes only on an OK result; on Cancel or close every control keeps its text.
         ' On OK all ten fields are replaced with whatever the result set holds, so a blank or
@@ -71,7 +71,7 @@ Partial Public Class AboutPersonsWorkPage
                                             ByRef HouseNumber As TextBox, _
                                             ByRef Telephone As TextBox)
 
-        Dim dlg As New DialogObjects.PersonDialog(_root, ZALRETRA.DialogObjects.PersonDialog.ReferenceModes.参照, mode)
+        Dim dlg As New DialogObjects.PersonDialog(_root, DialogObjects.PersonDialog.ReferenceModes.参照, mode)
 
         ' As in ApplicantReference, only OK writes to the page. All fourteen designer controls are
         ' then replaced by the result set values.
@@ -114,7 +114,7 @@ Partial Public Class AboutPersonsWorkPage
                                            ByRef HouseNumber As TextBox, _
                                            ByRef Telephone As TextBox)
 
-        Dim dlg As New DialogObjects.PersonDialog(_root, ZALRETRA.DialogObjects.PersonDialog.ReferenceModes.参照, mode)
+        Dim dlg As New DialogObjects.PersonDialog(_root, DialogObjects.PersonDialog.ReferenceModes.参照, mode)
 
         ' Only OK writes to the page. The ten builder controls are then replaced, permit fields
         ' included.
@@ -155,7 +155,7 @@ Partial Public Class AboutPersonsWorkPage
                                   ByRef Telephone As TextBox)
 
         ' 登録 mode is used here instead of 参照, and mode is passed on unchanged.
-        Dim dlg As New DialogObjects.PersonDialog(_root, ZALRETRA.DialogObjects.PersonDialog.ReferenceModes.登録, mode)
+        Dim dlg As New DialogObjects.PersonDialog(_root, DialogObjects.PersonDialog.ReferenceModes.登録, mode)
 
         With dlg.ResultSet
 
@@ -206,7 +206,7 @@ Partial Public Class AboutPersonsWorkPage
                                            ByRef HouseNumber As TextBox, _
                                            ByRef Telephone As TextBox)
 
-        Dim dlg As New DialogObjects.PersonDialog(_root, ZALRETRA.DialogObjects.PersonDialog.ReferenceModes.登録, mode)
+        Dim dlg As New DialogObjects.PersonDialog(_root, DialogObjects.PersonDialog.ReferenceModes.登録, mode)
 
         ' Fills the result set from the page so the dialog opens showing the designer currently
         ' entered.
@@ -255,7 +255,7 @@ Partial Public Class AboutPersonsWorkPage
                                           ByRef HouseNumber As TextBox, _
                                           ByRef Telephone As TextBox)
 
-        Dim dlg As New DialogObjects.PersonDialog(_root, ZALRETRA.DialogObjects.PersonDialog.ReferenceModes.登録, mode)
+        Dim dlg As New DialogObjects.PersonDialog(_root, DialogObjects.PersonDialog.ReferenceModes.登録, mode)
 
         ' Fills the result set from the page so the dialog opens showing the builder currently
         ' entered.

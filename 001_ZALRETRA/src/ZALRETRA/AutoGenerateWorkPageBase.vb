@@ -1181,7 +1181,7 @@ Partial Public Class AutoGenerateWorkPageBase
             ti.Tab.Text = p.PageTitle
 
             For Each i As TemplateItem In p.TemplateItems
-                If i.Type = TemplateItemTypeKeys.TitleRow Then
+                If i.Type = TemplateItem.ItemType.タイトル行 Then
                     ti.WorkPageWindow.InsertTitleRow(i.Text)
                 Else
                     ti.WorkPageWindow.AddLayout(i.Layout)

@@ -700,7 +700,7 @@ Public Class OutputPDFWorkPage
                                     isSetInitial = False
                                 End If
                                 outpdfex.AddLayout(currentLayout)
-                            Case TemplateItem.ItemType.タイトル
+                            Case TemplateItem.ItemType.タイトル行
                                 outpdfex.InsertTitleRow(ti.Text)
                         End Select
                     Next

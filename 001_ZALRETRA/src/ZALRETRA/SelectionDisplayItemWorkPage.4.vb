@@ -446,14 +446,13 @@ Partial Public Class SelectionDisplayItemWorkPage
     '//******************************************************************************
     '//外張り断熱:充填
     '//******************************************************************************
-    Private Sub _dwelling8_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' There is no Handles clause, so this runs only for controls attached with AddHandler. It
-        ' reads the ticked state from sender, so the attached control must be a CheckBox.
+    Private Sub _dwelling8_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _dwelling8_1.CheckedChanged
+        ' Reads the ticked state from sender, which is the _dwelling8_1 CheckBox.
         If _root.MainWindow.OperationMode = MainWindow.OperationModeKeys.設計評価 Then
             If DirectCast(sender, System.Windows.Forms.CheckBox).Checked = False Then
                 'チェックされていない時は選択解除
                 For i As DocumentMeasurementKeys = DocumentMeasurementKeys.等級8_1 To CType(80103, DocumentMeasurementKeys)
-                    ' Clears 等級8_1 through 80103 inclusive, only when this handler is attached.
+                    ' Clears 等級8_1 through 80103 inclusive.
                     _document.Mearsurement.SetValue(i, "")
                 Next
             End If
@@ -463,13 +462,12 @@ Partial Public Class SelectionDisplayItemWorkPage
     '//******************************************************************************
     '//外張り断熱:繊維系
     '//******************************************************************************
-    Private Sub _dwelling8_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' No Handles clause; runs only when attached with AddHandler.
+    Private Sub _dwelling8_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _dwelling8_2.CheckedChanged
         If _root.MainWindow.OperationMode = MainWindow.OperationModeKeys.設計評価 Then
             If DirectCast(sender, System.Windows.Forms.CheckBox).Checked = False Then
                 'チェックされていない時は選択解除
                 For i As DocumentMeasurementKeys = DocumentMeasurementKeys.等級8_2 To CType(80203, DocumentMeasurementKeys)
-                    ' Clears 等級8_2 through 80203 inclusive, only when attached.
+                    ' Clears 等級8_2 through 80203 inclusive.
                     _document.Mearsurement.SetValue(i, "")
                 Next
             End If
@@ -479,13 +477,12 @@ Partial Public Class SelectionDisplayItemWorkPage
     '//******************************************************************************
     '//外張り断熱:プラスチック系
     '//******************************************************************************
-    Private Sub _dwelling8_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' No Handles clause; runs only when attached with AddHandler.
+    Private Sub _dwelling8_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _dwelling8_3.CheckedChanged
         If _root.MainWindow.OperationMode = MainWindow.OperationModeKeys.設計評価 Then
             If DirectCast(sender, System.Windows.Forms.CheckBox).Checked = False Then
                 'チェックされていない時は選択解除
                 For i As DocumentMeasurementKeys = DocumentMeasurementKeys.等級8_3 To CType(80303, DocumentMeasurementKeys)
-                    ' Clears 等級8_3 through 80303 inclusive, only when attached.
+                    ' Clears 等級8_3 through 80303 inclusive.
                     _document.Mearsurement.SetValue(i, "")
                 Next
             End If
@@ -528,13 +525,12 @@ Partial Public Class SelectionDisplayItemWorkPage
     '//******************************************************************************
     '//床:大引間
     '//******************************************************************************
-    Private Sub _dwelling9_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' No Handles clause; runs only when attached with AddHandler.
+    Private Sub _dwelling9_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _dwelling9_2.CheckedChanged
         If _root.MainWindow.OperationMode = MainWindow.OperationModeKeys.設計評価 Then
             If DirectCast(sender, System.Windows.Forms.CheckBox).Checked = False Then
                 'チェックされていない時は選択解除
                 For i As DocumentMeasurementKeys = DocumentMeasurementKeys.等級9_2 To CType(90203, DocumentMeasurementKeys)
-                    ' Clears 等級9_2 through 90203 inclusive, only when attached.
+                    ' Clears 等級9_2 through 90203 inclusive.
                     _document.Mearsurement.SetValue(i, "")
                 Next
             End If

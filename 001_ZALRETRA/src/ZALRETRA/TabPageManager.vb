@@ -140,4 +140,15 @@ Namespace ZALRETRA
         End Class
 
     End Class
+
+    Partial Public Class Root
+        ''' <summary>
+        ''' タブページの表示の種類(TabPageManager.ChangeTabPageVisible の引数)
+        ''' </summary>
+        Public Enum NavigationKeys As Integer
+            木造軸組工法_設計 = 1
+            木造軸組工法_建設 = 2
+            長期優良 = 3
+        End Enum
+    End Class
 End Namespace

@@ -76,7 +76,7 @@ Namespace ZALRETRA
             Dim rows As Integer = 0
 
             For Each ti As TemplateItem In TemplateItems
-                If ti.Type = TemplateItem.ItemType.文字 Then
+                If ti.Type = TemplateItem.ItemType.タイトル行 Then
                     rows += 1
                 Else
                     rows += ti.Layout.MaxRows

@@ -142,6 +142,12 @@ Public Module ZALRETRAConstants
         変更建設評価
         長期優良住宅
         長期優良住宅変更
+        Provider_Contract
+        Provider_Construction
+        Limited_Contract
+        Limited_Construction
+        Federation_Contract
+        Federation_Construction
     End Enum
     ''' <summary>長期優良受付番号桁数</summary>
     Public ReadOnly LongTermReceiptNumberLength As Integer = 8

@@ -12,7 +12,7 @@ Public Class ArchitectQualificationTypes
         Me.Add(ArchitectQualificationTypeKeys.二級, "二級")
         Me.Add(ArchitectQualificationTypeKeys.木造, "木造")
         ' Note is copied from Text after all entries are added, so every Note equals its Text.
-        For Each item In Me
+        For Each item As BaseCollections.DataFixedKeyObjectItem(Of ArchitectQualificationTypes, ArchitectQualificationTypeKeys) In Me
             item.Note = item.Text
         Next
 

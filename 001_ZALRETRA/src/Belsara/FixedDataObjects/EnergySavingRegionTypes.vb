@@ -20,7 +20,7 @@ Public Class EnergySavingRegionTypes
         Me.Add(EnergySavingRegionTypeKeys.地域7, "7地域")
         Me.Add(EnergySavingRegionTypeKeys.地域8, "8地域")
 
-        For Each item In Me
+        For Each item As BaseCollections.DataFixedKeyObjectItem(Of EnergySavingRegionTypes, EnergySavingRegionTypeKeys) In Me
             item.Note = item.Text
         Next
     End Sub

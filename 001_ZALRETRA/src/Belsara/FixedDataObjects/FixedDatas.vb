@@ -47,7 +47,7 @@ End Class
     Public Sub New()
         MyBase.New()
         Add(PrefectureTypeKeys.None, "")
-        For e As PrefectureTypeKeys = PrefectureTypeKeys.北海道 To PrefectureTypeKeys.沖縄
+        For e As PrefectureTypeKeys = PrefectureTypeKeys.北海道 To PrefectureTypeKeys.沖縄県
             Add(e, e.ToString())
         Next
         '備考に完全名称を設定

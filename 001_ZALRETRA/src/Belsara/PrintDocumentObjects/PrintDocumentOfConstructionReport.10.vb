@@ -2,7 +2,7 @@ Option Compare Text
 
 Imports Belsara.Utilitys
 Imports Belsara.BaseCollections
-Imports Belnedex.ExcelLateBinding
+Imports Izumi.ExcelLateBinding
 
 Namespace Belsara.PrintDocumentObjects
 
@@ -15,7 +15,7 @@ Namespace Belsara.PrintDocumentObjects
         ''' 接続シートを含むシートを作成します。
         ''' </summary>
         Private Function ConnectUnitSecurity( _
-                                            ByVal tempWorks As Belnedex.ExcelLateBinding.WorkSheets) As Boolean
+                                            ByVal tempWorks As Izumi.ExcelLateBinding.WorkSheets) As Boolean
 
             ' Returns True when the section is skipped or every floor block was pasted, and False
             ' when the template sheet or its row-count marker is missing. Nothing is output unless
@@ -132,7 +132,7 @@ Namespace Belsara.PrintDocumentObjects
                     ' Conditional formats that came with the pasted rows are passed to
                     ' OffsetFormatConditionRows only when there are any; the collection wrapper is
                     ' released either way.
-                    Dim formats As Belnedex.ExcelLateBinding.FormatConditions = _targetRange.FormatConditions()
+                    Dim formats As Izumi.ExcelLateBinding.FormatConditions = _targetRange.FormatConditions()
                     If formats.Count > 0 Then
                         OffsetFormatConditionRows(formats)
                     End If

@@ -121,11 +121,22 @@ Namespace Belsara.PrintDocumentObjects
             区分ａ雨戸等
             区分ａその他
             区分ａ該当なし
+            併用防犯_HIRA_BA_ShisetsuDispSet_ch_upper = 10014
+            併用防犯_HIRA_BA_ShisetsuDispSet_s_upper
+            併用防犯_HIRA_BA_ShisetsuDispSet_d_upper
+            併用防犯_HIRA_BA_ShisetsuDispSet_other_upper
+            併用防犯_HIRA_BA_ShisetsuDispSet_hazukashi
+            併用防犯_HIRA_BA_ShisetsuDispSet_free_text_c
             区分ｂ対策あり = 10020
             区分ｂ雨戸等
             区分ｂその他
             区分ｂ該当なし
             区分ｂFIX窓
+            併用防犯_HIRA_BA_ShisetsuDispSet_free_text_d = 10025
+            併用防犯_HIRA_BA_ShisetsuDispSet_house_barrier_free_grade
+            併用防犯_HIRA_ds
+            併用防犯_HIRA_dc
+            併用防犯_HIRA_dd
             区分ｃ対策あり = 10030
             区分ｃ雨戸等
             区分ｃその他
@@ -136,6 +147,21 @@ Namespace Belsara.PrintDocumentObjects
             区分ｂ2その他
             区分ｂ2該当なし
             区分ｂ2FIX窓
+            開口部塔ノ一覧_a = 10050
+            開口部塔ノ一覧_b
+            開口部塔ノ一覧_c
+            開口部塔ノ一覧_d
+            開口部塔ノ一覧_e
+            開口部塔ノ一覧_f
+            加算項目
+            未設置
+            開口部塔ノ一覧2_a
+            開口部塔ノ一覧2_b
+            開口部塔ノ一覧2_c
+            開口部塔ノ一覧2_d
+            上下左右表示
+            必要措置
+            外壁面
         End Enum
 
         ''' <summary>
@@ -279,6 +305,19 @@ Namespace Belsara.PrintDocumentObjects
 
             防犯_10_1_戸建2 = 117
         End Enum
+
+        ''' <summary>5章・6章で連結するシートの番号(シート名末尾の "+番号")</summary>
+        Private Class NSection
+            Public Const Thermal5_1 As Integer = SheetID.温熱_木鉄_kh_ws_a_5_1
+            Public Const Thermal5_2 As Integer = SheetID.温熱_RC_kh_r_a_5_1
+            Public Const Thermal5_3 As Integer = SheetID.温熱_認証_kh_wsr_b_5_1
+            Public Const Thermal5_4 As Integer = SheetID.省エネ_木鉄_kh_ws_a_5_2
+            Public Const Thermal5_5 As Integer = SheetID.省エネ_RC_kh_r_a_5_2
+            Public Const Thermal5_6 As Integer = SheetID.省エネ_認証_kh_wsr_b_5_2
+            Public Const AirTightness As Integer = SheetID.表示事項６
+            Public Const AirTightness1 As Integer = SheetID.空気_kh_6_1
+            Public Const AirTightness2 As Integer = SheetID.空気_kh_6_2
+        End Class
 
         ''' <summary>
         ''' Each ロ key is 1000 plus its matching イ key: 音8_1ロ is 1081, since 音8_1イ is 81.

@@ -194,38 +194,6 @@ Namespace Belsara.PrintDocumentObjects
 
             Return True
         End Function
-        ''' <summary>
-        ''' The values are the numbers written after "#" in the template cells, so renumbering
-        ''' breaks the mapping. The explicit 10014 and 10025 fix where the later runs start.
-        ''' </summary>
-        Private Enum CellKeySecure10_1
-            階 = 1
-            区分ａ対策あり
-            区分ａ雨戸等
-            区分ａその他
-            区分ａ該当なし
-            区分ｂ対策あり
-            区分ｂ雨戸等
-            区分ｂその他
-            区分ｂ該当なし
-            区分ｂFIX窓
-            区分ｃ対策あり
-            区分ｃ雨戸等
-            区分ｃその他
-            区分ｃ該当なし
-            区分ｃFIX窓
-            併用防犯_HIRA_BA_ShisetsuDispSet_ch_upper = 10014
-            併用防犯_HIRA_BA_ShisetsuDispSet_s_upper
-            併用防犯_HIRA_BA_ShisetsuDispSet_d_upper
-            併用防犯_HIRA_BA_ShisetsuDispSet_other_upper
-            併用防犯_HIRA_BA_ShisetsuDispSet_hazukashi
-            併用防犯_HIRA_BA_ShisetsuDispSet_free_text_c
-            併用防犯_HIRA_BA_ShisetsuDispSet_free_text_d = 10025
-            併用防犯_HIRA_BA_ShisetsuDispSet_house_barrier_free_grade
-            併用防犯_HIRA_ds
-            併用防犯_HIRA_dc
-            併用防犯_HIRA_dd
-        End Enum
 #End Region
     End Class
 End Namespace
