@@ -65,8 +65,8 @@ Namespace CommandObjects
                 Dim rtn As Boolean = False
                 ' Without a main window there is no MenuMode to read, so the check stops here and
                 ' the command stays hidden.
-                If IsNothing(ZALRETRA.Root.MainWindow) = False Then
-                    If ZALRETRA.MainWindow.MenuModeKeys.Basic = ZALRETRA.Root.MainWindow.MenuMode Then
+                If IsNothing(Me.Root.MainWindow) = False Then
+                    If ZALRETRA.MainWindow.MenuModeKeys.Basic = Me.Root.MainWindow.MenuMode Then
                         rtn = True
                     End If
                 End If

@@ -37,28 +37,28 @@ Public Class RegisteredCompany
         工事監理者 = 5
         工事施工者 = 6
         依頼者 = 7
-        ' 別名と追加 (値は共通データに保存される)
+        ' 別名 (値は共通データに保存される)。申請者等の概要で同じ欄の参照ボタンが渡す番号と同じ値にして、登録した内容を参照できるようにする
         Kanri = 工事監理者
         Sekou = 工事施工者
         Ira = 依頼者
-        技術者1 = 8
-        代表建設業者 = 9
-        代表建築士 = 10
-        代表調査員 = 11
-        通信事業所 = 12
-        複数建設業者 = 13
-        Setsubi = 14
-        Parts1 = 15
-        Parts3 = 16
-        Parts4 = 17
-        Parts5 = 18
-        Kenchikushi = 19
-        Register1 = 20
-        Register2 = 21
-        Register3 = 22
-        KanriGitsujutsu1 = 23
-        KanriGitsujutsu2 = 24
-        DaijinRegister1 = 25
+        技術者1 = 設計者
+        代表建設業者 = 工事監理者
+        代表建築士 = 工事施工者
+        代表調査員 = 依頼者
+        通信事業所 = 申請者
+        複数建設業者 = 建築主
+        Setsubi = 設計者
+        Parts1 = 申請者
+        Parts3 = 建築主
+        Parts4 = 設計者
+        Parts5 = 工事監理者
+        Kenchikushi = 工事施工者
+        Register1 = 申請者
+        Register2 = 代理者
+        Register3 = 建築主
+        KanriGitsujutsu1 = 設計者
+        KanriGitsujutsu2 = 工事監理者
+        DaijinRegister1 = 依頼者
     End Enum
     ''' <summary>
     ''' Data holder for one registered party; every text field starts as "" rather than Nothing.

@@ -88,8 +88,8 @@ Public Class OptionDialog
 
         If _newCommonFliePath.Length > 0 AndAlso _newCommonFliePath <> _oldCommonFilePath Then
 
-            Dim commonFileName As String = "\" & CommonData.CommonFileName &
-            CommonData.DefaultFileExtension
+            Dim commonFileName As String = "\" & CommonDataObjects.CommonData.CommonFileName &
+            CommonDataObjects.CommonData.DefaultFileExtension
 
             ' If the target folder has no data file yet, the current data is saved to the old
             ' location first, so the copy carries the latest state. The copy never overwrites an
@@ -200,8 +200,8 @@ Public Class OptionDialog
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Information)
             Else
-                Dim commonFileName As String = "\" & CommonData.CommonFileName &
-                CommonData.DefaultFileExtension
+                Dim commonFileName As String = "\" & CommonDataObjects.CommonData.CommonFileName &
+                CommonDataObjects.CommonData.DefaultFileExtension
 
                 If File.Exists(testPath & commonFileName) Then
                     If MessageBox.Show("指定フォルダには既に共通データファイルが存在しますので" & vbCrLf &
@@ -352,7 +352,7 @@ Public Class OptionDialog
                                     MessageBoxButtons.OK,
                                     MessageBoxIcon.Information)
                 Else
-                    Dim amFileName As String = "\" & CommonData.AuthorizedNumberMasterFile
+                    Dim amFileName As String = "\" & CommonDataObjects.CommonData.AuthorizedNumberMasterFile
 
                     If File.Exists(fbd.SelectedPath & amFileName) Then
                         If MessageBox.Show("指定フォルダには既に認証番号マスターファイルが存在しますので" & vbCrLf &

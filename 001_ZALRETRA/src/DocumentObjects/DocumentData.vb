@@ -24,7 +24,7 @@ Namespace DocumentObjects
 	<NonSerialized()> _
 	Protected document As Document = Nothing
 	' 適用期日
-	Protected _applyDate As String = Format(Now, DateFormatString)
+	Protected _applyDate As String = Strings.Format(Now, DateFormatString)
 	''' <summary>
 	''' This is a constant, so the _applyDate initializer above can use it whatever the declaration
 	''' order. In a .NET custom format the slash stands for the culture's date separator, so the
@@ -235,7 +235,7 @@ Namespace DocumentObjects
     ''' <value></value>
     ''' <returns></returns>
     ''' <lastupdate>2008/10/22</lastupdate>
-    Default Public ReadOnly Property IsIndicationSelected(dataKey As DocumentIndicationKeys) As Boolean
+    Default Public ReadOnly Property Item(dataKey As DocumentIndicationKeys) As Boolean
         Get
             ' Operation modes other than the two evaluation modes leave value as Nothing, which
             ' compares unequal to "1" and yields False. This needs document and its Root to be

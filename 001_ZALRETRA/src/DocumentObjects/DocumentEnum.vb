@@ -149,6 +149,10 @@ Namespace DocumentObjects
         その他 = 100
         その他2 = 101
         その他3 = 102
+        ' 文字列の項目 (WorkPageFormBase.LoadDescription/SaveDescription)
+        AdditionalText = 200
+        Description1 = 201
+        Description2 = 202
     End Enum
 
 #End Region

@@ -98,7 +98,7 @@ Namespace DocumentObjects
                 Case EvaluationItemKeys.防犯_10_1
                     indicationKey = DocumentIndicationKeys.性能表示項目10_1
             End Select
-            Dim selected As Boolean = _document.Properties.GetPropertyValue(Of Boolean)(indicationKey)
+            Dim selected As Boolean = _document.Properties(indicationKey)
             ' Both the always-true list and the stored-flag list must be updated when an item is
             ' added, or the new item returns False.
             Select Case indicationKey

@@ -15,37 +15,37 @@ Partial Public Class DocumentTemplateWorkPageConstruction : Inherits SimpleDocum
         Dim bval As Boolean = False
         Dim wk As String = ""
         ' 住宅の構造の安定に関すること
-        bval = _document.Properties.性能表示項目1_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目1_2)
         ' A tick box takes the string "True" when ticked and an empty string when not, never a
         ' Boolean. Every item line in these two methods follows this pattern.
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_1_2, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目1_4
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目1_4)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_1_4, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目1_5
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目1_5)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_1_5, If(bval, "True", ""))
         ' 火災時の安全に関すること
-        bval = _document.Properties.性能表示項目2_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_2_1, If(bval, "True", ""))
         'アップデート 4.0a 内部 = 内外部に変更
-        bval = _document.Properties.性能表示項目2_4
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_4)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_2_4, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目2_5
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_5)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_2_5, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目2_6
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_6)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_2_6, If(bval, "True", ""))
         ' 劣化の軽減に関すること
-        bval = _document.Properties.性能表示項目5_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目5_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_5_1, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目5_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目5_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_5_2, If(bval, "True", ""))
         ' 維持管理、更新の容易性
-        bval = _document.Properties.性能表示項目6_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目6_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_6_1, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目6_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目6_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_6_2, If(bval, "True", ""))
         ' The 6_3 value read here also decides whether the four substance boxes below are filled,
         ' so it must stay in bval past the next write.
-        bval = _document.Properties.性能表示項目6_3
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目6_3)
         'アップデート 5.0c
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_6_3, If(bval, "True", ""))
 
@@ -71,21 +71,21 @@ Partial Public Class DocumentTemplateWorkPageConstruction : Inherits SimpleDocum
             _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_スチレン, "")
         End If
         ' 温熱環境
-        bval = _document.Properties.性能表示項目7_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目7_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_7_1, If(bval, "True", ""))
         'アップデート 5.0c
-        bval = _document.Properties.性能表示項目7_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目7_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_7_2, If(bval, "True", ""))
         ' 維持管理、更新への配慮
         'アップデート 5.0c
-        bval = _document.Properties.性能表示項目8_4
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目8_4)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_8_4, If(bval, "True", ""))
         ' 防犯に係る配慮
         'アップデート 5.0c
-        bval = _document.Properties.性能表示項目9_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目9_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_9_1, If(bval, "True", ""))
         ' 高齢者等への配慮
-        bval = _document.Properties.性能表示項目10_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目10_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7戸建_10_1, If(bval, "True", ""))
 
         ' 液状化情報
@@ -113,40 +113,40 @@ Partial Public Class DocumentTemplateWorkPageConstruction : Inherits SimpleDocum
         Dim bval As Boolean = False
         Dim wk As String = ""
         ' 住宅の構造の安定に関すること
-        bval = _document.Properties.性能表示項目1_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目1_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_1_2, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目1_4
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目1_4)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_1_4, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目1_5
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目1_5)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_1_5, If(bval, "True", ""))
         ' 火災時の安全に関すること
-        bval = _document.Properties.性能表示項目2_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_2_1, If(bval, "True", ""))
         ' Items 2_2, 2_3, 2_7, 8_1 to 8_3 and 9_2 appear only on this sheet, not on the 戸建 sheet
         ' above.
-        bval = _document.Properties.性能表示項目2_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_2_2, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目2_3
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_3)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_2_3, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目2_4
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_4)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_2_4, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目2_5
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_5)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_2_5, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目2_6
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_6)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_2_6, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目2_7
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目2_7)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_2_7, If(bval, "True", ""))
         ' 劣化の軽減に関すること
-        bval = _document.Properties.性能表示項目5_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目5_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_5_1, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目5_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目5_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_5_2, If(bval, "True", ""))
         ' 維持管理、更新の容易性
-        bval = _document.Properties.性能表示項目6_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目6_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_6_1, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目6_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目6_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_6_2, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目6_3
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目6_3)
         'アップデート 5.0c
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_6_3, If(bval, "True", ""))
 
@@ -170,28 +170,28 @@ Partial Public Class DocumentTemplateWorkPageConstruction : Inherits SimpleDocum
             _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_スチレン, "")
         End If
         ' 温熱環境
-        bval = _document.Properties.性能表示項目7_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目7_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_7_1, If(bval, "True", ""))
         'アップデート 5.0c
-        bval = _document.Properties.性能表示項目7_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目7_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_7_2, If(bval, "True", ""))
         ' 維持管理、更新への配慮
-        bval = _document.Properties.性能表示項目8_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目8_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_8_1, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目8_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目8_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_8_2, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目8_3
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目8_3)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_8_3, If(bval, "True", ""))
         'アップデート 5.0c
-        bval = _document.Properties.性能表示項目8_4
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目8_4)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_8_4, If(bval, "True", ""))
         ' 防犯に係る配慮
-        bval = _document.Properties.性能表示項目9_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目9_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_9_1, If(bval, "True", ""))
-        bval = _document.Properties.性能表示項目9_2
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目9_2)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_9_2, If(bval, "True", ""))
         ' 高齢者等への配慮
-        bval = _document.Properties.性能表示項目10_1
+        bval = _document.Properties(DocumentIndicationKeys.性能表示項目10_1)
         _document.TemplateConstruction.SetValue(DocumentConstructionKeys.第二面別紙7併用_10_1, If(bval, "True", ""))
 
         ' 液状化情報

@@ -170,7 +170,7 @@ Namespace DocumentObjects
                     ' besides the representative. 0 uses the first layout, 1 the second, and 2 the
                     ' third. 3 or more uses the third layout plus the separate sheet. A negative
                     ' count matches no branch, and nothing is synced.
-                    Dim getsu As Integer = Me._document.ApplicationSummary.Item(PersonPages.代表以外の建築主)
+                    Dim getsu As Integer = Me._document.ApplicationSummary(PersonPages.代表以外の建築主)
                     If getsu = 0 Then
                         SyncConstructionAttorney1()
                     ElseIf getsu = 1 Then

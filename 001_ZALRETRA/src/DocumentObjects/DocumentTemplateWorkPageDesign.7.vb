@@ -139,16 +139,16 @@ Partial Public Class DocumentTemplateWorkPageDesign
                 ' The separate sheets for additional applicants, owners and designers are filled
                 ' only when that group has at least one entry. With zero entries, their old values
                 ' are left in place.
-                If _document.ApplicationSummary.ApplyCount(PersonPages.代表以外の申請者) > 0 Then
+                If _document.ApplicationSummary(PersonPages.代表以外の申請者) > 0 Then
                     '1-2 第二面 申請者
                     Me.SyncDesignApplicationReport2_Separate1()
                 End If
 
-                If _document.ApplicationSummary.ApplyCount(PersonPages.代表以外の建築主) > 0 Then
+                If _document.ApplicationSummary(PersonPages.代表以外の建築主) > 0 Then
                     Me.SyncDesignApplicationReport2_Separate3()
                 End If
 
-                If _document.ApplicationSummary.ApplyCount(PersonPages.代表以外の設計者) > 0 Then
+                If _document.ApplicationSummary(PersonPages.代表以外の設計者) > 0 Then
                     '2-4 第二面 設計者
                     Me.SyncDesignApplicationReport2_Separate4()
                 End If
@@ -171,7 +171,7 @@ Partial Public Class DocumentTemplateWorkPageDesign
 
             Case ZALRETRA.WorkPageKeys.設計_委任状
                 '設計の委任状へ同期する。
-                Select Case _document.ApplicationSummary.ApplyCount(PersonPages.代表以外の申請者)
+                Select Case _document.ApplicationSummary(PersonPages.代表以外の申請者)
                     ' The attorney layout depends on how many applicants besides the
                     ' representative there are. Three or more use the three-person form plus a
                     ' separate sheet for the rest. A negative count matches no case and writes

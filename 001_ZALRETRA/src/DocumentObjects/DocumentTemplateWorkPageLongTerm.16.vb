@@ -81,7 +81,7 @@ Namespace DocumentObjects
             ' The -1 initial value is always overwritten by this read.
             Grade = _document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_1)
 
-            Dim _ConstructionType As ZALRETRA.ConstructionTypes = ConstructionTypes.None
+            Dim _ConstructionType As ConstructionTypes = ConstructionTypes.None
             If isMain = True Then
                 _ConstructionType = _document.Overview.GetConstructionType()
             Else
@@ -92,7 +92,7 @@ Namespace DocumentObjects
             ' Any other construction type, including None, writes no grade fields, so earlier
             ' values stay.
             Select Case _ConstructionType
-                Case ZALRETRA.ConstructionTypes.木造
+                Case ConstructionTypes.木造
 
                     ' Only grades 1 to 3 are shown as a number, and 0, negatives or values above 3
                     ' leave it blank. For example, Grade 1 writes "1" but neither check mark, and
@@ -118,7 +118,7 @@ Namespace DocumentObjects
                             SetValue(DocumentLongTermKeys.木造第二面_2_等級2, "")
                     End Select
 
-                Case ZALRETRA.ConstructionTypes.S造
+                Case ConstructionTypes.S造
 
                     If 0 < Grade AndAlso Grade < 4 Then
                         SetValue(DocumentLongTermKeys.鉄骨第二面_2_等級, CStr(Grade))
@@ -140,7 +140,7 @@ Namespace DocumentObjects
                     End Select
 
 
-                Case ZALRETRA.ConstructionTypes.RC造
+                Case ConstructionTypes.RC造
 
                     If 0 < Grade AndAlso Grade < 4 Then
                         SetValue(DocumentLongTermKeys.ＲＣ第二面_2_等級, CStr(Grade))
@@ -178,7 +178,7 @@ Namespace DocumentObjects
 
             ' isMain defaults to True, so callers that omit it fill the fields from the main
             ' structure.
-            Dim _ConstructionType As ZALRETRA.ConstructionTypes = ConstructionTypes.None
+            Dim _ConstructionType As ConstructionTypes = ConstructionTypes.None
             If isMain = True Then
                 _ConstructionType = _document.Overview.GetConstructionType()
             Else
@@ -187,19 +187,19 @@ Namespace DocumentObjects
 
 
             Select Case _ConstructionType
-                Case ZALRETRA.ConstructionTypes.木造
+                Case ConstructionTypes.木造
 
                     ' Both the detached and combined-use region fields are written on each pass,
                     ' regardless of the construction method.
                     SetValue(DocumentLongTermKeys.戸建木造第三面_6_地域, CStr(Temp))
                     SetValue(DocumentLongTermKeys.併用木造第五面_6_地域, CStr(Temp))
 
-                Case ZALRETRA.ConstructionTypes.S造
+                Case ConstructionTypes.S造
 
                     SetValue(DocumentLongTermKeys.戸建木造第三面_6_地域, CStr(Temp))
                     SetValue(DocumentLongTermKeys.併用木造第五面_6_地域, CStr(Temp))
 
-                Case ZALRETRA.ConstructionTypes.RC造
+                Case ConstructionTypes.RC造
 
 
                     SetValue(DocumentLongTermKeys.戸建ＲＣ第三面_6_地域, CStr(Temp))

@@ -89,7 +89,7 @@ Partial Public Class ReferenceXmlDocument
                 Case "jiban_or_kui1-6"
                     For Each itaku_node As XmlElement In node.ChildNodes
                         Select Case contype
-                            Case FENLANIX.ConstructionTypes.RC, FENLANIX.ConstructionTypes.鉄骨
+                            Case ConstructionTypes.RC, ConstructionTypes.鉄骨
                                 Select Case itaku_node.Name
                                     Case "kyoyou"
                                         _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用鉄骨RC_地盤の許容応力度の値, itaku_node.InnerText)
@@ -153,7 +153,7 @@ Partial Public Class ReferenceXmlDocument
                                         End If
                                 End Select
 
-                            Case FENLANIX.ConstructionTypes.木造
+                            Case ConstructionTypes.木造
                                 Select Case itaku_node.Name
                                     Case "kyoyou"
                                         _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用木造構造_地盤の許容応力度の値, itaku_node.InnerText)
@@ -210,7 +210,7 @@ Partial Public Class ReferenceXmlDocument
                 Case "kouzou_and_keishiki1-7"
                     For Each itaku_node As XmlElement In node.ChildNodes
                         Select Case contype
-                            Case FENLANIX.ConstructionTypes.RC, FENLANIX.ConstructionTypes.鉄骨
+                            Case ConstructionTypes.RC, ConstructionTypes.鉄骨
                                 Select Case itaku_node.Name
                                     Case "kiso_sel"
                                         ' The flag is True only when the text is exactly "1". Any
@@ -263,7 +263,7 @@ Partial Public Class ReferenceXmlDocument
                                         _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用鉄骨RC_杭長の値, itaku_node.InnerText)
                                 End Select
 
-                            Case FENLANIX.ConstructionTypes.木造
+                            Case ConstructionTypes.木造
                                 Select Case itaku_node.Name
                                     Case "kiso_sel"
                                         _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用木造構造_基礎の構造方法, (itaku_node.InnerText = "1"))

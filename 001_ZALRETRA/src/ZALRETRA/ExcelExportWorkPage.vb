@@ -203,7 +203,7 @@ Public Class ExcelExportWorkPage
                 Dim templateFileName As String = ""
                 ' Every "Templates\" in the path is redirected into the 施工状況報告書 subfolder. A path
                 ' without that segment is left unchanged.
-                templateFileName = Replace(docment.TemplateFilePath, "Templates\", "Templates\施工状況報告書\")
+                templateFileName = Replace(docment.TemplateFilePath, "Templates" & IO.Path.DirectorySeparatorChar, "Templates\施工状況報告書\")
                 'テンプレートファイルを一時フォルダに移す
                 Try
                     Me.CopyTemplateFile(templateFileName, tempFile.FullPath)

@@ -415,7 +415,8 @@ Partial Public Class MainWindow
 
         ' Only None or a mode with an entry in _lastSelectedWorkPageKeys restores a page. With
         ' None the page is Home; otherwise it is the last page chosen for that mode.
-        If Me.OperationMode = OperationModeKeys.None OrElse Me._lastSelectedWorkPageKeys.ContainsKey(Me.OperationMode) Then
+        ' コンストラクタから呼ばれた時点では文書がまだ開かれていない(文書は Shown で開く)ため、文書がある時だけ復元する
+        If _root.ActiveDocument IsNot Nothing AndAlso (Me.OperationMode = OperationModeKeys.None OrElse Me._lastSelectedWorkPageKeys.ContainsKey(Me.OperationMode)) Then
             Dim workPageKey As WorkPageKeys = WorkPageKeys.None
 
             If OperationMode = OperationModeKeys.None Then

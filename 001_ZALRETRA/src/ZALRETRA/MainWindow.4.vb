@@ -117,7 +117,6 @@ Partial Public Class MainWindow
 			ElseIf TypeOf (item) Is ToolStripButton Then
 				Dim titem As ToolStripButton = CType(item, ToolStripButton)
 				AddHandler titem.Click, AddressOf toolButton_Click
-				AddHandler _saveToolStripMenuItem.Click, AddressOf toolButton_Click
 			ElseIf TypeOf (item) Is ToolStripSplitButton Then
 				If TypeOf (item) Is ToolStripButton OrElse TypeOf (item) Is ToolStripSplitButton Then
 					Dim titem As ToolStripItem = CType(item, ToolStripItem)

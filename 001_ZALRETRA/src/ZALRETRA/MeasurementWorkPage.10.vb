@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports Belsara.Utilitys
 Imports Belsara.Utilitys.Win32API
 
-Imports ZALRETRA.DocumentObjects.DocumentMeasurementKeys
+Imports DocumentObjects.DocumentMeasurementKeys
 Imports ZALRETRA.CommonFunction
 Imports ZALRETRA.FENLANIXFunctions
 Imports ZALRETRA.ChangeFileType

@@ -2,7 +2,7 @@ Option Strict On
 
 Imports Belnedex.ExcelLateBinding.Application
 Imports ZALRETRA.DocumentObjects
-Imports ZALRETRA.DocumentObjects.DocumentIndicationKeys
+Imports DocumentObjects.DocumentIndicationKeys
 Imports System.Windows.Controls
 
 Namespace ZALRETRA

@@ -16,9 +16,11 @@ Namespace Izumi.ExcelLateBinding
         End Property
 
         ''' <summary>0 から数えた位置の条件付き書式。</summary>
-        Public Function Item(ByVal index As Integer) As FormatCondition
-            Return New FormatCondition(_excelObject.Item(index + 1))
-        End Function
+        Public ReadOnly Property Item(ByVal index As Integer) As FormatCondition
+            Get
+                Return New FormatCondition(_excelObject.Item(index + 1))
+            End Get
+        End Property
 
         ''' <summary>範囲の条件付き書式をすべて削除する。</summary>
         Public Sub Delete()

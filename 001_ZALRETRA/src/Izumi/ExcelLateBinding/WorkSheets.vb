@@ -16,20 +16,24 @@ Namespace Izumi.ExcelLateBinding
         End Property
 
         ''' <summary>0 から数えた位置のシート。</summary>
-        Public Function Item(ByVal index As Integer) As WorkSheet
-            Return New WorkSheet(_excelObject.Item(index + 1))
-        End Function
+        Default Public ReadOnly Property Item(ByVal index As Integer) As WorkSheet
+            Get
+                Return New WorkSheet(_excelObject.Item(index + 1))
+            End Get
+        End Property
 
         ''' <summary>名前のシート。無い場合は Nothing。</summary>
-        Public Function Item(ByVal name As String) As WorkSheet
-            Dim sheet As Object = Nothing
-            Try
-                sheet = _excelObject.Item(name)
-            Catch ex As Exception
-                Return Nothing
-            End Try
-            Return New WorkSheet(sheet)
-        End Function
+        Default Public ReadOnly Property Item(ByVal name As String) As WorkSheet
+            Get
+                Dim sheet As Object = Nothing
+                Try
+                    sheet = _excelObject.Item(name)
+                Catch ex As Exception
+                    Return Nothing
+                End Try
+                Return New WorkSheet(sheet)
+            End Get
+        End Property
 
     End Class
 

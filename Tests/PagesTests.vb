@@ -1,0 +1,205 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports ZALRETRA
+Imports DocumentObjects
+Imports CommonDataObjects
+
+''' <summary>The data-entry pages and navigation (issue 5), each job run in the started program.</summary>
+<Collection("App")>
+Public Class PagesTests
+
+    ''' <summary>Starts the program (Root.Run) with a new document, runs job once it is shown, then ends it.</summary>
+    Private Shared Sub RunApp(job As Action(Of Root), Optional w As UiWatcher = Nothing)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Path.GetTempPath(), "pages-tests-" & Guid.NewGuid().ToString("N")))
+        Dim root As New Root(New String() {})
+        Dim err As Exception = Nothing
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick,
+            Sub()
+                If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible OrElse root.ActiveWorkPage Is Nothing Then Return
+                t.Stop()
+                Try
+                    job(root)
+                Catch ex As Exception
+                    err = ex
+                End Try
+                Application.Exit()
+            End Sub
+        t.Start()
+        Dim watcher = If(w, New UiWatcher())
+        GetType(Root).GetMethod("Run", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(root, Nothing)
+        If w Is Nothing Then watcher.Dispose()
+        t.Dispose()
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ''' <summary>A designer field (WithEvents property or field) of a form.</summary>
+    Private Shared Function Member(Of T)(o As Object, name As String) As T
+        Dim f = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        Dim p = o.GetType().GetProperty(name, f)
+        Return CType(If(p IsNot Nothing, p.GetValue(o), o.GetType().GetField(name, f).GetValue(o)), T)
+    End Function
+
+    Private Shared Function Find(Of T As Control)(page As WorkPageFormBase, name As String) As T
+        Return CType(page.Controls.Find(name, True).Single(), T)
+    End Function
+
+    Private Shared Sub GoTo_(root As Root, key As WorkPageKeys)
+        root.Commands.GetWorkPageCommandFromWorkPageKey(key).Click()
+    End Sub
+
+    ''' <summary>Fills 物件情報 for design + long-term.</summary>
+    Private Shared Sub FillHome(root As Root, Optional longTerm As Boolean = True)
+        Dim home = root.ActiveWorkPage.WorkPageForm
+        Find(Of CheckBox)(home, "_designSelected").Checked = True
+        home = root.ActiveWorkPage.WorkPageForm
+        Find(Of CheckBox)(home, "_longTermSelected").Checked = longTerm
+        home = root.ActiveWorkPage.WorkPageForm
+        Find(Of TextBox)(home, "_subjectName").Text = "テスト邸"
+        Find(Of RadioButton)(home, "_detachedHouse").Checked = True
+        Find(Of ComboBox)(home, "_structure").SelectedItem = "木造（在来工法）"
+        Find(Of TextBox)(home, "_designReceiptNumber").Text = "12345678"
+    End Sub
+
+    <Fact>
+    Public Sub Job1_HomeSetsTargetsAndEnablesModes()
+        RunApp(Sub(root)
+                   Assert.IsType(Of HomeWorkPage)(root.ActiveWorkPage.WorkPageForm)
+                   Assert.Equal(MainWindow.OperationModeKeys.申請対象未選択, root.MainWindow.OperationMode)
+                   FillHome(root)
+                   root.ActiveWorkPage.StorePage()
+                   With root.ActiveDocument.Properties
+                       Assert.True(.IsDesignSelected AndAlso .IsLongTermSelected AndAlso Not .IsConstructionSelected)
+                       Assert.Equal("テスト邸", .SubjectName)
+                       Assert.Equal(ConstructionMethodKeys.戸建て住宅, .ConstructionMethod)
+                       Assert.Equal("12345678", .DesignReceiptNumber)
+                   End With
+                   Assert.Equal(ConstructionTypes.木造, root.ActiveDocument.Overview.GetConstructionType())
+                   Assert.Equal(MainWindow.OperationModeKeys.設計評価, root.MainWindow.OperationMode)
+                   Assert.True(Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").Enabled)
+                   Assert.False(Member(Of ToolStripButton)(root.MainWindow, "_modeConstructionToolStripButton").Enabled)
+                   Dim strip = Member(Of ToolStrip)(root.MainWindow, "_workPagesToolStrip")
+                   Assert.Contains(strip.Items.Cast(Of ToolStripItem), Function(i) i.Name = "_designBasicSummaryButton")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job2_ModeSwitchAndPageMovesKeepPageThatCannotBeLeft()
+        Dim w As New UiWatcher()
+        RunApp(Sub(root)
+                   FillHome(root)
+                   Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
+                   Assert.Equal(MainWindow.OperationModeKeys.長期優良, root.MainWindow.OperationMode)
+                   Member(Of ToolStripButton)(root.MainWindow, "_modeDesignToolStripButton").PerformClick()
+                   GoTo_(root, WorkPageKeys.申請者等の概要)
+                   Assert.Equal(WorkPageKeys.申請者等の概要, root.ActiveWorkPage.Key)
+                   GoTo_(root, WorkPageKeys.Home)
+                   Find(Of TextBox)(root.ActiveWorkPage.WorkPageForm, "_designReceiptNumber").Text = "12"
+                   GoTo_(root, WorkPageKeys.申請内容の選択等)
+                   Assert.Equal(WorkPageKeys.Home, root.ActiveWorkPage.Key)
+               End Sub, w)
+        Assert.Contains(w.Messages, Function(m) m.Contains("桁の数字を入力してください"))
+        w.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Job3_PersonsRegisterReferenceCopyClear()
+        Dim w As New UiWatcher(DialogResult.Yes, Sub(f)
+                                                    If TypeOf f Is DialogObjects.PersonDialog Then
+                                                        Dim b = If(f.Text = "登録内容の参照", "_selectButton", "_addButton")
+                                                        Dim list = Member(Of ListBox)(f, "_companyList")
+                                                        If list.Items.Count > 0 Then list.SelectedIndex = list.Items.Count - 1
+                                                        Member(Of Button)(f, b).PerformClick()
+                                                    End If
+                                                End Sub)
+        RunApp(Sub(root)
+                   FillHome(root, False)
+                   GoTo_(root, WorkPageKeys.申請者等の概要)
+                   Dim page = root.ActiveWorkPage.WorkPageForm
+                   Find(Of TextBox)(page, "txtComp_A1").Text = "登録工務店"
+                   Find(Of TextBox)(page, "txtName_A1").Text = "山田太郎"
+                   Find(Of Button)(page, "btnSave1").PerformClick()
+                   Assert.Contains(root.CommonData.RegisteredCompanies, Function(c) c.CompanyData.会社名 = "登録工務店" AndAlso c.CompanyData.Type = RegisteredCompany.ReferenceTypes.申請者)
+                   Find(Of TextBox)(page, "txtComp_A1").Text = ""
+                   Find(Of Button)(page, "btnRefer1").PerformClick()
+                   Assert.Equal("登録工務店", Find(Of TextBox)(page, "txtComp_A1").Text)
+                   root.ActiveWorkPage.StorePage()
+                   Assert.Equal("登録工務店", root.ActiveDocument.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.設計_申請者_会社名))
+               End Sub, w)
+        w.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Job4_RegionDialogFindsRegionOfPrefecture()
+        RunApp(Sub(root)
+                   Using w As New UiWatcher(DialogResult.OK, Sub(f)
+                                                                 Member(Of ListBox)(f, "_energySavingRegionTypeListBox").SelectedIndex = 0
+                                                                 f.DialogResult = DialogResult.OK
+                                                             End Sub)
+                       Dim dlg As New DialogObjects.RegionDialog("沖縄県", "那覇市")
+                       Assert.Equal(DialogResult.OK, dlg.ShowDialog())
+                       Assert.Equal(8, dlg.CurrentRegion)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job5_SelectionBoxesAllAndCopy()
+        RunApp(Sub(root)
+                   FillHome(root, False)
+                   GoTo_(root, WorkPageKeys.申請内容の選択等)
+                   Dim page = root.ActiveWorkPage.WorkPageForm
+                   Find(Of Button)(page, "_evaluationAllCheckButton").PerformClick()
+                   Dim box = Find(Of CheckBox)(page, "_dwelling8_1")
+                   box.Checked = True
+                   root.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.等級8_1, "2")
+                   box.Checked = False
+                   Assert.Equal("", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.等級8_1))
+                   root.ActiveWorkPage.StorePage()
+                   Assert.True(root.ActiveDocument.Properties(DocumentIndicationKeys.性能表示項目5_1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job6_MeasurementChecksOnLeaving()
+        Dim w As New UiWatcher()
+        RunApp(Sub(root)
+                   FillHome(root, False)
+                   GoTo_(root, WorkPageKeys.申請内容の選択等)
+                   Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_evaluationAllCheckButton").PerformClick()
+                   GoTo_(root, WorkPageKeys.等級評価方法)
+                   Assert.Equal(WorkPageKeys.等級評価方法, root.ActiveWorkPage.Key)
+                   Assert.False(root.ActiveWorkPage.CanLeave())
+               End Sub, w)
+        Assert.NotEmpty(w.Messages)
+        w.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub Job7_UseSituationStoresCertificates()
+        RunApp(Sub(root)
+                   Dim home = root.ActiveWorkPage.WorkPageForm
+                   Find(Of ComboBox)(home, "_applicationDtStyle").SelectedIndex = 0
+                   FillHome(root)
+                   Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
+                   GoTo_(root, WorkPageKeys.長期_活用状況)
+                   Dim page = root.ActiveWorkPage.WorkPageForm
+                   Assert.IsType(Of UseSituation)(page)
+                   Find(Of TextBox)(page, "_number1_1").Text = "TK-001"
+                   root.ActiveWorkPage.StorePage()
+                   Assert.Equal("TK-001", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.特任1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job8_ZoomCommandsStepTheScale()
+        RunApp(Sub(root)
+                   Assert.Equal(1.0, root.MainWindow.ScaleValue)
+                   root.Commands.ZoomIn.Click()
+                   Assert.Equal(1.1, root.MainWindow.ScaleValue)
+                   root.Commands.ZoomOut.Click()
+                   root.Commands.ZoomOut.Click()
+                   Assert.Equal(0.9, root.MainWindow.ScaleValue)
+               End Sub)
+    End Sub
+End Class
