@@ -11,14 +11,16 @@ Public Class PagesTests
     ''' <summary>Starts the program (Root.Run) with a new document, runs job once it is shown, then ends it.</summary>
     Private Shared Sub RunApp(job As Action(Of Root), Optional w As UiWatcher = Nothing)
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Path.GetTempPath(), "pages-tests-" & Guid.NewGuid().ToString("N")))
+        AppFolder.Prepare()
         Dim root As New Root(New String() {})
         Dim err As Exception = Nothing
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick,
             Sub()
-                If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible OrElse root.ActiveWorkPage Is Nothing Then Return
+                If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible OrElse root.ActiveDocument Is Nothing Then Return
                 t.Stop()
                 Try
+                    GoTo_(root, WorkPageKeys.Home)
                     job(root)
                 Catch ex As Exception
                     err = ex
@@ -85,8 +87,8 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Job2_ModeSwitchAndPageMovesKeepPageThatCannotBeLeft()
-        Dim w As New UiWatcher()
-        RunApp(Sub(root)
+        Using w As New UiWatcher()
+            RunApp(Sub(root)
                    FillHome(root)
                    Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
                    Assert.Equal(MainWindow.OperationModeKeys.長期優良, root.MainWindow.OperationMode)
@@ -98,13 +100,13 @@ Public Class PagesTests
                    GoTo_(root, WorkPageKeys.申請内容の選択等)
                    Assert.Equal(WorkPageKeys.Home, root.ActiveWorkPage.Key)
                End Sub, w)
-        Assert.Contains(w.Messages, Function(m) m.Contains("桁の数字を入力してください"))
-        w.Dispose()
+            Assert.Contains(w.Messages, Function(m) m.Contains("桁の数字を入力してください"))
+        End Using
     End Sub
 
     <Fact>
     Public Sub Job3_PersonsRegisterReferenceCopyClear()
-        Dim w As New UiWatcher(DialogResult.Yes, Sub(f)
+        Using w As New UiWatcher(DialogResult.Yes, Sub(f)
                                                     If TypeOf f Is DialogObjects.PersonDialog Then
                                                         Dim b = If(f.Text = "登録内容の参照", "_selectButton", "_addButton")
                                                         Dim list = Member(Of ListBox)(f, "_companyList")
@@ -126,7 +128,7 @@ Public Class PagesTests
                    root.ActiveWorkPage.StorePage()
                    Assert.Equal("登録工務店", root.ActiveDocument.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.設計_申請者_会社名))
                End Sub, w)
-        w.Dispose()
+        End Using
     End Sub
 
     <Fact>
@@ -162,17 +164,18 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Job6_MeasurementChecksOnLeaving()
-        Dim w As New UiWatcher()
-        RunApp(Sub(root)
+        Using w As New UiWatcher()
+            RunApp(Sub(root)
                    FillHome(root, False)
                    GoTo_(root, WorkPageKeys.申請内容の選択等)
                    Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_evaluationAllCheckButton").PerformClick()
+                   Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_offerNo").Checked = True
                    GoTo_(root, WorkPageKeys.等級評価方法)
                    Assert.Equal(WorkPageKeys.等級評価方法, root.ActiveWorkPage.Key)
                    Assert.False(root.ActiveWorkPage.CanLeave())
                End Sub, w)
-        Assert.NotEmpty(w.Messages)
-        w.Dispose()
+            Assert.NotEmpty(w.Messages)
+        End Using
     End Sub
 
     <Fact>

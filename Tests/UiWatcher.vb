@@ -3,12 +3,13 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Answers the modal windows that a job opens while it runs on the test thread: each message box's
-''' text is kept in Messages and the box is closed with the given answer; other forms go to OnForm.
+''' text is kept in Messages and the box is closed with the given answer; other modal forms go to OnForm.
 ''' </summary>
 Public Class UiWatcher
     Implements IDisposable
 
     Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Forms As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
     Public OnForm As Action(Of Form)
     Private ReadOnly _timer As New Timer With {.Interval = 200}
@@ -30,9 +31,16 @@ Public Class UiWatcher
                 Messages.Add(CStr(text))
                 f.DialogResult = Answer
                 f.Close()
-            ElseIf OnForm IsNot Nothing AndAlso f.Modal Then
+            ElseIf f.Modal Then
+                ' Other modal windows go to OnForm; with none given they are cancelled.
                 _seen.Add(f)
-                OnForm(f)
+                Forms.Add(f.GetType().Name)
+                If OnForm IsNot Nothing Then
+                    OnForm(f)
+                Else
+                    f.DialogResult = DialogResult.Cancel
+                    f.Close()
+                End If
             End If
         Next
     End Sub

@@ -292,7 +292,7 @@ Partial Class HomeWorkPage
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(800, 520)
+        Me.ClientSize = New System.Drawing.Size(600, 520)
         Me.Controls.Add(Me._warekiDate)
         Me.Controls.Add(Me._headerLabelDisplay)
         Me.Controls.Add(Me._longTermReceiptNumber)

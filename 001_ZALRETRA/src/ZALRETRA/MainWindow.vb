@@ -22,10 +22,12 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Const WM_USER As Integer = 1024
     ''' <summary>
-    ''' Private message number 1025, which is WM_USER (1024) plus 1. Any other message this form
-    ''' defines from WM_USER must use a different offset, or its handling would mix with this one.
+    ''' Private message number 32769, which is WM_APP (32768) plus 1. Any other message this form
+    ''' defines from WM_APP must use a different offset, or its handling would mix with this one.
+    ''' (Mono uses WM_USER + 1 itself for WM_MOUSE_ENTER.)
     ''' </summary>
-    Private Const WM_OPENDOCUMENT As Integer = WM_USER + 1
+    Private Const WM_APP As Integer = &H8000
+    Private Const WM_OPENDOCUMENT As Integer = WM_APP + 1
 
     '***画面設計関連変数
 
