@@ -9,7 +9,7 @@ Public Module AppFolder
 
     Public Sub Prepare()
         If _done Then Return
-        Dim source = Path.GetDirectoryName(GetType(ZALRETRA.Root).Assembly.Location)
+        Dim source = Path.GetDirectoryName(New Uri(GetType(ZALRETRA.Root).Assembly.CodeBase).LocalPath)
         Dim target = Application.StartupPath
         For Each file In Directory.GetFiles(source, "*", SearchOption.AllDirectories)
             Dim ext = Path.GetExtension(file).ToLowerInvariant()

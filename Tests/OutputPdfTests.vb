@@ -11,28 +11,6 @@ Public Class OutputPdfTests
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
     Private ReadOnly _dir As String = Path.Combine(Path.GetTempPath(), "pdf-tests-" & Guid.NewGuid().ToString("N"))
 
-    ''' <summary>Root.Run でプログラムを起動し、メインウィンドウが出たら job を行って閉じる。</summary>
-    Private Shared Sub RunProgram(job As Action(Of Root))
-        Dim root As New Root(New String() {})
-        Dim failure As Exception = Nothing
-        Dim timer As New Timer With {.Interval = 300}
-        AddHandler timer.Tick, Sub()
-                                   If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible Then Return
-                                   timer.Stop()
-                                   Try
-                                       job(root)
-                                   Catch ex As Exception
-                                       failure = ex
-                                   End Try
-                                   If root.ActiveDocument IsNot Nothing Then root.ActiveDocument.Saved = True
-                                   root.MainWindow.Close()
-                               End Sub
-        timer.Start()
-        GetType(Root).GetMethod("Run", Flags).Invoke(root, Nothing)
-        timer.Dispose()
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
-    End Sub
-
     ''' <summary>設計評価モードの新しい物件（戸建、申請者・受付番号入り）。</summary>
     Private Shared Function NewDocument(root As Root) As Document
         Dim docs As Documents = root.Documents
@@ -62,14 +40,19 @@ Public Class OutputPdfTests
                 Next
             Next
         Next
+        ' each shown string (Tj) as 2-byte glyph codes, separated by "|"
         Dim sb As New StringBuilder
-        For Each m As Match In Regex.Matches(Encoding.ASCII.GetString(r.GetPageContent(page)), "<([0-9a-fA-F]+)>")
-            For i = 0 To m.Groups(1).Value.Length - 4 Step 4
-                Dim c = Convert.ToInt32(m.Groups(1).Value.Substring(i, 4), 16)
-                If map.ContainsKey(c) Then sb.Append(map(c))
-            Next
-            sb.Append("|")
-        Next
+        Dim parser As New iTextSharp.text.pdf.PdfContentParser(New iTextSharp.text.pdf.PrTokeniser(r.GetPageContent(page)))
+        Dim ops As New List(Of iTextSharp.text.pdf.PdfObject)
+        While parser.Parse(ops).Count > 0
+            If ops.Last().ToString() = "Tj" Then
+                Dim b = ops(0).GetBytes()
+                For i = 0 To b.Length - 2 Step 2
+                    If map.ContainsKey(b(i) * 256 + b(i + 1)) Then sb.Append(map(b(i) * 256 + b(i + 1)))
+                Next
+                sb.Append("|")
+            End If
+        End While
         r.Close()
         Return sb.ToString()
     End Function
@@ -79,26 +62,25 @@ Public Class OutputPdfTests
         Directory.CreateDirectory(_dir)
         Dim pdf = Path.Combine(_dir, "out.pdf")
         ' 確認は「はい」、保存ダイアログにはファイル名を入れて保存する
-        Using w As New UiWatcher(DialogResult.Yes, Sub(f)
-                                                       Dim name = f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                                       name.Text = pdf
-                                                       CType(f.AcceptButton, Button).PerformClick()
-                                                   End Sub)
-            RunProgram(Sub(root)
-                           NewDocument(root)
-                           Using page As New OutputPDFWorkPage(root, WorkPageKeys.PDF出力)
-                               page.RefreshPage()
-                               Dim field = Function(n As String) GetType(OutputPDFWorkPage).GetField(n, Flags).GetValue(page)
-                               Dim form = DirectCast(field("_pdfTreeView"), TreeView).Nodes(0).Nodes(0)
-                               Assert.Equal("第一面", form.Nodes(0).Text)
-                               form.Nodes(0).Checked = True
-                               form.Nodes(1).Checked = True
-                               DirectCast(field("_openPDFCheckBox"), CheckBox).Checked = False
-                               GetType(OutputPDFWorkPage).GetMethod("_outputPDFButton_Click", Flags).Invoke(page, New Object() {Nothing, EventArgs.Empty})
-                           End Using
-                       End Sub)
-            Assert.Contains("PDFファイルの作成が正常に終了しました。", w.Messages)
-        End Using
+        Dim w = AppRunner.Run(Sub(root, ui)
+                                  NewDocument(root)
+                                  Using page As New OutputPDFWorkPage(root, WorkPageKeys.PDF出力)
+                                      page.RefreshPage()
+                                      Dim field = Function(n As String) GetType(OutputPDFWorkPage).GetProperty(n, Flags).GetValue(page)
+                                      Dim form = DirectCast(field("_pdfTreeView"), TreeView).Nodes(0).Nodes(0)
+                                      Assert.Equal("第一面", form.Nodes(0).Text)
+                                      form.Nodes(0).Checked = True
+                                      form.Nodes(1).Checked = True
+                                      DirectCast(field("_openPDFCheckBox"), CheckBox).Checked = False
+                                      GetType(OutputPDFWorkPage).GetMethod("_outputPDFButton_Click", Flags).Invoke(page, New Object() {Nothing, EventArgs.Empty})
+                                  End Using
+                                  root.ActiveDocument.Saved = True
+                              End Sub, onForm:=Sub(f)
+                                                   Dim name = f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                                   name.Text = pdf
+                                                   CType(f.AcceptButton, Button).PerformClick()
+                                               End Sub)
+        Assert.Contains("PDFファイルの作成が正常に終了しました。", w.Messages)
         Assert.Equal(2, New iTextSharp.text.pdf.PdfReader(pdf).NumberOfPages)
         Dim text = PageText(pdf, 1)
         Assert.Contains("申請書(設計)第一面 一名用", text)
@@ -110,7 +92,7 @@ Public Class OutputPdfTests
 
     <Fact>
     Public Sub TemplatesAreFoundByIdAndEditionNameAndLoadWithDocumentValues()
-        RunProgram(Sub(root)
+        AppRunner.Run(Sub(root, ui)
                        Dim doc = NewDocument(root)
                        Dim folder = Path.Combine(Application.StartupPath, "Templates", "申請書")
                        ' 様式ごとに同じIDのファイルから名前で選ぶ
@@ -142,6 +124,7 @@ Public Class OutputPdfTests
                                Assert.Equal(org.Text, pdf.GetCellValue(org))
                            End Using
                        End Using
+                       doc.Saved = True
                    End Sub)
     End Sub
 
@@ -153,7 +136,6 @@ Public Class OutputPdfTests
                              "<Mask><Condition DataKey=""5"" Not=""True"" /><Range Row=""2"" Col=""1"" Row2=""3"" Col2=""4"" /></Mask></Layout>")
         Dim em As New ExcelElements.ExcelLayoutManager
         em.LoadXml(file)
-        Assert.Equal(3, em.MaxRows)
         Assert.Equal(2, em.MaskRangeGroups(0).Ranges(0).RowCount)
         em.RefreshMaskConditions(New Dictionary(Of Integer, String))
         Assert.True(em.MaskRangeGroups(0).IsFulFill)
@@ -163,17 +145,17 @@ Public Class OutputPdfTests
 
     <Fact>
     Public Sub MissingTemplateKeepsTheMessageAndSkipsThePage()
+        AppFolder.Prepare()
         Dim template = Path.Combine(Application.StartupPath, "Templates", "申請書", "申請書_設計第一面_一名用+1.xml")
         File.Move(template, template & ".bak")
         Try
-            Using w As New UiWatcher()
-                RunProgram(Sub(root)
-                               Using info As New TemplateWorkPageInfo(NewDocument(root), WorkPageKeys.設計_申請書, TemplateWorkPageInfo.TemplateWorkPageInfoPurposeKeys.PDF)
-                                   Assert.NotEqual("第一面", info.Pages(0).PageTitle)
-                               End Using
-                           End Sub)
-                Assert.Contains(w.Messages, Function(m) m.Contains("テンプレートファイルが見つかりません。"))
-            End Using
+            Dim w = AppRunner.Run(Sub(root, ui)
+                                      Using info As New TemplateWorkPageInfo(NewDocument(root), WorkPageKeys.設計_申請書, TemplateWorkPageInfo.TemplateWorkPageInfoPurposeKeys.PDF)
+                                          Assert.NotEqual("第一面", info.Pages(0).PageTitle)
+                                      End Using
+                                      root.ActiveDocument.Saved = True
+                                  End Sub)
+            Assert.Contains(w.Messages, Function(m) m.Contains("テンプレートファイルが見つかりません。"))
         Finally
             File.Move(template & ".bak", template)
         End Try

@@ -18,6 +18,8 @@ Public Class PagesTests
         AddHandler t.Tick,
             Sub()
                 If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible OrElse root.ActiveDocument Is Nothing Then Return
+                ' a dialog opened while the splash screen is up closes with it
+                If Application.OpenForms.OfType(Of SplashScreen)().Any(Function(s) s.Visible) Then Return
                 t.Stop()
                 Try
                     GoTo_(root, WorkPageKeys.Home)
@@ -136,9 +138,10 @@ Public Class PagesTests
         RunApp(Sub(root)
                    Using w As New UiWatcher(DialogResult.OK, Sub(f)
                                                                  Member(Of ListBox)(f, "_energySavingRegionTypeListBox").SelectedIndex = 0
-                                                                 f.DialogResult = DialogResult.OK
+                                                                 Member(Of Button)(f, "_okButton").PerformClick()
                                                              End Sub)
                        Dim dlg As New DialogObjects.RegionDialog("沖縄県", "那覇市")
+                       AddHandler dlg.FormClosing, Sub(s, e) IO.File.AppendAllText("/tmp/pg_dbg.txt", e.CloseReason.ToString & Environment.StackTrace & vbLf)
                        Assert.Equal(DialogResult.OK, dlg.ShowDialog())
                        Assert.Equal(8, dlg.CurrentRegion)
                    End Using

@@ -1,0 +1,270 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports ZALRETRA
+Imports DocumentObjects
+Imports DialogObjects
+Imports CommonDataObjects
+
+''' <summary>Dialogs, options, help and the Windows DLL stand-ins (issue 6), each job run in the started program.</summary>
+<Collection("App")>
+Public Class DialogsTests
+    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+
+    Private Shared Function NewDataHome() As String
+        Return Path.Combine(Path.GetTempPath(), "dialogs-tests-" & Guid.NewGuid().ToString("N"))
+    End Function
+
+    ''' <summary>Starts the program (Root.Run) with its data under dataHome, runs job once it is shown, then closes it.</summary>
+    Private Shared Sub RunApp(dataHome As String, job As Action(Of Root), Optional w As UiWatcher = Nothing)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", dataHome)
+        AppFolder.Prepare()
+        Dim root As New Root(New String() {})
+        Dim err As Exception = Nothing
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick,
+            Sub()
+                If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible OrElse root.ActiveDocument Is Nothing Then Return
+                t.Stop()
+                Try
+                    job(root)
+                Catch ex As Exception
+                    err = ex
+                End Try
+                root.ActiveDocument.Saved = True
+                root.MainWindow.Close()
+            End Sub
+        t.Start()
+        Dim watcher = If(w, New UiWatcher())
+        GetType(Root).GetMethod("Run", Flags).Invoke(root, Nothing)
+        If w Is Nothing Then watcher.Dispose()
+        t.Dispose()
+        If err IsNot Nothing Then Throw New Exception(err.ToString())
+    End Sub
+
+    ''' <summary>Runs action on the modal dialog of type T when it opens, then closes it; failures go to errors.</summary>
+    Private Shared Sub OnDialog(Of T As Form)(w As UiWatcher, errors As List(Of Exception), action As Action(Of T))
+        w.OnForm = Sub(f)
+                       Dim d = TryCast(f, T)
+                       If d Is Nothing Then Return
+                       Try
+                           action(d)
+                       Catch ex As Exception
+                           errors.Add(ex)
+                       End Try
+                       If d.Visible Then d.Close()
+                   End Sub
+    End Sub
+
+    ''' <summary>A designer field (WithEvents property or field) of a form.</summary>
+    Private Shared Function Member(Of T)(o As Object, name As String) As T
+        Dim p = o.GetType().GetProperty(name, Flags)
+        Return CType(If(p IsNot Nothing, p.GetValue(o), o.GetType().GetField(name, Flags).GetValue(o)), T)
+    End Function
+
+    Private Shared Sub CallPrivate(o As Object, name As String, ParamArray args() As Object)
+        o.GetType().GetMethod(name, Flags).Invoke(o, args)
+    End Sub
+
+    ''' <summary>A design-evaluation document for a wooden detached house, on the given page.</summary>
+    Private Shared Sub DesignDocument(root As Root, page As WorkPageKeys)
+        Dim home = root.ActiveWorkPage.WorkPageForm
+        home.Controls.Find("_designSelected", True).OfType(Of CheckBox)().Single().Checked = True
+        home = root.ActiveWorkPage.WorkPageForm
+        home.Controls.Find("_subjectName", True).OfType(Of TextBox)().Single().Text = "テスト邸"
+        home.Controls.Find("_detachedHouse", True).OfType(Of RadioButton)().Single().Checked = True
+        home.Controls.Find("_structure", True).OfType(Of ComboBox)().Single().SelectedItem = "木造（在来工法）"
+        root.Commands.GetWorkPageCommandFromWorkPageKey(page).Click()
+    End Sub
+
+    <Fact>
+    Public Sub IniFunctionsRoundTripThroughTheKernel32StandIn()
+        Dim file = Path.Combine(NewDataHome(), "a.ini")
+        Directory.CreateDirectory(Path.GetDirectoryName(file))
+        Dim winFile = file.Replace("/", "\")
+        Compatiblility.WriteIniString("Kouzou0", "info", "認定 Ａ-1", winFile)
+        Compatiblility.WriteIniString("Kouzou0", "bangou1", "B", winFile)
+        Compatiblility.WriteIniString("Kouzou", "count", "1", winFile)
+        Assert.Equal("認定 Ａ-1", Compatiblility.GetIniString("KOUZOU0", "INFO", "", winFile))
+        Assert.Equal("def", Compatiblility.GetIniString("Kouzou0", "none", "def", winFile))
+        ' Nothing as the value deletes the key, Nothing as the key the section
+        Compatiblility.WriteIniString("Kouzou0", "bangou1", Nothing, winFile)
+        Assert.Equal("", Compatiblility.GetIniString("Kouzou0", "bangou1", "", winFile))
+        Compatiblility.WriteIniString("Kouzou0", Nothing, Nothing, winFile)
+        Assert.Equal("[Kouzou]" & vbCrLf & "count=1" & vbCrLf, IO.File.ReadAllText(file))
+        ' a longer value comes back cut to the 254 bytes of the caller's buffer, on a character boundary
+        Compatiblility.WriteIniString("S", "long", New String("あ"c, 100), winFile)
+        Assert.Equal(New String("あ"c, 84), Compatiblility.GetIniString("S", "long", "", winFile))
+    End Sub
+
+    <Fact>
+    Public Sub Job1_AuthorizedNumbersAreEditedSavedAndSelectedIntoTheDocument()
+        Dim home = NewDataHome()
+        Dim errors As New List(Of Exception)
+        Using w As New UiWatcher(DialogResult.Yes)
+            OnDialog(Of frmNinsyouTouroku)(w, errors,
+                Sub(d)
+                    Dim list = Member(Of DataGridView)(d, "dgvHyouka")
+                    Dim numbers = Member(Of DataGridView)(d, "DataGridView3")
+                    Dim rows = list.RowCount
+                    list(1, 0).Value = "構造認定A"
+                    numbers(2, 0).Value = "認定-001"
+                    ' copy row 1, paste it on row 2, delete row 2 (keys of the number column)
+                    list.CurrentCell = list(0, 0)
+                    CallPrivate(d, "dgv_KeyDown", list, New KeyEventArgs(Keys.Control Or Keys.C))
+                    list.CurrentCell = list(0, 1)
+                    CallPrivate(d, "dgv_KeyDown", list, New KeyEventArgs(Keys.Control Or Keys.V))
+                    Assert.Equal("構造認定A", list(1, 1).Value)
+                    CallPrivate(d, "dgv_KeyDown", list, New KeyEventArgs(Keys.Control Or Keys.X))
+                    Assert.Equal(rows, list.RowCount)
+                    Assert.True(String.IsNullOrEmpty(CStr(list(1, 1).Value)))
+                    list.CurrentCell = list(1, 0)
+                    Member(Of Button)(d, "btnDBUpdate").PerformClick()
+                    Assert.Equal("選択1", Member(Of Button)(d, "btnSelect1").Text)
+                    Member(Of Button)(d, "btnSelect1").PerformClick()
+                    ' left with an unsaved change: closing asks, and Yes saves it
+                    list(1, 0).Value = "構造認定B"
+                End Sub)
+            RunApp(home, Sub(root)
+                             DesignDocument(root, WorkPageKeys.等級評価方法)
+                             root.Commands.AuthorizedNumber.Click()
+                             Assert.Equal("認定-001", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.認定書番号1_1_1))
+                         End Sub, w)
+            If errors.Any() Then Throw New Exception(errors.First().ToString())
+            Assert.Contains("データの更新を行いますか？", w.Messages)
+        End Using
+        Dim ini = Path.Combine(home, "ZALRETRA", "ZALRETRA_Ninsyou.ini")
+        Assert.Equal("構造認定B", Compatiblility.GetIniString("Kouzou0", "info", "", ini))
+        Assert.Equal("認定-001", Compatiblility.GetIniString("Kouzou0", "bangou1", "", ini))
+        Assert.Equal("1", Compatiblility.GetIniString("Kouzou", "count", "", ini))
+    End Sub
+
+    <Fact>
+    Public Sub Job2_LiquefactionPhrasesAreAddedDeletedAndWrittenToTheCell()
+        Dim home = NewDataHome()
+        Dim key = AboutLiquefaction.LiquefactionDataKey.地形分類_備考n出典
+        Dim errors As New List(Of Exception)
+        Using w As New UiWatcher(DialogResult.Yes)
+            OnDialog(Of frmEkijouka)(w, errors,
+                Sub(d)
+                    Dim grid = Member(Of DataGridView)(d, "dgvEkijouka")
+                    Dim exec = Member(Of Button)(d, "_btnExec")
+                    Assert.Equal(4, grid.RowCount)
+                    Member(Of RadioButton)(d, "_updateRadioButton").PerformClick()
+                    grid(3, 4).Value = "新しい出典"
+                    exec.PerformClick()
+                    Member(Of RadioButton)(d, "_deleteRadioButton").PerformClick()
+                    grid.CurrentCell = grid(3, 0)
+                    grid.Rows(0).Selected = True
+                    exec.PerformClick()
+                    Member(Of RadioButton)(d, "_readRadioButton").PerformClick()
+                    Assert.Equal("新しい出典", grid(3, 3).Value)
+                    grid.CurrentCell = grid(3, 3)
+                    exec.PerformClick()
+                End Sub)
+            RunApp(home, Sub(root)
+                             DesignDocument(root, WorkPageKeys.Home)
+                             ' the generated form cell that has focus (a WPF page) sets this key
+                             root.MainWindow.MasterReferenceKey = key
+                             root.Commands.Liquefaction.Click()
+                             Assert.Equal("新しい出典", root.ActiveDocument.TemplateDesign.GetValue(CType(key, DocumentDesignKeys)))
+                             Dim values = root.CommonData.AboutLiquefaction.Cast(Of AboutLiquefaction)().Where(Function(a) a.Data.DataKey = key AndAlso a.Data.Value <> "").Select(Function(a) a.Data.Value).ToList()
+                             Assert.Equal(4, values.Count)
+                             Assert.DoesNotContain("国土地理院 土地条件図", values)
+                         End Sub, w)
+            If errors.Any() Then Throw New Exception(errors.First().ToString())
+            Assert.Contains("入力内容を確定してよろしいですか？", w.Messages)
+        End Using
+        Dim commonFile = Directory.GetFiles(Path.Combine(home, "ZALRETRA"), "ZALRETRA Common File.*").Single()
+        Assert.Contains("新しい出典", IO.File.ReadAllText(commonFile))
+    End Sub
+
+    <Fact>
+    Public Sub Job3_OptionsAreStoredAndUsedAfterTheNextStart()
+        Dim home = NewDataHome()
+        Dim newCommon = Path.Combine(home, "common2")
+        Directory.CreateDirectory(newCommon)
+        Dim errors As New List(Of Exception)
+        Using w As New UiWatcher(DialogResult.Yes)
+            OnDialog(Of OptionDialog)(w, errors,
+                Sub(d)
+                    Member(Of TextBox)(d, "_evaluationOrganizationNameTextBox").Text = "評価機関Ｘ"
+                    Member(Of TextBox)(d, "_personNameTextBox").Text = "代表 太郎"
+                    Member(Of TextBox)(d, "txtGenNew").Text = "令和"
+                    Member(Of TextBox)(d, "currentFolderPathTextBox").Text = home
+                    ' the common data folder: write test on leaving the box, the file moves on OK
+                    Dim box = Member(Of TextBox)(d, "_localAppDataPathTextBox")
+                    CallPrivate(d, "_localAppDataPathTextBox_GotFocus", box, EventArgs.Empty)
+                    box.Text = newCommon
+                    CallPrivate(d, "_localAppDataPathTextBox_LostFocus", box, EventArgs.Empty)
+                    Member(Of Button)(d, "clearFileAccessHistrysButton").PerformClick()
+                    Member(Of Button)(d, "_okButton").PerformClick()
+                End Sub)
+            RunApp(home, Sub(root) root.Commands.Option.Click(), w)
+            If errors.Any() Then Throw New Exception(errors.First().ToString())
+            Assert.Contains("最近使ったファイルの一覧をクリアします。", w.Messages)
+        End Using
+        Assert.True(IO.File.Exists(Path.Combine(newCommon, CommonData.CommonFileName & CommonData.DefaultFileExtension)))
+        RunApp(home, Sub(root)
+                         Assert.Equal("評価機関Ｘ", root.AppConfig.EvaluationOrganizationName)
+                         Assert.Equal("代表 太郎", root.AppConfig.PersonName)
+                         Assert.Equal("令和", root.AppConfig.GenNew)
+                         Assert.Equal(home, root.AppConfig.CurrentFolderPath)
+                         Assert.Equal(newCommon, root.AppConfig.CommonFilePath)
+                         Assert.StartsWith(newCommon, root.CommonData.FilePath)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job4_HelpItemsOpenTheirUrlOrFileAndAMissingFileIsReported()
+        ' a stand-in opener on PATH records what Mono's Process.Start hands to xdg-open
+        Dim bin = NewDataHome()
+        Directory.CreateDirectory(bin)
+        Dim log = Path.Combine(bin, "opened.txt")
+        IO.File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & log & """" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
+        Dim oldPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & oldPath)
+        Dim history = Path.Combine(Application.StartupPath, "修正履歴.txt")
+        Try
+            Using w As New UiWatcher()
+                RunApp(NewDataHome(), Sub(root)
+                                          root.Commands.HomePage.Click()
+                                          root.Commands.AgencySearch.Click()
+                                          root.Commands.OpenManual.Click()
+                                          root.Commands.History.Click()
+                                          IO.File.Move(history, history & ".bak")
+                                          root.Commands.History.Click()
+                                          IO.File.Move(history & ".bak", history)
+                                      End Sub, w)
+                Assert.Equal({"修正履歴.txtが見つかりません。"}, w.Messages)
+            End Using
+            For i = 1 To 50
+                If IO.File.Exists(log) AndAlso IO.File.ReadAllLines(log).Length >= 4 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Dim opened = IO.File.ReadAllLines(log)
+            Assert.Contains("http://www.housing-review.example/", opened)
+            Assert.Contains("http://www.hyoukakyoukai.or.jp/chouki/gyosei.php", opened)
+            Assert.Contains(Path.Combine(Application.StartupPath, "性能評価申請書作成ツール(戸建住宅等)マニュアル.pdf"), opened)
+            Assert.Contains(history, opened)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Job5_AboutShowsTheSplashImageAndTheVersion()
+        Dim errors As New List(Of Exception)
+        Dim shown As String = Nothing
+        Using w As New UiWatcher()
+            OnDialog(Of AboutDialog)(w, errors,
+                Sub(d)
+                    Assert.NotNull(Member(Of PictureBox)(d, "_mainImagePictureBox").Image)
+                    shown = Member(Of Label)(d, "_versionLabel").Text
+                End Sub)
+            RunApp(NewDataHome(), Sub(root) root.Commands.About.Click(), w)
+        End Using
+        If errors.Any() Then Throw New Exception(errors.First().ToString())
+        Assert.Equal("Version : " & Application.ProductVersion, shown)
+    End Sub
+End Class

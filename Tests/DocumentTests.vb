@@ -1,0 +1,204 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports ZALRETRA
+Imports DocumentObjects
+
+''' <summary>The document jobs (issue 4): new, open, save, rebuild from an application XML, output, change, imports.</summary>
+<Collection("App")>
+Public Class DocumentTests
+
+    Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "doc-tests-" & Guid.NewGuid().ToString("N"))
+
+    ''' <summary>Runs the program with a fresh settings folder; file dialogs get the path in files (one per dialog).</summary>
+    Private Shared Function Run(steps As Action(Of Root, UiWatcher), Optional files As Queue(Of String) = Nothing,
+                                Optional args() As String = Nothing) As UiWatcher
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Dir, "cfg-" & Guid.NewGuid().ToString("N")))
+        ' xunit shadow-copies App.exe: its native stand-ins (user32 PostMessage) must sit beside the copy.
+        Dim appDir = Path.GetDirectoryName(GetType(Root).Assembly.Location)
+        For Each so In Directory.GetFiles(Environment.CurrentDirectory, "lib*stub.so")
+            If Not IO.File.Exists(Path.Combine(appDir, Path.GetFileName(so))) Then IO.File.Copy(so, Path.Combine(appDir, Path.GetFileName(so)))
+        Next
+        Return AppRunner.Run(steps, args, Sub(f) AnswerFileDialog(f, files))
+    End Function
+
+    ''' <summary>Mono's file dialog: types the next path into the file name box and presses Open/Save.</summary>
+    Private Shared Sub AnswerFileDialog(f As Form, files As Queue(Of String))
+        Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim dlg = If(owner Is Nothing, Nothing, TryCast(owner.GetValue(f), FileDialog))
+        If dlg Is Nothing OrElse files Is Nothing OrElse files.Count = 0 Then
+            f.DialogResult = DialogResult.Cancel : f.Close() : Return
+        End If
+        Dim t = GetType(FileDialog)
+        CType(t.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg), ComboBox).Text = files.Dequeue()
+        t.GetMethod("OnClickOpenSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dlg, {Nothing, EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Q(ParamArray paths() As String) As Queue(Of String)
+        Return New Queue(Of String)(paths)
+    End Function
+
+    Private Shared Function NewPath(name As String) As String
+        Directory.CreateDirectory(Dir)
+        Return Path.Combine(Dir, name)
+    End Function
+
+    <Fact>
+    Public Sub Job1_NewAsksToSaveChangedDocument()
+        Dim w = Run(Sub(rt, ww)
+                        Dim first = rt.ActiveDocument
+                        Assert.Equal("", first.FilePath)
+                        first.Properties.SubjectName = "変更あり"
+                        ww.Answer = DialogResult.No
+                        rt.Commands.New.Click()
+                        Assert.NotSame(first, rt.ActiveDocument)
+                        Assert.Equal("", rt.ActiveDocument.Properties.SubjectName)
+                        Assert.True(rt.ActiveDocument.Saved)
+                    End Sub)
+        Assert.Contains(w.Messages, Function(m) m.Contains("変更を保存しますか"))
+    End Sub
+
+    <Fact>
+    Public Sub Job2And3_SaveAsThenReopenGivesBackValues()
+        Dim file = NewPath("job3.zalretra")
+        Run(Sub(rt, w)
+                rt.ActiveDocument.Properties.SubjectName = "保存テスト邸"
+                rt.ActiveDocument.Properties.IsDesignSelected = True
+                rt.Commands.SaveAs.Click()
+                Assert.Equal(file, rt.ActiveDocument.FilePath)
+                ' locked: another writer is refused
+                Assert.Throws(Of IOException)(Sub() IO.File.Open(file, FileMode.Open, FileAccess.ReadWrite, FileShare.Read).Dispose())
+                rt.Commands.New.Click()
+                Assert.True(rt.MainWindow.OpenDocument(file, False))
+                Assert.Equal("保存テスト邸", rt.ActiveDocument.Properties.SubjectName)
+                Assert.True(rt.ActiveDocument.Properties.IsDesignSelected)
+                Assert.Equal(file, rt.Documents.FileAccessHistrys(0))
+            End Sub, Q(file))
+        Dim x As New Xml.XmlDocument()
+        x.Load(file)
+        Assert.Equal("2.00.0000", x.DocumentElement.GetAttribute("DataVersion"))
+    End Sub
+
+    <Fact>
+    Public Sub Job2_OtherMajorVersionRefused()
+        Dim file = NewPath("old.zalretra")
+        IO.File.WriteAllText(file, "<?xml version=""1.0"" encoding=""utf-8""?><Document DataID=""ZALRETRA"" DataVersion=""1.00.0000""><Datas/></Document>")
+        Dim w = Run(Sub(rt, ww)
+                        Dim before = rt.ActiveDocument
+                        Assert.False(rt.MainWindow.OpenDocument(file, False))
+                        Assert.Same(before, rt.ActiveDocument)
+                    End Sub)
+        Assert.Contains(w.Messages, Function(m) m.Contains("ファイルバージョン1.00.0000のファイルはサポートされていない"))
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(rt As Root, name As String) As T
+        Return CType(rt.ActiveWorkPage.WorkPageForm.Controls.Find(name, True).Single(), T)
+    End Function
+
+    Private Shared Sub GoTo_(rt As Root, key As WorkPageKeys)
+        rt.Commands.GetCommandFromWorkPageKey(key).Click()
+    End Sub
+
+    Private Shared Sub Mode(rt As Root, name As String)
+        Dim p = rt.MainWindow.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        CType(p.GetValue(rt.MainWindow), ToolStripButton).PerformClick()
+    End Sub
+
+    ''' <summary>物件情報 on Home: design, construction and long-term, a wooden detached house.</summary>
+    Private Shared Sub FillHome(rt As Root)
+        GoTo_(rt, WorkPageKeys.Home)
+        For Each box In {"_designSelected", "_constructionSelected", "_longTermSelected"}
+            Find(Of CheckBox)(rt, box).Checked = True
+        Next
+        Find(Of TextBox)(rt, "_subjectName").Text = "出力邸"
+        Find(Of RadioButton)(rt, "_detachedHouse").Checked = True
+        Find(Of ComboBox)(rt, "_structure").SelectedItem = "木造（在来工法）"
+        Find(Of TextBox)(rt, "_designReceiptNumber").Text = "12345678"
+        rt.ActiveWorkPage.StorePage()
+    End Sub
+
+    ''' <summary>申請ファイル作成 in the current mode: returns the file written (name proposed by the page).</summary>
+    Private Shared Function OutputXml(rt As Root) As String
+        GoTo_(rt, WorkPageKeys.申請ファイル作成)
+        Dim file = Find(Of TextBox)(rt, "_fileNameTextBox").Text
+        Find(Of CheckBox)(rt, "_openOutputFolderCheckBox").Checked = False
+        Find(Of Button)(rt, "_outputXMLButton").PerformClick()
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub Job5_OutputXmlForEachMode()
+        Dim doc = NewPath("job5.zalretra")
+        Dim files As New List(Of String)
+        Run(Sub(rt, w)
+                FillHome(rt)
+                rt.Commands.SaveAs.Click()
+                Mode(rt, "_modeDesignToolStripButton")
+                files.Add(OutputXml(rt))
+                Assert.True(rt.ActiveDocument.Properties.IsDesignCreatedXML)
+                Mode(rt, "_modeConstructionToolStripButton")
+                files.Add(OutputXml(rt))
+                Mode(rt, "_modeLongTermToolStripButton")
+                files.Add(OutputXml(rt))
+            End Sub, Q(doc))
+        Assert.Equal({"EA12345678SK.xml", "EA12345678KN.xml", "EA出力邸LQ.xml"}, files.Select(Function(f) Path.GetFileName(f)).ToArray())
+        Dim roots = files.Select(Function(f) XDocument.Load(f).Root.Name.LocalName).ToArray()
+        Assert.Equal({"seino_hyoka_sekkei", "seino_hyoka_kensetsu", "gijyutu_shinsa"}, roots)
+    End Sub
+
+    ''' <summary>Runs the message loop until cond holds (posted messages such as PostOpenDocument).</summary>
+    Private Shared Sub Pump(cond As Func(Of Boolean))
+        Dim until = Now.AddSeconds(10)
+        While Not cond() AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    <Fact>
+    Public Sub Job4_ApplicationXmlRebuildsUntitledDocument()
+        Dim doc = NewPath("job4.zalretra")
+        Run(Sub(rt, w)
+                FillHome(rt)
+                rt.Commands.SaveAs.Click()
+                Mode(rt, "_modeDesignToolStripButton")
+                ' as the 等級評価方法 page stores it (the reader needs one 評価方法 at least)
+                rt.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.評価方法1_1, "1010")
+                Dim xml = OutputXml(rt)
+                Assert.True(rt.MainWindow.OpenDocument(xml, False))
+                With rt.ActiveDocument
+                    Assert.Equal("", .FilePath)
+                    Assert.Equal("出力邸", .Properties.SubjectName)
+                    Assert.Equal("12345678", .Properties.DesignReceiptNumber)
+                    Assert.True(.Properties.IsDesignSelected)
+                    Assert.Equal("1010", .Mearsurement.GetValue(DocumentMeasurementKeys.評価方法1_1))
+                End With
+            End Sub, Q(doc))
+    End Sub
+
+    <Fact>
+    Public Sub Job6_StartModifyCopiesToChangeDocument()
+        Dim doc = NewPath("job6.zalretra")
+        Dim changed As String = Nothing
+        Dim w = Run(Sub(rt, ww)
+                        FillHome(rt)
+                        rt.Commands.SaveAs.Click()
+                        Mode(rt, "_modeDesignToolStripButton")
+                        GoTo_(rt, WorkPageKeys.変更設計の開始)
+                        Find(Of RadioButton)(rt, "_designHasNotChange").Checked = True
+                        Find(Of Button)(rt, "_startModifyButton").PerformClick()
+                        Assert.Contains(ww.Messages, Function(m) m.Contains("変更設計を開始する前に申請ファイルを出力してください"))
+                        OutputXml(rt)
+                        GoTo_(rt, WorkPageKeys.変更設計の開始)
+                        Find(Of RadioButton)(rt, "_designHasNotChange").Checked = True
+                        changed = Find(Of TextBox)(rt, "_fileNameTextBox").Text
+                        Find(Of Button)(rt, "_startModifyButton").PerformClick()
+                        Pump(Function() rt.ActiveDocument IsNot Nothing AndAlso rt.ActiveDocument.FilePath = changed)
+                        Assert.Equal(changed, rt.ActiveDocument.FilePath)
+                        Assert.True(rt.ActiveDocument.Properties.IsModifiedDesign)
+                        Assert.Equal("出力邸", rt.ActiveDocument.Properties.SubjectName)
+                    End Sub, Q(doc))
+        Assert.True(IO.File.Exists(doc))
+        Assert.NotEqual(doc, changed)
+    End Sub
+
+End Class
