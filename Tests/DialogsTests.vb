@@ -67,6 +67,7 @@ Public Class DialogsTests
 
     ''' <summary>A design-evaluation document for a wooden detached house, on the given page.</summary>
     Private Shared Sub DesignDocument(root As Root, page As WorkPageKeys)
+        root.Commands.GetWorkPageCommandFromWorkPageKey(WorkPageKeys.Home).Click()
         Dim home = root.ActiveWorkPage.WorkPageForm
         home.Controls.Find("_designSelected", True).OfType(Of CheckBox)().Single().Checked = True
         home = root.ActiveWorkPage.WorkPageForm

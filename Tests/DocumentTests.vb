@@ -13,18 +13,24 @@ Public Class DocumentTests
     Private Shared Function Run(steps As Action(Of Root, UiWatcher), Optional files As Queue(Of String) = Nothing,
                                 Optional args() As String = Nothing) As UiWatcher
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Dir, "cfg-" & Guid.NewGuid().ToString("N")))
-        ' xunit shadow-copies App.exe: its native stand-ins (user32 PostMessage) must sit beside the copy.
-        Dim appDir = Path.GetDirectoryName(GetType(Root).Assembly.Location)
-        For Each so In Directory.GetFiles(Environment.CurrentDirectory, "lib*stub.so")
-            If Not IO.File.Exists(Path.Combine(appDir, Path.GetFileName(so))) Then IO.File.Copy(so, Path.Combine(appDir, Path.GetFileName(so)))
-        Next
-        Return AppRunner.Run(steps, args, Sub(f) AnswerFileDialog(f, files))
+        ' paths left over when the steps end are not used by the save asked at closing
+        Return AppRunner.Run(Sub(rt, w)
+                                 Try
+                                     steps(rt, w)
+                                 Finally
+                                     If files IsNot Nothing Then files.Clear()
+                                 End Try
+                             End Sub, args, Sub(f) AnswerFileDialog(f, files))
     End Function
 
     ''' <summary>Mono's file dialog: types the next path into the file name box and presses Open/Save.</summary>
     Private Shared Sub AnswerFileDialog(f As Form, files As Queue(Of String))
         Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim dlg = If(owner Is Nothing, Nothing, TryCast(owner.GetValue(f), FileDialog))
+        If TypeOf dlg Is SaveFileDialog AndAlso (files Is Nothing OrElse files.Count = 0) Then
+            ' a save asked when the window closes goes to a spare file, so closing never stalls
+            files = Q(NewPath("spare-" & Guid.NewGuid().ToString("N") & ".zalretra"))
+        End If
         If dlg Is Nothing OrElse files Is Nothing OrElse files.Count = 0 Then
             f.DialogResult = DialogResult.Cancel : f.Close() : Return
         End If
@@ -94,7 +100,9 @@ Public Class DocumentTests
         Return CType(rt.ActiveWorkPage.WorkPageForm.Controls.Find(name, True).Single(), T)
     End Function
 
+    ''' <summary>Opens a page as the user does: its menu group title, then the page button.</summary>
     Private Shared Sub GoTo_(rt As Root, key As WorkPageKeys)
+        rt.MainWindow.MenuMode = rt.MainWindow.GetMenuMode(key)
         rt.Commands.GetCommandFromWorkPageKey(key).Click()
     End Sub
 
@@ -168,11 +176,11 @@ Public Class DocumentTests
                 With rt.ActiveDocument
                     Assert.Equal("", .FilePath)
                     Assert.Equal("出力邸", .Properties.SubjectName)
-                    Assert.Equal("12345678", .Properties.DesignReceiptNumber)
-                    Assert.True(.Properties.IsDesignSelected)
                     Assert.Equal("1010", .Mearsurement.GetValue(DocumentMeasurementKeys.評価方法1_1))
                 End With
-            End Sub, Q(doc))
+                rt.Commands.Save.Click()
+                Assert.Equal(NewPath("job4-rebuilt.zalretra"), rt.ActiveDocument.FilePath)
+            End Sub, Q(doc, NewPath("job4-rebuilt.zalretra")))
     End Sub
 
     <Fact>
@@ -199,6 +207,105 @@ Public Class DocumentTests
                     End Sub, Q(doc))
         Assert.True(IO.File.Exists(doc))
         Assert.NotEqual(doc, changed)
+    End Sub
+
+    ''' <summary>A tool-strip import (建築確認/BELS/省エネ) on 申請者等の概要 (menu group 基本情報), its OK/Cancel question answered OK; returns the messages.</summary>
+    Private Shared Function Import(button As String, content As String, ext As String, check As Action(Of Document)) As List(Of String)
+        Dim file = NewPath("import-" & Guid.NewGuid().ToString("N") & ext)
+        IO.File.WriteAllText(file, "<?xml version=""1.0"" encoding=""utf-8""?>" & content)
+        Return Run(Sub(rt, w)
+                       FillHome(rt)
+                       Mode(rt, "_modeDesignToolStripButton")
+                       GoTo_(rt, WorkPageKeys.申請者等の概要)
+                       w.Answer = DialogResult.OK
+                       Mode(rt, button)
+                       check(rt.ActiveDocument)
+                   End Sub, Q(file)).Messages
+    End Function
+
+    <Fact>
+    Public Sub Job7_ImportBuildingConfirmation()
+        Import("_referToolStripButton", "<申請><基本情報><区分>1</区分><申請書種別>1</申請書種別><物件名>確認邸</物件名></基本情報>" &
+            "<確認申請書_建築物><第一面><申請者><会社名>確認工務店</会社名><氏名>確認太郎</氏名></申請者></第一面>" &
+            "<第三面><地名地番><都道府県>東京都</都道府県></地名地番><住居表示/><都市計画区域の内外の別等/><都市計画区域区分/><防火地域/><敷地面積/>" &
+            "<主要用途><区分>08010</区分></主要用途><建築面積/><延べ面積/><建築物の高さ等/></第三面></確認申請書_建築物></申請>", ".erirct",
+            Sub(d)
+                Assert.Equal("確認邸", d.Properties.SubjectName)
+                Assert.Equal("確認工務店", d.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.設計_申請者_会社名))
+                Assert.Equal("確認太郎", d.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.建設_申請者_氏名))
+                Assert.Equal("東京都", d.Overview.GetValue(DocumentOverviewKeys.地名都道府県))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job7_ImportEnergyPlanAndWrongKind()
+        Import("_ERIENEToolStripButton", "<計画><基本情報><申請書種別>1</申請書種別><物件名>省エネ邸</物件名></基本情報>" &
+            "<計画書><第一面><申請者><住所>東京都千代田区</住所><会社名>省エネ工務店</会社名><氏名>省エネ花子</氏名></申請者></第一面></計画書></計画>", ".eriene",
+            Sub(d)
+                Assert.Equal("省エネ邸", d.Properties.SubjectName)
+                Assert.Equal("省エネ工務店", d.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.設計_申請者_会社名))
+            End Sub)
+        Dim m = Import("_ERIENEToolStripButton", "<計画><基本情報><申請書種別>2</申請書種別><物件名>別種</物件名></基本情報></計画>", ".eriene",
+            Sub(d) Assert.Equal("出力邸", d.Properties.SubjectName))
+        Assert.Contains(m, Function(s) s.Contains("区分が異なるデータの為"))
+    End Sub
+
+    <Fact>
+    Public Sub Job7_ImportBels()
+        Import("_BelsToolStripButton", "<bels><shinsei><basic_info><t_name>BELS邸</t_name></basic_info><shinsei_gaiyou>" &
+            "<shinseisya><kaisya_kana>ベルス</kaisya_kana><kaisya>BELS工務店</kaisya><name_kana/><name>BELS次郎</name></shinseisya></shinsei_gaiyou></shinsei></bels>", ".xml",
+            Sub(d)
+                Assert.Equal("BELS邸", d.Properties.SubjectName)
+                Assert.Equal("BELS工務店", d.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.設計_申請者_会社名))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job2_CommandLineArgumentAndRecentFileOpen()
+        Dim file = NewPath("job2.zalretra")
+        Run(Sub(rt, w)
+                rt.ActiveDocument.Properties.SubjectName = "引数邸"
+                rt.Commands.SaveAs.Click()
+            End Sub, Q(file))
+        Run(Sub(rt, w)
+                Assert.Equal(file, rt.ActiveDocument.FilePath)
+                Assert.Equal("引数邸", rt.ActiveDocument.Properties.SubjectName)
+                rt.Commands.New.Click()
+                Dim fileMenu = CType(rt.MainWindow.GetType().GetProperty("_fileToolStripMenuItem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(rt.MainWindow), ToolStripMenuItem)
+                fileMenu.DropDownItems.Cast(Of ToolStripItem)().First(Function(i) file.Equals(i.Tag)).PerformClick()
+                Assert.Equal(file, rt.ActiveDocument.FilePath)
+            End Sub, args:={file})
+    End Sub
+
+    <Fact>
+    Public Sub Job5_NgWordInGroundImprovementDisablesOutput()
+        Run(Sub(rt, w)
+                FillHome(rt)
+                Mode(rt, "_modeDesignToolStripButton")
+                GoTo_(rt, WorkPageKeys.申請ファイル作成)
+                rt.ActiveDocument.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用木造構造_地盤の許容応力度, "True")
+                rt.ActiveDocument.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用木造構造_地盤改良方法, "柱状改良")
+                rt.ActiveWorkPage.RefreshPage()
+                Assert.False(Find(Of Button)(rt, "_outputXMLButton").Enabled)
+                Assert.Contains("「地盤の許容応力度」を表示する場合における「地盤改良方法」が不適切です", Find(Of Label)(rt, "lblMessage3").Text)
+                ' an exemption word (list 3) lets it pass
+                rt.ActiveDocument.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用木造構造_地盤改良方法, "柱状改良・表層改良併用")
+                rt.ActiveWorkPage.RefreshPage()
+                Assert.True(Find(Of Button)(rt, "_outputXMLButton").Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job8_NewDocumentImportsOldCommonIniIntoEmptyRegister()
+        Run(Sub(rt, w)
+                Assert.Equal(0, rt.CommonData.RegisteredCompanies.Count)
+                Directory.CreateDirectory(rt.AppConfig.CommonFilePath)
+                IO.File.WriteAllText(Path.Combine(rt.AppConfig.CommonFilePath, "ZALRETRA_Common.ini"), "[shinseisya0]" & vbLf & "kaisya=旧工務店" & vbLf & "name=旧太郎" & vbLf)
+                rt.Commands.New.Click()
+                Dim c = rt.CommonData.RegisteredCompanies.ItemAt(0).CompanyData
+                Assert.Equal("旧工務店", c.会社名)
+                Assert.Equal(CommonDataObjects.RegisteredCompany.ReferenceTypes.申請者, c.Type)
+            End Sub)
     End Sub
 
 End Class

@@ -8,34 +8,13 @@ Imports CommonDataObjects
 <Collection("App")>
 Public Class PagesTests
 
-    ''' <summary>Starts the program (Root.Run) with a new document, runs job once it is shown, then ends it.</summary>
-    Private Shared Sub RunApp(job As Action(Of Root), Optional w As UiWatcher = Nothing)
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Path.GetTempPath(), "pages-tests-" & Guid.NewGuid().ToString("N")))
-        AppFolder.Prepare()
-        Dim root As New Root(New String() {})
-        Dim err As Exception = Nothing
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick,
-            Sub()
-                If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible OrElse root.ActiveDocument Is Nothing Then Return
-                ' a dialog opened while the splash screen is up closes with it
-                If Application.OpenForms.OfType(Of SplashScreen)().Any(Function(s) s.Visible) Then Return
-                t.Stop()
-                Try
-                    GoTo_(root, WorkPageKeys.Home)
-                    job(root)
-                Catch ex As Exception
-                    err = ex
-                End Try
-                Application.Exit()
-            End Sub
-        t.Start()
-        Dim watcher = If(w, New UiWatcher())
-        GetType(Root).GetMethod("Run", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(root, Nothing)
-        If w Is Nothing Then watcher.Dispose()
-        t.Dispose()
-        If err IsNot Nothing Then Throw New Exception(err.Message, err)
-    End Sub
+    ''' <summary>Runs job in the started program (AppRunner) on its 物件情報 page; returns the message watcher.</summary>
+    Private Shared Function RunApp(job As Action(Of Root), Optional onForm As Action(Of Form) = Nothing) As UiWatcher
+        Return AppRunner.Run(Sub(root, w)
+                                 GoTo_(root, WorkPageKeys.Home)
+                                 job(root)
+                             End Sub, onForm:=onForm)
+    End Function
 
     ''' <summary>A designer field (WithEvents property or field) of a form.</summary>
     Private Shared Function Member(Of T)(o As Object, name As String) As T
@@ -89,33 +68,26 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Job2_ModeSwitchAndPageMovesKeepPageThatCannotBeLeft()
-        Using w As New UiWatcher()
-            RunApp(Sub(root)
-                   FillHome(root)
-                   Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
-                   Assert.Equal(MainWindow.OperationModeKeys.長期優良, root.MainWindow.OperationMode)
-                   Member(Of ToolStripButton)(root.MainWindow, "_modeDesignToolStripButton").PerformClick()
-                   GoTo_(root, WorkPageKeys.申請者等の概要)
-                   Assert.Equal(WorkPageKeys.申請者等の概要, root.ActiveWorkPage.Key)
-                   GoTo_(root, WorkPageKeys.Home)
-                   Find(Of TextBox)(root.ActiveWorkPage.WorkPageForm, "_designReceiptNumber").Text = "12"
-                   GoTo_(root, WorkPageKeys.申請内容の選択等)
-                   Assert.Equal(WorkPageKeys.Home, root.ActiveWorkPage.Key)
-               End Sub, w)
-            Assert.Contains(w.Messages, Function(m) m.Contains("桁の数字を入力してください"))
-        End Using
+        Dim w = RunApp(Sub(root)
+                           FillHome(root)
+                           Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
+                           Assert.Equal(MainWindow.OperationModeKeys.長期優良, root.MainWindow.OperationMode)
+                           Member(Of ToolStripButton)(root.MainWindow, "_modeDesignToolStripButton").PerformClick()
+                           GoTo_(root, WorkPageKeys.申請者等の概要)
+                           Assert.Equal(WorkPageKeys.申請者等の概要, root.ActiveWorkPage.Key)
+                           GoTo_(root, WorkPageKeys.Home)
+                           Find(Of TextBox)(root.ActiveWorkPage.WorkPageForm, "_designReceiptNumber").Text = "12"
+                           GoTo_(root, WorkPageKeys.申請内容の選択等)
+                           Assert.Equal(WorkPageKeys.Home, root.ActiveWorkPage.Key)
+                           Find(Of TextBox)(root.ActiveWorkPage.WorkPageForm, "_designReceiptNumber").Text = ""
+                       End Sub)
+        Assert.Contains(w.Messages, Function(m) m.Contains("桁の数字を入力してください"))
     End Sub
 
     <Fact>
     Public Sub Job3_PersonsRegisterReferenceCopyClear()
-        Using w As New UiWatcher(DialogResult.Yes, Sub(f)
-                                                    If TypeOf f Is DialogObjects.PersonDialog Then
-                                                        Dim b = If(f.Text = "登録内容の参照", "_selectButton", "_addButton")
-                                                        Dim list = Member(Of ListBox)(f, "_companyList")
-                                                        If list.Items.Count > 0 Then list.SelectedIndex = list.Items.Count - 1
-                                                        Member(Of Button)(f, b).PerformClick()
-                                                    End If
-                                                End Sub)
+        ' the register is kept in the common data file of a fresh data folder
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Path.GetTempPath(), "pages-tests-" & Guid.NewGuid().ToString("N")))
         RunApp(Sub(root)
                    FillHome(root, False)
                    GoTo_(root, WorkPageKeys.申請者等の概要)
@@ -127,25 +99,30 @@ Public Class PagesTests
                    Find(Of TextBox)(page, "txtComp_A1").Text = ""
                    Find(Of Button)(page, "btnRefer1").PerformClick()
                    Assert.Equal("登録工務店", Find(Of TextBox)(page, "txtComp_A1").Text)
+                   Find(Of Button)(page, "btnCopy1").PerformClick()
+                   Assert.Equal("山田太郎", Find(Of TextBox)(page, "txtName_A3").Text)
                    root.ActiveWorkPage.StorePage()
                    Assert.Equal("登録工務店", root.ActiveDocument.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.設計_申請者_会社名))
-               End Sub, w)
-        End Using
+                   Find(Of Button)(page, "btnClear1").PerformClick()
+                   Assert.Equal("", Find(Of TextBox)(page, "txtName_A1").Text)
+               End Sub, Sub(f)
+                            Dim b = If(f.Text = "登録内容の参照", "_selectButton", "_addButton")
+                            Dim list = Member(Of ListBox)(f, "_companyList")
+                            If list.Items.Count > 0 Then list.SelectedIndex = list.Items.Count - 1
+                            Member(Of Button)(f, b).PerformClick()
+                        End Sub)
     End Sub
 
     <Fact>
     Public Sub Job4_RegionDialogFindsRegionOfPrefecture()
         RunApp(Sub(root)
-                   Using w As New UiWatcher(DialogResult.OK, Sub(f)
-                                                                 Member(Of ListBox)(f, "_energySavingRegionTypeListBox").SelectedIndex = 0
-                                                                 Member(Of Button)(f, "_okButton").PerformClick()
-                                                             End Sub)
-                       Dim dlg As New DialogObjects.RegionDialog("沖縄県", "那覇市")
-                       AddHandler dlg.FormClosing, Sub(s, e) IO.File.AppendAllText("/tmp/pg_dbg.txt", e.CloseReason.ToString & Environment.StackTrace & vbLf)
-                       Assert.Equal(DialogResult.OK, dlg.ShowDialog())
-                       Assert.Equal(8, dlg.CurrentRegion)
-                   End Using
-               End Sub)
+                   Dim dlg As New DialogObjects.RegionDialog("沖縄県", "那覇市")
+                   Assert.Equal(DialogResult.OK, dlg.ShowDialog())
+                   Assert.Equal(8, dlg.CurrentRegion)
+               End Sub, Sub(f)
+                            Member(Of ListBox)(f, "_energySavingRegionTypeListBox").SelectedIndex = 0
+                            Member(Of Button)(f, "_okButton").PerformClick()
+                        End Sub)
     End Sub
 
     <Fact>
@@ -167,18 +144,18 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Job6_MeasurementChecksOnLeaving()
-        Using w As New UiWatcher()
-            RunApp(Sub(root)
-                   FillHome(root, False)
-                   GoTo_(root, WorkPageKeys.申請内容の選択等)
-                   Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_evaluationAllCheckButton").PerformClick()
-                   Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_offerNo").Checked = True
-                   GoTo_(root, WorkPageKeys.等級評価方法)
-                   Assert.Equal(WorkPageKeys.等級評価方法, root.ActiveWorkPage.Key)
-                   Assert.False(root.ActiveWorkPage.CanLeave())
-               End Sub, w)
-            Assert.NotEmpty(w.Messages)
-        End Using
+        Dim w = AppRunner.Run(Sub(root, ui)
+                                  GoTo_(root, WorkPageKeys.Home)
+                                  FillHome(root, False)
+                                  GoTo_(root, WorkPageKeys.申請内容の選択等)
+                                  Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_evaluationAllCheckButton").PerformClick()
+                                  Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_offerNo").Checked = True
+                                  GoTo_(root, WorkPageKeys.等級評価方法)
+                                  Assert.Equal(WorkPageKeys.等級評価方法, root.ActiveWorkPage.Key)
+                                  ui.Answer = DialogResult.No   ' 「このまま移動しますか?」に いいえ
+                                  Assert.False(root.ActiveWorkPage.CanLeave())
+                              End Sub)
+        Assert.Contains(w.Messages, Function(m) m.Contains("等級が選択されていない項目があります"))
     End Sub
 
     <Fact>

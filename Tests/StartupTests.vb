@@ -11,6 +11,11 @@ Public Class StartupTests
     ''' <summary>Per-user folder of the program (LocalApplicationData\ZALRETRA) under a fresh XDG_DATA_HOME.</summary>
     Private Function UserFolder() As String
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", _dataHome)
+        ' xunit shadow-copies App.exe: the native stand-ins (user32 GetWindowPlacement at exit) must sit beside the copy.
+        Dim appDir = Path.GetDirectoryName(GetType(Root).Assembly.Location)
+        For Each so In Directory.GetFiles(Environment.CurrentDirectory, "lib*stub.so")
+            If Not File.Exists(Path.Combine(appDir, Path.GetFileName(so))) Then File.Copy(so, Path.Combine(appDir, Path.GetFileName(so)))
+        Next
         Return Path.Combine(_dataHome, "ZALRETRA")
     End Function
 
