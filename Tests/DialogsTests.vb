@@ -14,46 +14,31 @@ Public Class DialogsTests
         Return Path.Combine(Path.GetTempPath(), "dialogs-tests-" & Guid.NewGuid().ToString("N"))
     End Function
 
-    ''' <summary>Starts the program (Root.Run) with its data under dataHome, runs job once it is shown, then closes it.</summary>
-    Private Shared Sub RunApp(dataHome As String, job As Action(Of Root), Optional w As UiWatcher = Nothing)
+    ''' <summary>Runs job in the started program (AppRunner) with its data under dataHome; returns the message watcher.</summary>
+    Private Shared Function RunApp(dataHome As String, job As Action(Of Root), Optional onForm As Action(Of Form) = Nothing) As UiWatcher
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", dataHome)
-        AppFolder.Prepare()
-        Dim root As New Root(New String() {})
-        Dim err As Exception = Nothing
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick,
-            Sub()
-                If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible OrElse root.ActiveDocument Is Nothing Then Return
-                t.Stop()
-                Try
-                    job(root)
-                Catch ex As Exception
-                    err = ex
-                End Try
-                root.ActiveDocument.Saved = True
-                root.MainWindow.Close()
-            End Sub
-        t.Start()
-        Dim watcher = If(w, New UiWatcher())
-        GetType(Root).GetMethod("Run", Flags).Invoke(root, Nothing)
-        If w Is Nothing Then watcher.Dispose()
-        t.Dispose()
-        If err IsNot Nothing Then Throw New Exception(err.ToString())
-    End Sub
+        Return AppRunner.Run(Sub(root, w)
+                                 root.Commands.GetWorkPageCommandFromWorkPageKey(WorkPageKeys.Home).Click()
+                                 job(root)
+                                 ' closing asks nothing about the test document
+                                 root.ActiveWorkPage.StorePage()
+                                 root.ActiveDocument.Saved = True
+                             End Sub, onForm:=onForm)
+    End Function
 
-    ''' <summary>Runs action on the modal dialog of type T when it opens, then closes it; failures go to errors.</summary>
-    Private Shared Sub OnDialog(Of T As Form)(w As UiWatcher, errors As List(Of Exception), action As Action(Of T))
-        w.OnForm = Sub(f)
-                       Dim d = TryCast(f, T)
-                       If d Is Nothing Then Return
-                       Try
-                           action(d)
-                       Catch ex As Exception
-                           errors.Add(ex)
-                       End Try
-                       If d.Visible Then d.Close()
-                   End Sub
-    End Sub
+    ''' <summary>An onForm action: runs action on the modal dialog of type T, then closes it; failures go to errors.</summary>
+    Private Shared Function OnDialog(Of T As Form)(errors As List(Of Exception), action As Action(Of T)) As Action(Of Form)
+        Return Sub(f)
+                   Dim d = TryCast(f, T)
+                   If d Is Nothing Then Return
+                   Try
+                       action(d)
+                   Catch ex As Exception
+                       errors.Add(ex)
+                   End Try
+                   If d.Visible Then d.Close()
+               End Sub
+    End Function
 
     ''' <summary>A designer field (WithEvents property or field) of a form.</summary>
     Private Shared Function Member(Of T)(o As Object, name As String) As T
@@ -67,7 +52,6 @@ Public Class DialogsTests
 
     ''' <summary>A design-evaluation document for a wooden detached house, on the given page.</summary>
     Private Shared Sub DesignDocument(root As Root, page As WorkPageKeys)
-        root.Commands.GetWorkPageCommandFromWorkPageKey(WorkPageKeys.Home).Click()
         Dim home = root.ActiveWorkPage.WorkPageForm
         home.Controls.Find("_designSelected", True).OfType(Of CheckBox)().Single().Checked = True
         home = root.ActiveWorkPage.WorkPageForm
@@ -101,8 +85,7 @@ Public Class DialogsTests
     Public Sub Job1_AuthorizedNumbersAreEditedSavedAndSelectedIntoTheDocument()
         Dim home = NewDataHome()
         Dim errors As New List(Of Exception)
-        Using w As New UiWatcher(DialogResult.Yes)
-            OnDialog(Of frmNinsyouTouroku)(w, errors,
+        Dim onForm = OnDialog(Of frmNinsyouTouroku)(errors,
                 Sub(d)
                     Dim list = Member(Of DataGridView)(d, "dgvHyouka")
                     Dim numbers = Member(Of DataGridView)(d, "DataGridView3")
@@ -125,14 +108,13 @@ Public Class DialogsTests
                     ' left with an unsaved change: closing asks, and Yes saves it
                     list(1, 0).Value = "構造認定B"
                 End Sub)
-            RunApp(home, Sub(root)
-                             DesignDocument(root, WorkPageKeys.等級評価方法)
-                             root.Commands.AuthorizedNumber.Click()
-                             Assert.Equal("認定-001", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.認定書番号1_1_1))
-                         End Sub, w)
-            If errors.Any() Then Throw New Exception(errors.First().ToString())
-            Assert.Contains("データの更新を行いますか？", w.Messages)
-        End Using
+        Dim w = RunApp(home, Sub(root)
+                                 DesignDocument(root, WorkPageKeys.等級評価方法)
+                                 root.Commands.AuthorizedNumber.Click()
+                                 Assert.Equal("認定-001", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.認定書番号1_1_1))
+                             End Sub, onForm)
+        If errors.Any() Then Throw New Exception(errors.First().ToString())
+        Assert.Contains("データの更新を行いますか？", w.Messages)
         Dim ini = Path.Combine(home, "ZALRETRA", "ZALRETRA_Ninsyou.ini")
         Assert.Equal("構造認定B", Compatiblility.GetIniString("Kouzou0", "info", "", ini))
         Assert.Equal("認定-001", Compatiblility.GetIniString("Kouzou0", "bangou1", "", ini))
@@ -144,8 +126,7 @@ Public Class DialogsTests
         Dim home = NewDataHome()
         Dim key = AboutLiquefaction.LiquefactionDataKey.地形分類_備考n出典
         Dim errors As New List(Of Exception)
-        Using w As New UiWatcher(DialogResult.Yes)
-            OnDialog(Of frmEkijouka)(w, errors,
+        Dim onForm = OnDialog(Of frmEkijouka)(errors,
                 Sub(d)
                     Dim grid = Member(Of DataGridView)(d, "dgvEkijouka")
                     Dim exec = Member(Of Button)(d, "_btnExec")
@@ -162,7 +143,7 @@ Public Class DialogsTests
                     grid.CurrentCell = grid(3, 3)
                     exec.PerformClick()
                 End Sub)
-            RunApp(home, Sub(root)
+        Dim w = RunApp(home, Sub(root)
                              DesignDocument(root, WorkPageKeys.Home)
                              ' the generated form cell that has focus (a WPF page) sets this key
                              root.MainWindow.MasterReferenceKey = key
@@ -171,10 +152,9 @@ Public Class DialogsTests
                              Dim values = root.CommonData.AboutLiquefaction.Cast(Of AboutLiquefaction)().Where(Function(a) a.Data.DataKey = key AndAlso a.Data.Value <> "").Select(Function(a) a.Data.Value).ToList()
                              Assert.Equal(4, values.Count)
                              Assert.DoesNotContain("国土地理院 土地条件図", values)
-                         End Sub, w)
-            If errors.Any() Then Throw New Exception(errors.First().ToString())
-            Assert.Contains("入力内容を確定してよろしいですか？", w.Messages)
-        End Using
+                         End Sub, onForm)
+        If errors.Any() Then Throw New Exception(errors.First().ToString())
+        Assert.Contains("入力内容を確定してよろしいですか？", w.Messages)
         Dim commonFile = Directory.GetFiles(Path.Combine(home, "ZALRETRA"), "ZALRETRA Common File.*").Single()
         Assert.Contains("新しい出典", IO.File.ReadAllText(commonFile))
     End Sub
@@ -185,8 +165,7 @@ Public Class DialogsTests
         Dim newCommon = Path.Combine(home, "common2")
         Directory.CreateDirectory(newCommon)
         Dim errors As New List(Of Exception)
-        Using w As New UiWatcher(DialogResult.Yes)
-            OnDialog(Of OptionDialog)(w, errors,
+        Dim onForm = OnDialog(Of OptionDialog)(errors,
                 Sub(d)
                     Member(Of TextBox)(d, "_evaluationOrganizationNameTextBox").Text = "評価機関Ｘ"
                     Member(Of TextBox)(d, "_personNameTextBox").Text = "代表 太郎"
@@ -200,10 +179,9 @@ Public Class DialogsTests
                     Member(Of Button)(d, "clearFileAccessHistrysButton").PerformClick()
                     Member(Of Button)(d, "_okButton").PerformClick()
                 End Sub)
-            RunApp(home, Sub(root) root.Commands.Option.Click(), w)
-            If errors.Any() Then Throw New Exception(errors.First().ToString())
-            Assert.Contains("最近使ったファイルの一覧をクリアします。", w.Messages)
-        End Using
+        Dim w = RunApp(home, Sub(root) root.Commands.Option.Click(), onForm)
+        If errors.Any() Then Throw New Exception(errors.First().ToString())
+        Assert.Contains("最近使ったファイルの一覧をクリアします。", w.Messages)
         Assert.True(IO.File.Exists(Path.Combine(newCommon, CommonData.CommonFileName & CommonData.DefaultFileExtension)))
         RunApp(home, Sub(root)
                          Assert.Equal("評価機関Ｘ", root.AppConfig.EvaluationOrganizationName)
@@ -227,8 +205,7 @@ Public Class DialogsTests
         Environment.SetEnvironmentVariable("PATH", bin & ":" & oldPath)
         Dim history = Path.Combine(Application.StartupPath, "修正履歴.txt")
         Try
-            Using w As New UiWatcher()
-                RunApp(NewDataHome(), Sub(root)
+            Dim w = RunApp(NewDataHome(), Sub(root)
                                           root.Commands.HomePage.Click()
                                           root.Commands.AgencySearch.Click()
                                           root.Commands.OpenManual.Click()
@@ -236,9 +213,8 @@ Public Class DialogsTests
                                           IO.File.Move(history, history & ".bak")
                                           root.Commands.History.Click()
                                           IO.File.Move(history & ".bak", history)
-                                      End Sub, w)
-                Assert.Equal({"修正履歴.txtが見つかりません。"}, w.Messages)
-            End Using
+                                      End Sub)
+            Assert.Equal({"修正履歴.txtが見つかりません。"}, w.Messages)
             For i = 1 To 50
                 If IO.File.Exists(log) AndAlso IO.File.ReadAllLines(log).Length >= 4 Then Exit For
                 Threading.Thread.Sleep(100)
@@ -257,14 +233,12 @@ Public Class DialogsTests
     Public Sub Job5_AboutShowsTheSplashImageAndTheVersion()
         Dim errors As New List(Of Exception)
         Dim shown As String = Nothing
-        Using w As New UiWatcher()
-            OnDialog(Of AboutDialog)(w, errors,
-                Sub(d)
-                    Assert.NotNull(Member(Of PictureBox)(d, "_mainImagePictureBox").Image)
-                    shown = Member(Of Label)(d, "_versionLabel").Text
-                End Sub)
-            RunApp(NewDataHome(), Sub(root) root.Commands.About.Click(), w)
-        End Using
+        RunApp(NewDataHome(), Sub(root) root.Commands.About.Click(),
+               OnDialog(Of AboutDialog)(errors,
+                   Sub(d)
+                       Assert.NotNull(Member(Of PictureBox)(d, "_mainImagePictureBox").Image)
+                       shown = Member(Of Label)(d, "_versionLabel").Text
+                   End Sub))
         If errors.Any() Then Throw New Exception(errors.First().ToString())
         Assert.Equal("Version : " & Application.ProductVersion, shown)
     End Sub

@@ -5,118 +5,114 @@ Imports OfficeOpenXml
 Imports ZALRETRA
 
 ''' <summary>
-''' 建設評価用ファイル出力 (ExcelExportWorkPage) の仕事: プログラムを起動し、値を入れた新しい物件で
-''' ページのボタンを押し、書かれた .xlsx を EPPlus で読み返す。
+''' 建設評価用ファイル出力 (issue 7): 建設評価モードで 結果出力 > 建設評価用ファイル出力 のページを開き、
+''' 帳票に印を付けて出力ボタンを押す。書かれた .xlsx を EPPlus で読み返す。
 ''' </summary>
+<Collection("App")>
 Public Class ExcelExportTests
-    Private ReadOnly _dir As String = Path.Combine(Path.GetTempPath(), "excel-tests-" & Guid.NewGuid().ToString("N"))
-    Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
 
-    ''' <summary>Root.Run でプログラムを起動し、メインウィンドウが出たら job を行って閉じる。</summary>
-    Private Shared Sub RunProgram(job As Action(Of Root))
-        Dim root As New Root(New String() {})
-        Dim failure As Exception = Nothing
-        Dim timer As New Timer With {.Interval = 300}
-        AddHandler timer.Tick, Sub()
-                                   If root.MainWindow Is Nothing OrElse Not root.MainWindow.Visible Then Return
-                                   timer.Stop()
-                                   Try
-                                       job(root)
-                                   Catch ex As Exception
-                                       failure = ex
-                                   End Try
-                                   ' 閉じるときに保存を尋ねないように
-                                   If root.ActiveDocument IsNot Nothing Then root.ActiveDocument.Saved = True
-                                   root.MainWindow.Close()
-                               End Sub
-        timer.Start()
-        GetType(Root).GetMethod("Run", Flags).Invoke(root, Nothing)
-        timer.Dispose()
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+    Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "excel-tests-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Dir, "cfg"))
     End Sub
 
-    ''' <summary>建設評価モードで、戸建・木造(一部ＲＣ造)の新しい物件に値を入れて開く。</summary>
-    Private Shared Function NewDocument(root As Root) As Document
-        Dim docs As Documents = root.Documents
-        Dim doc = DirectCast(GetType(Documents).GetMethod("CreateItem", Flags).Invoke(docs, New Object() {1000, Nothing}), Document)
-        GetType(Documents).GetMethod("Add", Flags, Nothing, New Type() {GetType(Document)}, Nothing).Invoke(docs, New Object() {doc})
-        docs.ActiveItem = doc
-        root.MainWindow.OperationMode = MainWindow.OperationModeKeys.建設評価
-        doc.Properties.SubjectName = "テスト邸"
-        doc.Properties.ConstructionMethod = ConstructionMethodKeys.戸建て住宅
-        doc.Overview.SetValue(DocumentOverviewKeys.構造, "木造（在来工法）")
-        doc.Overview.SetValue(DocumentOverviewKeys.一部, "ＲＣ造（一般）")
-        doc.Overview.SetValue(DocumentOverviewKeys.地名都道府県, "東京都")
-        doc.Overview.SetValue(DocumentOverviewKeys.地名市区郡, "港区")
-        doc.ApplicationSummary.SetValue(DocumentApplicationSummaryKeys.建設_申請者_会社名, "申請株式会社")
-        doc.ApplicationSummary.SetValue(DocumentApplicationSummaryKeys.建設_申請者_氏名, "申請太郎")
-        doc.ApplicationSummary.SetValue(DocumentApplicationSummaryKeys.建設_工事施工者_会社名, "施工株式会社")
-        doc.ApplicationSummary.SetValue(DocumentApplicationSummaryKeys.建設_工事施工者_氏名, "施工次郎")
-        Return doc
+    Private Shared Function Find(Of T As Control)(rt As Root, name As String) As T
+        Return CType(rt.ActiveWorkPage.WorkPageForm.Controls.Find(name, True).Single(), T)
     End Function
 
-    ''' <summary>出力ページで、名前が forms の帳票に印を付けて出力ボタンを押す。</summary>
-    Private Sub Export(root As Root, ParamArray forms() As String)
-        Directory.CreateDirectory(_dir)
-        Using page As New ExcelExportWorkPage(root, WorkPageKeys.建設_エクセル出力)
-            Dim field = Function(name As String) GetType(ExcelExportWorkPage).GetField(name, Flags).GetValue(page)
-            DirectCast(field("_exportFolderPathTextBox"), TextBox).Text = _dir
-            DirectCast(field("_openOutputFolderCheckBox"), CheckBox).Checked = False
-            For Each node As TreeNode In DirectCast(field("_itemTree"), TreeView).Nodes(0).Nodes
-                node.Checked = forms.Contains(node.Text)
-            Next
-            GetType(ExcelExportWorkPage).GetMethod("_exportButton_Click", Flags).Invoke(page, New Object() {Nothing, EventArgs.Empty})
-        End Using
+    ''' <summary>ページを開く: メニューの見出し、次にページのボタン。</summary>
+    Private Shared Sub GoTo_(rt As Root, key As WorkPageKeys)
+        rt.MainWindow.MenuMode = rt.MainWindow.GetMenuMode(key)
+        rt.Commands.GetWorkPageCommandFromWorkPageKey(key).Click()
     End Sub
+
+    ''' <summary>物件情報 (戸建・木造、一部 part) と申請者を入れて Dir に保存し、建設評価モードで出力ページを開く。</summary>
+    Private Sub OpenExportPage(rt As Root, part As String)
+        GoTo_(rt, WorkPageKeys.Home)
+        Find(Of CheckBox)(rt, "_constructionSelected").Checked = True
+        Find(Of TextBox)(rt, "_subjectName").Text = "テスト邸"
+        Find(Of RadioButton)(rt, "_detachedHouse").Checked = True
+        Find(Of ComboBox)(rt, "_structure").SelectedItem = "木造（在来工法）"
+        Find(Of ComboBox)(rt, "_part").SelectedItem = part
+        rt.ActiveWorkPage.StorePage()
+        With rt.ActiveDocument
+            .Overview.SetValue(DocumentOverviewKeys.地名都道府県, "東京都")
+            .Overview.SetValue(DocumentOverviewKeys.地名市区郡, "港区")
+            .ApplicationSummary.SetValue(DocumentApplicationSummaryKeys.建設_申請者_氏名, "申請太郎")
+            .ApplicationSummary.SetValue(DocumentApplicationSummaryKeys.建設_工事施工者_会社名, "施工株式会社")
+            .ApplicationSummary.SetValue(DocumentApplicationSummaryKeys.建設_工事施工者_氏名, "施工次郎")
+            Directory.CreateDirectory(Dir)
+            .FilePath = Path.Combine(Dir, "excel.zalretra")
+            Assert.True(.Save())
+        End With
+        Dim mode = rt.MainWindow.GetType().GetProperty("_modeConstructionToolStripButton", BindingFlags.NonPublic Or BindingFlags.Instance)
+        CType(mode.GetValue(rt.MainWindow), ToolStripButton).PerformClick()
+        GoTo_(rt, WorkPageKeys.建設_エクセル出力)
+    End Sub
+
+    ''' <summary>名前が forms の帳票にだけ印を付け、フォルダを開かないようにして出力ボタンを押す。帳票の一覧を返す。</summary>
+    Private Function Export(rt As Root, ParamArray forms() As String) As String()
+        Dim nodes = Find(Of TreeView)(rt, "_itemTree").Nodes(0).Nodes.Cast(Of TreeNode)().ToArray()
+        For Each node In nodes
+            node.Checked = forms.Contains(node.Text)
+        Next
+        Find(Of CheckBox)(rt, "_openOutputFolderCheckBox").Checked = False
+        Assert.Equal(Dir, Find(Of TextBox)(rt, "_exportFolderPathTextBox").Text)
+        Find(Of Button)(rt, "_exportButton").PerformClick()
+        Return nodes.Select(Function(n) n.Text).ToArray()
+    End Function
 
     Private Function Cell(file As String, sheet As String, address As String) As String
-        Using p As New ExcelPackage(New FileInfo(Path.Combine(_dir, file)))
-            Return CStr(p.Workbook.Worksheets.Single(Function(s) s.Name = sheet).Cells(address).Value)
+        Using p As New ExcelPackage(New FileInfo(Path.Combine(Dir, file & "_テスト邸.xlsx")))
+            Return CStr(p.Workbook.Worksheets(sheet).Cells(address).Value)
         End Using
     End Function
 
     <Fact>
-    Public Sub ExportWritesEveryCheckedFormWithDocumentValues()
-        Using w As New UiWatcher()
-            RunProgram(Sub(root)
-                           NewDocument(root)
-                           Export(root, "施工状況報告書", "施工状況報告書(混構造)", "検査対象工程完了通知", "変更申告書", "申請者等変更届")
-                       End Sub)
-            Assert.Contains("出力が完了しました。", w.Messages)
-        End Using
-        Assert.Equal("テスト邸", Cell("変更申告書_テスト邸.xlsx", "変更申告書", "C9"))
-        Assert.Equal("施工次郎", Cell("変更申告書_テスト邸.xlsx", "変更申告書", "C11"))
-        Assert.Equal("東京都港区", Cell("申請者等変更届_テスト邸.xlsx", "申請者等変更届", "I18"))
-        Assert.Equal("申請太郎", Cell("申請者等変更届_テスト邸.xlsx", "申請者等変更届", "I20"))
-        Assert.Equal("テスト邸", Cell("検査対象工程完了通知書_テスト邸.xlsx", "検査対象工程完了通知書", "F24"))
-        Assert.Equal("施工株式会社  施工次郎", Cell("検査対象工程完了通知書_テスト邸.xlsx", "検査対象工程完了通知書", "M25"))
-        ' 施工状況報告書: 表紙と報告書のシートだけが残り、構造の節が見出しの下に連結される
-        Assert.Equal("テスト邸", Cell("施工状況報告書_テスト邸.xlsx", "表紙", "C5"))
-        Assert.Equal("１．構造の安定に関すること", Cell("施工状況報告書_テスト邸.xlsx", "施工状況報告書(戸建)", "A3"))
-        Using p As New ExcelPackage(New FileInfo(Path.Combine(_dir, "施工状況報告書_テスト邸.xlsx")))
+    Public Sub Job1_ExportWritesEachCheckedFormWithDocumentValues()
+        Dim all = {"施工状況報告書", "施工状況報告書(混構造)", "検査対象工程完了通知", "変更申告書", "申請者等変更届"}
+        Dim w = AppRunner.Run(Sub(rt, ww)
+                                  OpenExportPage(rt, "ＲＣ造（一般）")
+                                  Assert.Equal(all, Export(rt, all))
+                                  Assert.Equal({"出力が完了しました。"}, ww.Messages)
+                                  ' 既にあるファイルは上書きを尋ねる (Yes で上書き)
+                                  Export(rt, "変更申告書")
+                              End Sub)
+        Assert.Contains(w.Messages, Function(m) m.Contains("変更申告書_テスト邸.xlsx") AndAlso m.Contains("上書きしますか"))
+        Assert.Equal("テスト邸", Cell("変更申告書", "変更申告書", "C9"))
+        Assert.Equal("施工次郎", Cell("変更申告書", "変更申告書", "C11"))
+        Assert.Equal("東京都港区", Cell("申請者等変更届", "申請者等変更届", "I18"))
+        Assert.Equal("申請太郎", Cell("申請者等変更届", "申請者等変更届", "I20"))
+        Assert.Equal("テスト邸", Cell("検査対象工程完了通知書", "検査対象工程完了通知書", "F24"))
+        Assert.Equal("施工株式会社  施工次郎", Cell("検査対象工程完了通知書", "検査対象工程完了通知書", "M25"))
+        ' 施工状況報告書: 表紙と報告書のシートだけが残り、構造の節が見出しの下に入る
+        Assert.Equal("テスト邸", Cell("施工状況報告書", "表紙", "C5"))
+        Assert.Equal("１．構造の安定に関すること", Cell("施工状況報告書", "施工状況報告書(戸建)", "A3"))
+        Using p As New ExcelPackage(New FileInfo(Path.Combine(Dir, "施工状況報告書_テスト邸.xlsx")))
             Assert.Equal({"表紙", "施工状況報告書(戸建)"}, p.Workbook.Worksheets.Select(Function(s) s.Name).ToArray())
         End Using
-        ' 混構造: 一部の構造の節 (RC) に一部の構造名が入る
-        Assert.Equal("１．構造の安定に関すること(RC)", Cell("施工状況報告書(混構造)_テスト邸.xlsx", "施工状況報告書(戸建)", "A3"))
-        Assert.Equal("ＲＣ造（一般）", Cell("施工状況報告書(混構造)_テスト邸.xlsx", "施工状況報告書(戸建)", "B4"))
+        ' 混構造: 一部の構造 (RC) の節に一部の構造名が入る
+        Assert.Equal("１．構造の安定に関すること(RC)", Cell("施工状況報告書(混構造)", "施工状況報告書(戸建)", "A3"))
+        Assert.Equal("ＲＣ造（一般）", Cell("施工状況報告書(混構造)", "施工状況報告書(戸建)", "B4"))
     End Sub
 
     <Fact>
-    Public Sub MissingTemplateShowsTheMessageAndWritesNothing()
+    Public Sub Job2_MissingTemplateShowsTheMessageAndWritesNothing()
+        AppFolder.Prepare()
         Dim template = Path.Combine(Application.StartupPath, "Templates", "施工状況報告書", "変更申告書.xlsx")
         File.Move(template, template & ".bak")
         Try
-            Using w As New UiWatcher()
-                RunProgram(Sub(root)
-                               NewDocument(root)
-                               Export(root, "変更申告書")
-                           End Sub)
-                Assert.Contains(w.Messages, Function(m) m.Contains("変更申告書.xlsx"))
-                Assert.DoesNotContain("出力が完了しました。", w.Messages)
-            End Using
+            Dim w = AppRunner.Run(Sub(rt, ww)
+                                      OpenExportPage(rt, "")
+                                      ' 一部の構造がなければ 混構造 の帳票はない
+                                      Assert.DoesNotContain("施工状況報告書(混構造)", Export(rt, "変更申告書"))
+                                  End Sub)
+            Assert.Contains(w.Messages, Function(m) m.Contains("変更申告書.xlsx"))
+            Assert.DoesNotContain("出力が完了しました。", w.Messages)
         Finally
             File.Move(template & ".bak", template)
         End Try
-        Assert.False(File.Exists(Path.Combine(_dir, "変更申告書_テスト邸.xlsx")))
+        Assert.False(File.Exists(Path.Combine(Dir, "変更申告書_テスト邸.xlsx")))
     End Sub
 End Class
