@@ -9,11 +9,21 @@ Imports CommonDataObjects
 Public Class PagesTests
 
     ''' <summary>Runs job in the started program (AppRunner) on its 物件情報 page; returns the message watcher.</summary>
-    Private Shared Function RunApp(job As Action(Of Root), Optional onForm As Action(Of Form) = Nothing) As UiWatcher
-        Return AppRunner.Run(Sub(root, w)
-                                 GoTo_(root, WorkPageKeys.Home)
-                                 job(root)
-                             End Sub, onForm:=onForm)
+    Private Shared Function RunApp(job As Action(Of Root, UiWatcher), Optional onForm As Action(Of Form) = Nothing) As UiWatcher
+        ' the save asked on closing goes to a temporary file, so no file dialog opens
+        Dim saved = Path.Combine(Path.GetTempPath(), "pages-tests-" & Guid.NewGuid().ToString("N") & ".zalretra")
+        Try
+            Return AppRunner.Run(Sub(root, w)
+                                     Try
+                                         GoTo_(root, WorkPageKeys.Home)
+                                         job(root, w)
+                                     Finally
+                                         root.ActiveDocument.FilePath = saved
+                                     End Try
+                                 End Sub, onForm:=onForm)
+        Finally
+            File.Delete(saved)
+        End Try
     End Function
 
     ''' <summary>A designer field (WithEvents property or field) of a form.</summary>
@@ -46,7 +56,7 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Job1_HomeSetsTargetsAndEnablesModes()
-        RunApp(Sub(root)
+        RunApp(Sub(root, ui)
                    Assert.IsType(Of HomeWorkPage)(root.ActiveWorkPage.WorkPageForm)
                    Assert.Equal(MainWindow.OperationModeKeys.申請対象未選択, root.MainWindow.OperationMode)
                    FillHome(root)
@@ -68,7 +78,7 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Job2_ModeSwitchAndPageMovesKeepPageThatCannotBeLeft()
-        Dim w = RunApp(Sub(root)
+        Dim w = RunApp(Sub(root, ui)
                            FillHome(root)
                            Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
                            Assert.Equal(MainWindow.OperationModeKeys.長期優良, root.MainWindow.OperationMode)
@@ -87,35 +97,42 @@ Public Class PagesTests
     <Fact>
     Public Sub Job3_PersonsRegisterReferenceCopyClear()
         ' the register is kept in the common data file of a fresh data folder
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Path.GetTempPath(), "pages-tests-" & Guid.NewGuid().ToString("N")))
-        RunApp(Sub(root)
-                   FillHome(root, False)
-                   GoTo_(root, WorkPageKeys.申請者等の概要)
-                   Dim page = root.ActiveWorkPage.WorkPageForm
-                   Find(Of TextBox)(page, "txtComp_A1").Text = "登録工務店"
-                   Find(Of TextBox)(page, "txtName_A1").Text = "山田太郎"
-                   Find(Of Button)(page, "btnSave1").PerformClick()
-                   Assert.Contains(root.CommonData.RegisteredCompanies, Function(c) c.CompanyData.会社名 = "登録工務店" AndAlso c.CompanyData.Type = RegisteredCompany.ReferenceTypes.申請者)
-                   Find(Of TextBox)(page, "txtComp_A1").Text = ""
-                   Find(Of Button)(page, "btnRefer1").PerformClick()
-                   Assert.Equal("登録工務店", Find(Of TextBox)(page, "txtComp_A1").Text)
-                   Find(Of Button)(page, "btnCopy1").PerformClick()
-                   Assert.Equal("山田太郎", Find(Of TextBox)(page, "txtName_A3").Text)
-                   root.ActiveWorkPage.StorePage()
-                   Assert.Equal("登録工務店", root.ActiveDocument.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.設計_申請者_会社名))
-                   Find(Of Button)(page, "btnClear1").PerformClick()
-                   Assert.Equal("", Find(Of TextBox)(page, "txtName_A1").Text)
-               End Sub, Sub(f)
-                            Dim b = If(f.Text = "登録内容の参照", "_selectButton", "_addButton")
-                            Dim list = Member(Of ListBox)(f, "_companyList")
-                            If list.Items.Count > 0 Then list.SelectedIndex = list.Items.Count - 1
-                            Member(Of Button)(f, b).PerformClick()
-                        End Sub)
+        Dim dataHome = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
+        Dim fresh = Path.Combine(Path.GetTempPath(), "pages-tests-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", fresh)
+        Try
+            RunApp(Sub(root, ui)
+                       FillHome(root, False)
+                       GoTo_(root, WorkPageKeys.申請者等の概要)
+                       Dim page = root.ActiveWorkPage.WorkPageForm
+                       Find(Of TextBox)(page, "txtComp_A1").Text = "登録工務店"
+                       Find(Of TextBox)(page, "txtName_A1").Text = "山田太郎"
+                       Find(Of Button)(page, "btnSave1").PerformClick()
+                       Assert.Contains(root.CommonData.RegisteredCompanies, Function(c) c.CompanyData.会社名 = "登録工務店" AndAlso c.CompanyData.Type = RegisteredCompany.ReferenceTypes.申請者)
+                       Find(Of TextBox)(page, "txtComp_A1").Text = ""
+                       Find(Of Button)(page, "btnRefer1").PerformClick()
+                       Assert.Equal("登録工務店", Find(Of TextBox)(page, "txtComp_A1").Text)
+                       Find(Of Button)(page, "btnCopy1").PerformClick()
+                       Assert.Equal("山田太郎", Find(Of TextBox)(page, "txtName_A3").Text)
+                       root.ActiveWorkPage.StorePage()
+                       Assert.Equal("登録工務店", root.ActiveDocument.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.設計_申請者_会社名))
+                       Find(Of Button)(page, "btnClear1").PerformClick()
+                       Assert.Equal("", Find(Of TextBox)(page, "txtName_A1").Text)
+                   End Sub, Sub(f)
+                                Dim b = If(f.Text = "登録内容の参照", "_selectButton", "_addButton")
+                                Dim list = Member(Of ListBox)(f, "_companyList")
+                                If list.Items.Count > 0 Then list.SelectedIndex = list.Items.Count - 1
+                                Member(Of Button)(f, b).PerformClick()
+                            End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DATA_HOME", dataHome)
+            If Directory.Exists(fresh) Then Directory.Delete(fresh, True)
+        End Try
     End Sub
 
     <Fact>
     Public Sub Job4_RegionDialogFindsRegionOfPrefecture()
-        RunApp(Sub(root)
+        RunApp(Sub(root, ui)
                    Dim dlg As New DialogObjects.RegionDialog("沖縄県", "那覇市")
                    Assert.Equal(DialogResult.OK, dlg.ShowDialog())
                    Assert.Equal(8, dlg.CurrentRegion)
@@ -127,40 +144,47 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Job5_SelectionBoxesAllAndCopy()
-        RunApp(Sub(root)
+        RunApp(Sub(root, ui)
                    FillHome(root, False)
+                   Find(Of CheckBox)(root.ActiveWorkPage.WorkPageForm, "_constructionSelected").Checked = True
+                   Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_combinedHouse").Checked = True
                    GoTo_(root, WorkPageKeys.申請内容の選択等)
                    Dim page = root.ActiveWorkPage.WorkPageForm
-                   Find(Of Button)(page, "_evaluationAllCheckButton").PerformClick()
                    Dim box = Find(Of CheckBox)(page, "_dwelling8_1")
-                   box.Checked = True
+                   Find(Of Button)(page, "_evaluationAllCheckButton").PerformClick()
+                   Assert.True(box.Checked)
                    root.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.等級8_1, "2")
-                   box.Checked = False
+                   Find(Of Button)(page, "_evaluationAllUnCheckButton").PerformClick()
+                   Assert.False(box.Checked)
+                   ' the joined handler of _dwelling8_1 clears its grades
                    Assert.Equal("", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.等級8_1))
-                   root.ActiveWorkPage.StorePage()
-                   Assert.True(root.ActiveDocument.Properties(DocumentIndicationKeys.性能表示項目5_1))
+                   Find(Of Button)(page, "_evaluationAllCheckButton").PerformClick()
+                   Find(Of RadioButton)(page, "_offerNo").Checked = True
+                   Member(Of ToolStripButton)(root.MainWindow, "_modeConstructionToolStripButton").PerformClick()
+                   GoTo_(root, WorkPageKeys.申請内容の選択等)
+                   Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_copyDesignToConst").PerformClick()
+                   Assert.Equal("1", root.ActiveDocument.IndicationConstruction.GetValue(DocumentIndicationKeys.性能表示項目8_1))
                End Sub)
     End Sub
 
     <Fact>
     Public Sub Job6_MeasurementChecksOnLeaving()
-        Dim w = AppRunner.Run(Sub(root, ui)
-                                  GoTo_(root, WorkPageKeys.Home)
-                                  FillHome(root, False)
-                                  GoTo_(root, WorkPageKeys.申請内容の選択等)
-                                  Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_evaluationAllCheckButton").PerformClick()
-                                  Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_offerNo").Checked = True
-                                  GoTo_(root, WorkPageKeys.等級評価方法)
-                                  Assert.Equal(WorkPageKeys.等級評価方法, root.ActiveWorkPage.Key)
-                                  ui.Answer = DialogResult.No   ' 「このまま移動しますか?」に いいえ
-                                  Assert.False(root.ActiveWorkPage.CanLeave())
-                              End Sub)
+        Dim w = RunApp(Sub(root, ui)
+                           FillHome(root, False)
+                           GoTo_(root, WorkPageKeys.申請内容の選択等)
+                           Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_evaluationAllCheckButton").PerformClick()
+                           Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_offerNo").Checked = True
+                           GoTo_(root, WorkPageKeys.等級評価方法)
+                           Assert.Equal(WorkPageKeys.等級評価方法, root.ActiveWorkPage.Key)
+                           ui.Answer = DialogResult.No   ' 「このまま移動しますか?」に いいえ
+                           Assert.False(root.ActiveWorkPage.CanLeave())
+                       End Sub)
         Assert.Contains(w.Messages, Function(m) m.Contains("等級が選択されていない項目があります"))
     End Sub
 
     <Fact>
     Public Sub Job7_UseSituationStoresCertificates()
-        RunApp(Sub(root)
+        RunApp(Sub(root, ui)
                    Dim home = root.ActiveWorkPage.WorkPageForm
                    Find(Of ComboBox)(home, "_applicationDtStyle").SelectedIndex = 0
                    FillHome(root)
@@ -176,7 +200,7 @@ Public Class PagesTests
 
     <Fact>
     Public Sub Job8_ZoomCommandsStepTheScale()
-        RunApp(Sub(root)
+        RunApp(Sub(root, ui)
                    Assert.Equal(1.0, root.MainWindow.ScaleValue)
                    root.Commands.ZoomIn.Click()
                    Assert.Equal(1.1, root.MainWindow.ScaleValue)

@@ -59,7 +59,8 @@ Public Class PersonDialog
     End Sub
 
     Private Sub AddLine(ByVal lines As List(Of String), ByVal caption As String, ByVal value As String)
-        If value IsNot Nothing AndAlso value.Trim.Length > 0 Then
+        ' 空の郵便番号欄は "-" だけになるので除く
+        If value IsNot Nothing AndAlso value.Trim(" "c, "-"c).Length > 0 Then
             lines.Add(caption & "：" & value.Trim)
         End If
     End Sub

@@ -133,15 +133,15 @@ Public Class HomeWorkPage
     End Sub
 
     ''' <summary>
-    ''' 受付番号は入力されている場合のみ桁数と数字を確認する
+    ''' 受付番号は入力できる欄に入力されている場合のみ桁数と数字を確認する
     ''' </summary>
     Public Overrides Function CanLeave() As Boolean
-        If Not IsReceiptNumber(_designReceiptNumber.Text, ZALRETRAConstants.DesignReceiptNumberLength) Then
+        If _designReceiptNumber.Enabled AndAlso Not IsReceiptNumber(_designReceiptNumber.Text, ZALRETRAConstants.DesignReceiptNumberLength) Then
             MessageBox.Show("設計の受付番号は" & ZALRETRAConstants.DesignReceiptNumberLength & "桁の数字を入力してください。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             _designReceiptNumber.Select()
             Return False
         End If
-        If Not IsReceiptNumber(_longTermReceiptNumber.Text, ZALRETRAConstants.LongTermReceiptNumberLength) Then
+        If _longTermReceiptNumber.Enabled AndAlso Not IsReceiptNumber(_longTermReceiptNumber.Text, ZALRETRAConstants.LongTermReceiptNumberLength) Then
             MessageBox.Show("長期の受付番号は" & ZALRETRAConstants.LongTermReceiptNumberLength & "桁の数字を入力してください。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             _longTermReceiptNumber.Select()
             Return False
@@ -158,8 +158,8 @@ Public Class HomeWorkPage
     ''' 申請対象等を文書へ格納し、モードボタンと左のメニューを作り直す
     ''' </summary>
     Private Sub ApplyApplicationTargets()
-        StorePage()
         RefreshEnabled()
+        StorePage()
 
         Dim mode As MainWindow.OperationModeKeys = _root.MainWindow.OperationMode
         ' 現在のモードが無効になった場合はここでモードが切り替わる
