@@ -20,9 +20,9 @@ Public Class DialogsTests
         Return AppRunner.Run(Sub(root, w)
                                  root.Commands.GetWorkPageCommandFromWorkPageKey(WorkPageKeys.Home).Click()
                                  job(root)
-                                 ' closing asks nothing about the test document
-                                 root.ActiveWorkPage.StorePage()
-                                 root.ActiveDocument.Saved = True
+                                 ' the test document is closed without saving
+                                 w.Answer = DialogResult.No
+                                 root.Commands.Close.Click()
                              End Sub, onForm:=onForm)
     End Function
 
