@@ -39,7 +39,7 @@ Public Class AgencySearchCommand
         ' are caught here so a failure is shown to the user and not thrown from Click.
         Try
             'URLを開く
-            System.Diagnostics.Process.Start(sURL)
+            System.Diagnostics.Process.Start("xdg-open", """" & sURL & """") ' Mono の Process.Start(URL) は開けないため xdg-open で開く
         Catch ex As System.Exception
             ' Reset the cursor before the message box so the wait cursor is not left showing over
             ' the dialog.

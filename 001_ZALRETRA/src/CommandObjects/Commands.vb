@@ -355,7 +355,7 @@ Namespace CommandObjects
                 ' Process.Start hands the address to the shell, which opens it in the default
                 ' browser. A failure, such as no registered handler, raises an exception that is
                 ' caught and shown to the user instead of propagating.
-                Diagnostics.Process.Start(url)
+                Diagnostics.Process.Start("xdg-open", """" & url & """") ' Mono の Process.Start(URL) は開けないため xdg-open で開く
             Catch ex As Exception
                 If mainForm IsNot Nothing Then
                     ' The cursor is reset before MessageBox.Show, so the modal message does not

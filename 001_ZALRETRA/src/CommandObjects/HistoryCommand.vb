@@ -21,7 +21,7 @@ Public Class HistoryCommand
         ' Checked first so a missing file shows a warning instead of an exception from
         ' Process.Start.
         If System.IO.File.Exists(fn) Then
-            System.Diagnostics.Process.Start(fn)
+            System.Diagnostics.Process.Start("xdg-open", """" & fn & """") ' Mono の Process.Start(文書) は開けないため xdg-open で開く
         Else
             MessageBox.Show(Root.MainWindow, "修正履歴" + ".txtが見つかりません。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If

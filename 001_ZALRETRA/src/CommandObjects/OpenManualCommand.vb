@@ -23,7 +23,7 @@ Public Class OpenManualCommand : Inherits Command
         Try
             ' A failure to launch, such as a missing file or no associated viewer, is caught and
             ' shown with the full path.
-            System.Diagnostics.Process.Start(fn)
+            System.Diagnostics.Process.Start("xdg-open", """" & fn & """") ' Mono の Process.Start(文書) は開けないため xdg-open で開く
         Catch ex As Exception
             If fm IsNot Nothing Then fm.Cursor = Cursors.Default
             MessageBox.Show("'" & fn & "' を開くことができませんでした。" & Environment.NewLine & Environment.NewLine & ex.Message, System.Windows.Forms.Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

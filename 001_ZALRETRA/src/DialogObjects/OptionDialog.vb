@@ -42,7 +42,7 @@ Public Class OptionDialog
         _personNameTextBox.Text = Root.AppConfig.PersonName
 
         txtGenOld.Text = Root.AppConfig.GenOld
-        dtpGenDt.Text = Root.AppConfig.GenDt
+        dtpGenDt.Value = Date.Parse(Root.AppConfig.GenDt) ' Mono の Text 設定は表示書式でしか解析しないため Value に設定
         txtGenNew.Text = Root.AppConfig.GenNew
 
     End Sub

@@ -55,6 +55,9 @@ Partial Public Class frmNinsyouTouroku
     '------------------------------
     Private giRow As Integer = 0                'コピー行
 
+    ' 最後に離れた行 (Mono は RowEnter を現在行の移動後に発生させるため、RowLeave で記録)
+    Private m_iLeftRow As Integer = -1
+
 
     ''' <summary>コンストラクタ</summary>
     ''' <remarks>引数に渡されたオブジェクトはこのクラス内でnewしてはいけない</remarks>
@@ -557,6 +560,12 @@ Partial Public Class frmNinsyouTouroku
         AddHandler Me.DataGridView6.RowEnter, AddressOf Me.DataGridView_RowEnter
         AddHandler Me.DataGridView7.RowEnter, AddressOf Me.DataGridView_RowEnter
         AddHandler Me.DataGridView8.RowEnter, AddressOf Me.DataGridView_RowEnter
+        AddHandler Me.dgvHyouka.RowLeave, AddressOf Me.DataGridView_RowLeave
+        AddHandler Me.DataGridView4.RowLeave, AddressOf Me.DataGridView_RowLeave
+        AddHandler Me.DataGridView5.RowLeave, AddressOf Me.DataGridView_RowLeave
+        AddHandler Me.DataGridView6.RowLeave, AddressOf Me.DataGridView_RowLeave
+        AddHandler Me.DataGridView7.RowLeave, AddressOf Me.DataGridView_RowLeave
+        AddHandler Me.DataGridView8.RowLeave, AddressOf Me.DataGridView_RowLeave
         AddHandler Me.dgvHyouka.RowsAdded, AddressOf Me.DataGridView_RowsAdded
         AddHandler Me.DataGridView4.RowsAdded, AddressOf Me.DataGridView_RowsAdded
         AddHandler Me.DataGridView5.RowsAdded, AddressOf Me.DataGridView_RowsAdded
@@ -714,7 +723,7 @@ Partial Public Class frmNinsyouTouroku
         ' saved or redrawn.
         If IsNothing(sender.CurrentRow) = False Then
 
-            If sender.CurrentRow.Index = e.RowIndex Then
+            If m_iLeftRow = e.RowIndex Then
                 Return
             End If
 
@@ -724,8 +733,7 @@ Partial Public Class frmNinsyouTouroku
             bNoChk = True
 
             'add 2015/05/01
-            'テキスト取得
-            RegsNinsyou()
+            'テキスト取得 (離れた行へは DataGridView_RowLeave で取得済み)
 
             If TabControl1.SelectedIndex = 0 Then
 
@@ -738,6 +746,20 @@ Partial Public Class frmNinsyouTouroku
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the shown details for the row being left while it is still the current row (Mono
+    ''' moves CurrentRow before RowEnter). Programmatic refills (bNoChk) and a grid of the other
+    ''' tab store nothing.
+    ''' </summary>
+    Private Sub DataGridView_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        If bNoChk = False AndAlso IsNothing(sender.CurrentRow) = False AndAlso (sender Is dgvHyouka) = (TabControl1.SelectedIndex = 0) Then
+            bNoChk = True
+            RegsNinsyou()
+            bNoChk = False
+        End If
+        m_iLeftRow = e.RowIndex
     End Sub
 
     Private Sub DataGridView_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs)
