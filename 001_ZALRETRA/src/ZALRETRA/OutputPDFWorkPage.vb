@@ -745,7 +745,7 @@ Public Class OutputPDFWorkPage
                 If _openPDFCheckBox.Checked Then
                     If IO.File.Exists(staticPDFPath) Then
                         Try
-                            System.Diagnostics.Process.Start(staticPDFPath)
+                            System.Diagnostics.Process.Start("xdg-open", """" & staticPDFPath & """") ' Mono の Process.Start(文書) は開けないため xdg-open で開く
                         Catch ex As Exception
                             MessageBox.Show("'" & staticPDFPath & "' を開くことができませんでした。" & _
                                                Environment.NewLine & _
