@@ -5,75 +5,13 @@ Namespace Belsara.BaseCollections
     ''' </summary>
     <Serializable()> Public MustInherit Class CountKeyCollectionBase(Of TCollection As CountKeyCollectionBase(Of TCollection, TItem), _
                                                                          TItem As CountKeyObjectItemBase(Of TCollection, TItem))
-        Implements IEnumerable(Of TItem), IDisposable
+        Inherits KeyItemCollectionBase(Of Integer, TItem)
 
-        Protected _items As New List(Of TItem)
         ''' <summary>次に作成するアイテムのキー</summary>
         Protected _newKey As Integer = 1
-        Protected _disposed As Boolean = False
-        Protected _objectCreateItemArgs As ObjectCreateItemArgs = Nothing
 
-        Public Sub New()
-            _objectCreateItemArgs = New ObjectCreateItemArgs(GetType(TItem))
-        End Sub
-
-#Region "Dispose"
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Dispose(True)
-            GC.SuppressFinalize(Me)
-        End Sub
-
-        ''' <summary>
-        ''' 一覧を空にする。アイテム自体の破棄は各アイテムの Close/Dispose で行う。
-        ''' </summary>
-        Protected Overridable Sub Dispose(ByVal disposing As Boolean)
-            If Not _disposed Then
-                _items.Clear()
-                _disposed = True
-            End If
-        End Sub
-#End Region
-
-        ''' <summary>作成するアイテムの型</summary>
-        Public ReadOnly Property ItemType() As Type
-            Get
-                Return _objectCreateItemArgs.ItemType
-            End Get
-        End Property
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return _items.Count
-            End Get
-        End Property
-
-        ''' <summary>キーで検索する。無い場合は Nothing</summary>
-        Default Public ReadOnly Property Item(ByVal key As Integer) As TItem
-            Get
-                For Each i As TItem In _items
-                    If i.Key = key Then Return i
-                Next
-                Return Nothing
-            End Get
-        End Property
-
-        ''' <summary>位置で取得する</summary>
-        Public ReadOnly Property ItemAt(ByVal index As Integer) As TItem
-            Get
-                Return _items(index)
-            End Get
-        End Property
-
-        Public Function ContainsKey(ByVal key As Integer) As Boolean
-            Return Me.Item(key) IsNot Nothing
-        End Function
-
-        Public Function Contains(ByVal item As TItem) As Boolean
-            Return _items.Contains(item)
-        End Function
-
-        Public Function IndexOf(ByVal item As TItem) As Integer
-            Return _items.IndexOf(item)
+        Protected Overrides Function KeyOf(ByVal item As TItem) As Integer
+            Return item.Key
         End Function
 
         ''' <summary>
@@ -94,38 +32,6 @@ Namespace Belsara.BaseCollections
                 _newKey = item.Key + 1
             End If
         End Sub
-
-        ''' <summary>
-        ''' 一覧から外す（アイテムは破棄しない）。一覧に無い時は False
-        ''' </summary>
-        Public Overridable Function Remove(ByVal item As TItem) As Boolean
-            Return _items.Remove(item)
-        End Function
-
-        ''' <summary>一覧を空にする（アイテムは破棄しない）</summary>
-        Public Overridable Sub Clear()
-            _items.Clear()
-        End Sub
-
-        ''' <summary>
-        ''' アイテムを作成する。既定では args の型の (コレクション, キー) コンストラクタを呼ぶ。
-        ''' </summary>
-        Protected Overridable Function CreateItem(ByVal key As Integer, ByVal args As ObjectCreateItemArgs) As Object
-            Return Activator.CreateInstance(args.ItemType, New Object() {Me, key})
-        End Function
-
-        ''' <summary>アイテムの破棄時に一覧から外す</summary>
-        Friend Sub DetachItem(ByVal item As TItem)
-            _items.Remove(item)
-        End Sub
-
-        Public Function GetEnumerator() As IEnumerator(Of TItem) Implements IEnumerable(Of TItem).GetEnumerator
-            Return _items.GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorObject() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _items.GetEnumerator()
-        End Function
 
     End Class
 
