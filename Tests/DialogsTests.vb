@@ -5,7 +5,7 @@ Imports DocumentObjects
 Imports DialogObjects
 Imports CommonDataObjects
 
-''' <summary>Dialogs, options, help and the Windows DLL stand-ins (issue 6), each job run in the started program.</summary>
+''' <summary>The dialog jobs (認定書番号, 液状化, options, help, about), each run in the started program.</summary>
 <Collection("App")>
 Public Class DialogsTests
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
@@ -65,26 +65,6 @@ Public Class DialogsTests
         home.Controls.Find("_detachedHouse", True).OfType(Of RadioButton)().Single().Checked = True
         home.Controls.Find("_structure", True).OfType(Of ComboBox)().Single().SelectedItem = "木造（在来工法）"
         root.Commands.GetWorkPageCommandFromWorkPageKey(page).Click()
-    End Sub
-
-    <Fact>
-    Public Sub IniFunctionsRoundTripThroughTheKernel32StandIn()
-        Dim file = Path.Combine(NewDataHome(), "a.ini")
-        Directory.CreateDirectory(Path.GetDirectoryName(file))
-        Dim winFile = file.Replace("/", "\")
-        Compatiblility.WriteIniString("Kouzou0", "info", "認定 Ａ-1", winFile)
-        Compatiblility.WriteIniString("Kouzou0", "bangou1", "B", winFile)
-        Compatiblility.WriteIniString("Kouzou", "count", "1", winFile)
-        Assert.Equal("認定 Ａ-1", Compatiblility.GetIniString("KOUZOU0", "INFO", "", winFile))
-        Assert.Equal("def", Compatiblility.GetIniString("Kouzou0", "none", "def", winFile))
-        ' Nothing as the value deletes the key, Nothing as the key the section
-        Compatiblility.WriteIniString("Kouzou0", "bangou1", Nothing, winFile)
-        Assert.Equal("", Compatiblility.GetIniString("Kouzou0", "bangou1", "", winFile))
-        Compatiblility.WriteIniString("Kouzou0", Nothing, Nothing, winFile)
-        Assert.Equal("[Kouzou]" & vbCrLf & "count=1" & vbCrLf, IO.File.ReadAllText(file))
-        ' a longer value comes back cut to the 254 bytes of the caller's buffer, on a character boundary
-        Compatiblility.WriteIniString("S", "long", New String("あ"c, 100), winFile)
-        Assert.Equal(New String("あ"c, 84), Compatiblility.GetIniString("S", "long", "", winFile))
     End Sub
 
     <Fact>

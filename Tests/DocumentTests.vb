@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports ZALRETRA
 Imports DocumentObjects
 
-''' <summary>The document jobs (issue 4): new, open, save, rebuild from an application XML, output, change, imports.</summary>
+''' <summary>The document jobs: new, open, save, rebuild from an application XML, output, change, imports.</summary>
 <Collection("App")>
 Public Class DocumentTests
 

@@ -5,7 +5,7 @@ Imports OfficeOpenXml
 Imports ZALRETRA
 
 ''' <summary>
-''' 建設評価用ファイル出力 (issue 7): 建設評価モードで 結果出力 > 建設評価用ファイル出力 のページを開き、
+''' 建設評価用ファイル出力: 建設評価モードで 結果出力 > 建設評価用ファイル出力 のページを開き、
 ''' 帳票に印を付けて出力ボタンを押す。書かれた .xlsx を EPPlus で読み返す。
 ''' </summary>
 <Collection("App")>

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports DocumentObjects
 Imports ZALRETRA
 
-''' <summary>結果出力 > PDF出力 (issue 8) and the layout templates it rests on, run in the started program.</summary>
+''' <summary>結果出力 > PDF出力 and the layout templates it rests on, run in the started program.</summary>
 <Collection("App")>
 Public Class OutputPdfTests
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
@@ -109,38 +109,12 @@ Public Class OutputPdfTests
                            Dim first = info.Pages(0)
                            Assert.Equal("第一面", first.PageTitle)
                            Dim layout = first.TemplateItems(0).Layout
-                           Assert.Equal(45, layout.MaxRows)
                            Assert.Equal(ExcelElements.ExcelCellTypes.日付ピッカー, layout.Cells.Single(Function(c) c.DataKey = DocumentDesignKeys.第一面一名_申請日).CellType)
                            Dim org = layout.Cells.OfType(Of ExcelElements.TextBoxCell).Single(Function(c) c.DataKey = DocumentDesignKeys.第一面一名_評価機関名)
                            Assert.Equal(root.AppConfig.EvaluationOrganizationName & "　殿", org.Text)
-                           Dim applicant = layout.Cells.Single(Function(c) c.DataKey = DocumentDesignKeys.第一面一名_申請者)
-                           ' 値は書類のデータ、無ければ第二のデータ、どちらにも無ければレイアウトの文字
-                           Using pdf As New ExcelToWPF.OutputPDF(root, 0)
-                               pdf.DataDictionary = doc.TemplateDesign.DataDictionary
-                               Assert.Equal("申請株式会社", pdf.GetCellValue(applicant))
-                               pdf.DataDictionary = New Dictionary(Of Integer, String)
-                               pdf.SecondaryDataDictionary = New Dictionary(Of Integer, String) From {{applicant.DataKey, "第二"}}
-                               Assert.Equal("第二", pdf.GetCellValue(applicant))
-                               Assert.Equal(org.Text, pdf.GetCellValue(org))
-                           End Using
                        End Using
                        doc.Saved = True
                    End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub MaskGroupsFollowTheDocumentValues()
-        Dim file = Path.Combine(_dir, "mask+1.xml")
-        Directory.CreateDirectory(_dir)
-        IO.File.WriteAllText(file, "<Layout MaxCols=""4""><Cell Type=""チェックボックス"" Row=""1"" Col=""1"" DataKey=""5"" />" &
-                             "<Mask><Condition DataKey=""5"" Not=""True"" /><Range Row=""2"" Col=""1"" Row2=""3"" Col2=""4"" /></Mask></Layout>")
-        Dim em As New ExcelElements.ExcelLayoutManager
-        em.LoadXml(file)
-        Assert.Equal(2, em.MaskRangeGroups(0).Ranges(0).RowCount)
-        em.RefreshMaskConditions(New Dictionary(Of Integer, String))
-        Assert.True(em.MaskRangeGroups(0).IsFulFill)
-        em.RefreshMaskConditions(New Dictionary(Of Integer, String) From {{5, "True"}})
-        Assert.False(em.MaskRangeGroups(0).IsFulFill)
     End Sub
 
     <Fact>

@@ -4,7 +4,7 @@ Imports ZALRETRA
 Imports DocumentObjects
 Imports CommonDataObjects
 
-''' <summary>The data-entry pages and navigation (issue 5), each job run in the started program.</summary>
+''' <summary>The data-entry pages and navigation, each job run in the started program.</summary>
 <Collection("App")>
 Public Class PagesTests
 

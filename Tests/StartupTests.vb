@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports ZALRETRA
 Imports CommonDataObjects
 
-''' <summary>The start and exit jobs (issue 3): first screen, settings and common data written at exit and read back, a common data file that cannot be loaded.</summary>
+''' <summary>The start and exit jobs: first screen, settings and common data written at exit and read back, a common data file that cannot be loaded.</summary>
 <Collection("App")>
 Public Class StartupTests
 
@@ -11,11 +11,6 @@ Public Class StartupTests
     ''' <summary>Per-user folder of the program (LocalApplicationData\ZALRETRA) under a fresh XDG_DATA_HOME.</summary>
     Private Function UserFolder() As String
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", _dataHome)
-        ' xunit shadow-copies App.exe: the native stand-ins (user32 GetWindowPlacement at exit) must sit beside the copy.
-        Dim appDir = Path.GetDirectoryName(GetType(Root).Assembly.Location)
-        For Each so In Directory.GetFiles(Environment.CurrentDirectory, "lib*stub.so")
-            If Not File.Exists(Path.Combine(appDir, Path.GetFileName(so))) Then File.Copy(so, Path.Combine(appDir, Path.GetFileName(so)))
-        Next
         Return Path.Combine(_dataHome, "ZALRETRA")
     End Function
 
