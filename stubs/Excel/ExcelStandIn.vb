@@ -488,10 +488,7 @@ Namespace ExcelStandIn
         End Sub
 
         ''' <summary>OLE カラー(Excel の Color と同じ)。</summary>
-        Public Property Color As Integer
-            Get
-                Return ColorTranslator.ToOle(ColorTranslator.FromHtml("#" & _cells.Style.Fill.BackgroundColor.Rgb.Substring(2)))
-            End Get
+        Public WriteOnly Property Color As Integer
             Set(ByVal value As Integer)
                 _cells.Style.Fill.PatternType = ExcelFillStyle.Solid
                 _cells.Style.Fill.BackgroundColor.SetColor(ColorTranslator.FromOle(value))

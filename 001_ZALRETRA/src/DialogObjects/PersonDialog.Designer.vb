@@ -26,7 +26,6 @@ Partial Class PersonDialog
         Me._selectButton = New System.Windows.Forms.Button()
         Me._addButton = New System.Windows.Forms.Button()
         Me._overwriteButton = New System.Windows.Forms.Button()
-        Me._deleteButton = New System.Windows.Forms.Button()
         Me._closeButton = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
@@ -76,15 +75,6 @@ Partial Class PersonDialog
         Me._overwriteButton.Text = "上書き登録"
         Me._overwriteButton.UseVisualStyleBackColor = True
         '
-        '_deleteButton
-        '
-        Me._deleteButton.Location = New System.Drawing.Point(384, 70)
-        Me._deleteButton.Name = "_deleteButton"
-        Me._deleteButton.Size = New System.Drawing.Size(90, 23)
-        Me._deleteButton.TabIndex = 5
-        Me._deleteButton.Text = "削除"
-        Me._deleteButton.UseVisualStyleBackColor = True
-        '
         '_closeButton
         '
         Me._closeButton.Location = New System.Drawing.Point(384, 317)
@@ -101,7 +91,6 @@ Partial Class PersonDialog
         Me.CancelButton = Me._closeButton
         Me.ClientSize = New System.Drawing.Size(486, 352)
         Me.Controls.Add(Me._closeButton)
-        Me.Controls.Add(Me._deleteButton)
         Me.Controls.Add(Me._overwriteButton)
         Me.Controls.Add(Me._addButton)
         Me.Controls.Add(Me._selectButton)
@@ -123,7 +112,6 @@ Partial Class PersonDialog
     Friend WithEvents _selectButton As System.Windows.Forms.Button
     Friend WithEvents _addButton As System.Windows.Forms.Button
     Friend WithEvents _overwriteButton As System.Windows.Forms.Button
-    Friend WithEvents _deleteButton As System.Windows.Forms.Button
     Friend WithEvents _closeButton As System.Windows.Forms.Button
 End Class
 End Namespace

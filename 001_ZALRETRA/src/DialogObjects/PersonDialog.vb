@@ -102,12 +102,6 @@ Public Class PersonDialog
 
 #Region " Control Event "
 
-    Private Sub PersonDialog_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If _mode = ReferenceModes.登録 Then
-            SetInputArea(ResultSet)
-        End If
-    End Sub
-
     Private Sub _companyList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles _companyList.SelectedIndexChanged
         ' 参照では選んだ内容を表示する(登録では登録する内容のまま)
         If _mode = ReferenceModes.参照 AndAlso _companyList.SelectedIndex >= 0 Then
@@ -133,7 +127,7 @@ Public Class PersonDialog
     Private Sub _addButton_Click(sender As Object, e As EventArgs) Handles _addButton.Click
         If Not CanRegister() Then Return
         If _entries.Count >= Root.CommonData.RegisteredCompanies.MaxRecordOfType Then
-            MessageBox.Show("登録できるのは" & Root.CommonData.RegisteredCompanies.MaxRecordOfType & "件までです。不要な登録内容を削除してください。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("登録できるのは" & Root.CommonData.RegisteredCompanies.MaxRecordOfType & "件までです。不要な登録内容を選んで上書き登録してください。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return
         End If
 
@@ -169,18 +163,6 @@ Public Class PersonDialog
 
         Me.DialogResult = DialogResult.OK
         Me.Close()
-    End Sub
-
-    Private Sub _deleteButton_Click(sender As Object, e As EventArgs) Handles _deleteButton.Click
-        Dim entry As RegisteredCompany = SelectedEntry
-        If entry Is Nothing Then Return
-        If MessageBox.Show("選択した登録内容を削除しますか?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-            Root.CommonData.RegisteredCompanies.Remove(entry)
-            Root.CommonData.Save()
-            RefreshList()
-            _inputArea.Text = ""
-            If _mode = ReferenceModes.登録 Then SetInputArea(ResultSet)
-        End If
     End Sub
 
     Private Sub _closeButton_Click(sender As Object, e As EventArgs) Handles _closeButton.Click

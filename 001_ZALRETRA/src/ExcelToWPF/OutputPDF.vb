@@ -189,7 +189,7 @@ Namespace ExcelToWPF
         End Sub
 
         ''' <summary>セルに表示する値（データにあればデータ、無ければレイアウトの文字）</summary>
-        Public Function GetCellValue(cell As CellBase) As String
+        Private Function GetCellValue(cell As CellBase) As String
             If cell.DataKey > 0 Then
                 If DataDictionary IsNot Nothing AndAlso DataDictionary.ContainsKey(cell.DataKey) Then
                     Return DataDictionary(cell.DataKey)

@@ -40,56 +40,13 @@ Namespace Belsara.BaseCollections
     ''' </summary>
     <Serializable()> Public MustInherit Class CountKeyObjectItemBase(Of TCollection As CountKeyCollectionBase(Of TCollection, TItem), _
                                                                          TItem As CountKeyObjectItemBase(Of TCollection, TItem))
-        Implements IDisposable
+        Inherits KeyObjectItemBase(Of TCollection, Integer, TItem)
 
-        Protected _ownerCollection As TCollection = Nothing
-        Protected _key As Integer = 0
         Protected _saved As Boolean = True
-        Protected _disposed As Boolean = False
 
         Public Sub New(ByVal ownerCollection As TCollection, ByVal key As Integer)
-            _ownerCollection = ownerCollection
-            _key = key
+            MyBase.New(ownerCollection, key)
         End Sub
-
-#Region "Dispose"
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Dispose(True)
-            GC.SuppressFinalize(Me)
-        End Sub
-
-        ''' <summary>
-        ''' 所属コレクションの一覧から外す。所属コレクションへの参照は残す。
-        ''' </summary>
-        Protected Overridable Sub Dispose(ByVal disposing As Boolean)
-            If Not _disposed Then
-                If _ownerCollection IsNot Nothing Then
-                    _ownerCollection.DetachItem(CType(Me, TItem))
-                End If
-                _disposed = True
-            End If
-        End Sub
-#End Region
-
-        Public ReadOnly Property OwnerCollection() As TCollection
-            Get
-                Return _ownerCollection
-            End Get
-        End Property
-
-        Public ReadOnly Property Key() As Integer
-            Get
-                Return _key
-            End Get
-        End Property
-
-        ''' <summary>所属コレクション内の位置（無い場合 -1）</summary>
-        Public ReadOnly Property IndexOf() As Integer
-            Get
-                If _ownerCollection Is Nothing Then Return -1
-                Return _ownerCollection.IndexOf(CType(Me, TItem))
-            End Get
-        End Property
 
         ''' <summary>保存済みかどうか</summary>
         Public Overridable Property Saved() As Boolean

@@ -109,4 +109,62 @@ Namespace Belsara.BaseCollections
         End Function
 
     End Class
+
+    ''' <summary>
+    ''' KeyItemCollectionBase のアイテムに共通の基底クラス（所属コレクション、キー、破棄）。
+    ''' </summary>
+    <Serializable()> Public MustInherit Class KeyObjectItemBase(Of TCollection As KeyItemCollectionBase(Of TKey, TItem), _
+                                                                    TKey, _
+                                                                    TItem As KeyObjectItemBase(Of TCollection, TKey, TItem))
+        Implements IDisposable
+
+        Protected _ownerCollection As TCollection = Nothing
+        Protected _key As TKey
+        Protected _disposed As Boolean = False
+
+        Public Sub New(ByVal ownerCollection As TCollection, ByVal key As TKey)
+            _ownerCollection = ownerCollection
+            _key = key
+        End Sub
+
+#Region "Dispose"
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Dispose(True)
+            GC.SuppressFinalize(Me)
+        End Sub
+
+        ''' <summary>
+        ''' 所属コレクションの一覧から外す。所属コレクションへの参照は残す。
+        ''' </summary>
+        Protected Overridable Sub Dispose(ByVal disposing As Boolean)
+            If Not _disposed Then
+                If _ownerCollection IsNot Nothing Then
+                    _ownerCollection.DetachItem(CType(Me, TItem))
+                End If
+                _disposed = True
+            End If
+        End Sub
+#End Region
+
+        Public ReadOnly Property OwnerCollection() As TCollection
+            Get
+                Return _ownerCollection
+            End Get
+        End Property
+
+        Public ReadOnly Property Key() As TKey
+            Get
+                Return _key
+            End Get
+        End Property
+
+        ''' <summary>所属コレクション内の位置（無い場合 -1）</summary>
+        Public ReadOnly Property IndexOf() As Integer
+            Get
+                If _ownerCollection Is Nothing Then Return -1
+                Return _ownerCollection.IndexOf(CType(Me, TItem))
+            End Get
+        End Property
+
+    End Class
 End Namespace

@@ -12,10 +12,7 @@ Namespace Izumi.ExcelLateBinding
         End Sub
 
         ''' <summary>塗りつぶしの色(Excel には OLE カラーで渡す)。</summary>
-        Public Property Color As Color
-            Get
-                Return ColorTranslator.FromOle(CInt(_excelObject.Color))
-            End Get
+        Public WriteOnly Property Color As Color
             Set(ByVal value As Color)
                 _excelObject.Color = ColorTranslator.ToOle(value)
             End Set
