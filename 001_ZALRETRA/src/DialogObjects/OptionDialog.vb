@@ -70,7 +70,7 @@ Public Class OptionDialog
 
         Root.AppConfig.GenOld = txtGenOld.Text
         ' The date is stored as a short date string in the current culture. LoadDatas reads it
-        ' back through dtpGenDt.Text.
+        ' back with Date.Parse into dtpGenDt.Value.
         Root.AppConfig.GenDt = dtpGenDt.Value.ToShortDateString
         Root.AppConfig.GenNew = txtGenNew.Text
 
