@@ -201,7 +201,7 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub Job4_HelpItemsOpenTheirUrlOrFileAndAMissingFileIsReported()
-        ' a stand-in opener on PATH records what Mono's Process.Start hands to xdg-open
+        ' the help items start xdg-open, which returns at once; a stand-in first on PATH records its argument
         Dim bin = NewDataHome()
         Directory.CreateDirectory(bin)
         Dim log = Path.Combine(bin, "opened.txt")

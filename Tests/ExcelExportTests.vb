@@ -51,13 +51,13 @@ Public Class ExcelExportTests
         GoTo_(rt, WorkPageKeys.建設_エクセル出力)
     End Sub
 
-    ''' <summary>名前が forms の帳票にだけ印を付け、フォルダを開かないようにして出力ボタンを押す。帳票の一覧を返す。</summary>
+    ''' <summary>名前が forms の帳票にだけ印を付け、フォルダを開く印は既定 (付いている) のまま出力ボタンを押す。帳票の一覧を返す。</summary>
     Private Function Export(rt As Root, ParamArray forms() As String) As String()
         Dim nodes = Find(Of TreeView)(rt, "_itemTree").Nodes(0).Nodes.Cast(Of TreeNode)().ToArray()
         For Each node In nodes
             node.Checked = forms.Contains(node.Text)
         Next
-        Find(Of CheckBox)(rt, "_openOutputFolderCheckBox").Checked = False
+        Assert.True(Find(Of CheckBox)(rt, "_openOutputFolderCheckBox").Checked)
         Assert.Equal(Dir, Find(Of TextBox)(rt, "_exportFolderPathTextBox").Text)
         Find(Of Button)(rt, "_exportButton").PerformClick()
         Return nodes.Select(Function(n) n.Text).ToArray()
@@ -72,13 +72,32 @@ Public Class ExcelExportTests
     <Fact>
     Public Sub Job1_ExportWritesEachCheckedFormWithDocumentValues()
         Dim all = {"施工状況報告書", "施工状況報告書(混構造)", "検査対象工程完了通知", "変更申告書", "申請者等変更届"}
-        Dim w = AppRunner.Run(Sub(rt, ww)
+        ' 出力のあとフォルダは xdg-open に渡る: PATH の先頭に置いた代わりの xdg-open が引数を書き留める
+        Dim bin = Path.Combine(Dir, "bin"), log = Path.Combine(Dir, "opened.txt")
+        Directory.CreateDirectory(bin)
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & log & """" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
+        Dim oldPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & oldPath)
+        Dim w As UiWatcher
+        Try
+            w = AppRunner.Run(Sub(rt, ww)
                                   OpenExportPage(rt, "ＲＣ造（一般）")
                                   Assert.Equal(all, Export(rt, all))
                                   Assert.Equal({"出力が完了しました。"}, ww.Messages)
                                   ' 既にあるファイルは上書きを尋ねる (Yes で上書き)
                                   Export(rt, "変更申告書")
+                                  ' フォルダを開いたあともプログラムは動いている
+                                  Assert.True(rt.MainWindow.Visible)
                               End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+        End Try
+        For i = 1 To 50
+            If File.Exists(log) AndAlso File.ReadAllLines(log).Length >= 2 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal({Dir, Dir}, File.ReadAllLines(log))
         Assert.Contains(w.Messages, Function(m) m.Contains("変更申告書_テスト邸.xlsx") AndAlso m.Contains("上書きしますか"))
         Assert.Equal("テスト邸", Cell("変更申告書", "変更申告書", "C9"))
         Assert.Equal("施工次郎", Cell("変更申告書", "変更申告書", "C11"))

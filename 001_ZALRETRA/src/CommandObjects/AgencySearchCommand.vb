@@ -35,8 +35,8 @@ Public Class AgencySearchCommand
         End If
         'URL
         Const sURL As String = "http://www.hyoukakyoukai.or.jp/chouki/gyosei.php"
-        ' Process.Start passes the URL to the shell, which opens it in the default browser. Errors
-        ' are caught here so a failure is shown to the user and not thrown from Click.
+        ' Process.Start starts xdg-open, which passes the URL to the default browser and returns at
+        ' once. A failure to start xdg-open is caught here, shown to the user and not thrown from Click.
         Try
             'URLを開く
             System.Diagnostics.Process.Start("xdg-open", """" & sURL & """") ' Mono の Process.Start(URL) は開けないため xdg-open で開く

@@ -352,9 +352,9 @@ Namespace CommandObjects
             End If
             Dim url As String = "http://www.housing-review.example/"
             Try
-                ' Process.Start hands the address to the shell, which opens it in the default
-                ' browser. A failure, such as no registered handler, raises an exception that is
-                ' caught and shown to the user instead of propagating.
+                ' Process.Start starts xdg-open, which hands the address to the default browser and
+                ' returns at once. Only a failure to start xdg-open (not installed) raises an
+                ' exception, which is caught and shown; a browser that cannot open it is not reported.
                 Diagnostics.Process.Start("xdg-open", """" & url & """") ' Mono の Process.Start(URL) は開けないため xdg-open で開く
             Catch ex As Exception
                 If mainForm IsNot Nothing Then

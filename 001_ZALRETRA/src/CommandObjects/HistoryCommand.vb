@@ -18,8 +18,8 @@ Public Class HistoryCommand
         ' The file is looked up beside the executable rather than in the working directory, so the
         ' location does not depend on how the program was started.
         fn = System.IO.Path.Combine(Application.StartupPath, fn)
-        ' Checked first so a missing file shows a warning instead of an exception from
-        ' Process.Start.
+        ' Checked first so a missing file shows a warning; xdg-open returns at once and would
+        ' report nothing.
         If System.IO.File.Exists(fn) Then
             System.Diagnostics.Process.Start("xdg-open", """" & fn & """") ' Mono の Process.Start(文書) は開けないため xdg-open で開く
         Else

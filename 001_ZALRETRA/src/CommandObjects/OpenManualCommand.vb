@@ -21,8 +21,8 @@ Public Class OpenManualCommand : Inherits Command
         Dim fn As String = "性能評価申請書作成ツール(戸建住宅等)マニュアル.pdf"
         fn = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, fn)
         Try
-            ' A failure to launch, such as a missing file or no associated viewer, is caught and
-            ' shown with the full path.
+            ' xdg-open returns at once, so a missing file or no associated viewer is not reported here;
+            ' only a failure to start xdg-open is caught and shown with the full path.
             System.Diagnostics.Process.Start("xdg-open", """" & fn & """") ' Mono の Process.Start(文書) は開けないため xdg-open で開く
         Catch ex As Exception
             If fm IsNot Nothing Then fm.Cursor = Cursors.Default

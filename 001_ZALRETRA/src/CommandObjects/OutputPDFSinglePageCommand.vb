@@ -121,10 +121,11 @@ Public Class OutputPDFSinglePageCommand : Inherits Command
                 _outputPdf.WriteHeaderFooter(hf)
                 _outputPdf.EndOutputPDF()
                 If System.IO.File.Exists(pdfpath) Then
-                    ' This has its own handler so that a failure to open the finished PDF reports
-                    ' the path, separately from export errors.
+                    ' This has its own handler so that a failure to start xdg-open reports the path,
+                    ' separately from export errors. xdg-open returns at once; a PDF it cannot open
+                    ' is not reported here.
                     Try
-                        System.Diagnostics.Process.Start(pdfpath)
+                        System.Diagnostics.Process.Start("xdg-open", """" & pdfpath & """") ' Mono の Process.Start(文書) は開けないため xdg-open で開く
                     Catch ex As Exception
                         MessageBox.Show("'" & pdfpath & "' を開くことができませんでした。" & Environment.NewLine & Environment.NewLine & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try

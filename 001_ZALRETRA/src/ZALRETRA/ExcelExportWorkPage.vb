@@ -162,8 +162,8 @@ Public Class ExcelExportWorkPage
                     ' Inserts "(混構造)" before the underscore, e.g. "施工状況報告書(混構造)_A.xlsx".
                     excelFilePath = IO.Path.Combine(Me._exportFolderPathTextBox.Text, docment.Text & "(混構造)_" & subjectName & IO.Path.GetExtension(docment.TemplateFileName))
                 End If
-                ' Holds the last document's path even if writing it failed. Explorer later selects
-                ' this file.
+                ' Holds the last document's path even if writing it failed. Its folder is opened
+                ' later.
                 excelFileName = excelFilePath
                 If IO.File.Exists(excelFilePath) = True Then
                     ' The default button is No. Yes overwrites, No asks for another name, and
@@ -260,34 +260,9 @@ Public Class ExcelExportWorkPage
 
                 If Me._openOutputFolderCheckBox.Checked = True Then
 
-                    Dim sh As Object = Nothing
-                    '32-bit版から64-bit版への変更に伴う互換性対応
-                    sh = GetObject("new:9BA05972-F6A8-11CF-A442-00A0C90A8F39")
-
-                    '開いているエクスプローラーにすでにこのフォルダが開かれているか検査する
-                    Dim hasOpened As Boolean = False
-                    For i As Integer = 0 To CInt(sh.Count - 1)
-                        Dim wd As Object = Nothing
-                        Try
-                            wd = sh.Item(i)
-                            If CStr(wd.FullName).EndsWith("Explorer.EXE", StringComparison.InvariantCultureIgnoreCase) Then
-                                ' Under Option Compare Text this = ignores case. Any other
-                                ' difference, such as a trailing backslash, counts as not open,
-                                ' and a new window is started.
-                                If New Uri(wd.LocationURL).ToString().Replace("file:///", "").Replace("/", "\") = Me._exportFolderPathTextBox.Text Then
-                                    hasOpened = True
-                                    Exit For
-                                End If
-                            End If
-                        Catch ex As Exception
-                            '何もしない
-                        End Try
-                    Next
-
-                    If hasOpened = False Then
-                        ' Opens the folder with the last written file selected.
-                        System.Diagnostics.Process.Start("EXPLORER.EXE", "/select," & excelFileName)
-                    End If
+                    ' Mono には Windows のシェル (GetObject("new:…") のウィンドウ一覧、EXPLORER.EXE /select) がないため、
+                    ' 既に開いているかの検査とファイルの選択はせず、最後のファイルのフォルダを xdg-open で開く
+                    System.Diagnostics.Process.Start("xdg-open", """" & IO.Path.GetDirectoryName(excelFileName) & """")
 
                 End If
             End If

@@ -275,7 +275,7 @@ Public Class OutputXMLWorkPage
 
                     If _openOutputFolderCheckBox.Checked Then
                         ' Opens the containing folder, not the file itself.
-                        Process.Start(IO.Path.GetDirectoryName(ExportFolderPath))
+                        Process.Start("xdg-open", """" & IO.Path.GetDirectoryName(ExportFolderPath) & """") ' Mono の Process.Start(フォルダ) は開けないため xdg-open で開く
                     End If
 
 
