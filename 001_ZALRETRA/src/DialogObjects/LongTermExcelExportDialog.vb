@@ -450,8 +450,8 @@ Public Class LongTermExcelExportDialog
 
             'フォルダを開く
             If _openOutputFolderCheckBox.Checked Then
-                ' Starting a process on a folder path opens it in Explorer.
-                System.Diagnostics.Process.Start(System.IO.Path.GetDirectoryName(sampleFilePath))
+                ' xdg-open hands the folder to the desktop's file manager.
+                System.Diagnostics.Process.Start("xdg-open", """" & System.IO.Path.GetDirectoryName(sampleFilePath) & """") ' Mono の Process.Start(フォルダ) は開けないため xdg-open で開く
             End If
 
 
