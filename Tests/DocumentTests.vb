@@ -169,14 +169,12 @@ Public Class DocumentTests
                 FillHome(rt)
                 rt.Commands.SaveAs.Click()
                 Mode(rt, "_modeDesignToolStripButton")
-                ' as the 等級評価方法 page stores it (the reader needs one 評価方法 at least)
-                rt.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.評価方法1_1, "1010")
+                ' written before 等級・評価方法 is filled
                 Dim xml = OutputXml(rt)
                 Assert.True(rt.MainWindow.OpenDocument(xml, False))
                 With rt.ActiveDocument
                     Assert.Equal("", .FilePath)
                     Assert.Equal("出力邸", .Properties.SubjectName)
-                    Assert.Equal("1010", .Mearsurement.GetValue(DocumentMeasurementKeys.評価方法1_1))
                 End With
                 rt.Commands.Save.Click()
                 Assert.Equal(NewPath("job4-rebuilt.zalretra"), rt.ActiveDocument.FilePath)

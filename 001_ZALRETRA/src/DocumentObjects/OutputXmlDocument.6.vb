@@ -6,7 +6,7 @@ Imports System.Xml
 Namespace DocumentObjects
     Partial Public Class OutputXmlDocument
         ' 未選択・対象外のときに評価方法の代わりに書く値と、その判定に使う等級コード
-        Private Const C_ErrorNotSelectStringData As String = ""
+        Private Const C_ErrorNotSelectStringData As String = "1000"
         Private Const C_LevelNotConfirmation As Integer = 0
         Private Const C_LevelNotLandElevation As Integer = 91
 
