@@ -182,6 +182,20 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
+    Public Sub ApplicationXmlOfCombinedHouseReadsBackSectionalOwnership()
+        Run(Sub(rt, w)
+                FillHome(rt)
+                Find(Of RadioButton)(rt, "_combinedHouse").Checked = True
+                rt.ActiveWorkPage.StorePage()
+                Mode(rt, "_modeDesignToolStripButton")
+                ' 申請物件概要 (its 区分所有住宅 有 button) holds WPF date fields that Mono cannot load: store what it stores
+                rt.ActiveDocument.Overview.SetValue(DocumentOverviewKeys.区分所有住宅有, "1")
+                Assert.True(rt.MainWindow.OpenDocument(OutputXml(rt), False))
+                Assert.Equal("1", rt.ActiveDocument.Overview.GetValue(DocumentOverviewKeys.区分所有住宅有))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job6_StartModifyCopiesToChangeDocument()
         Dim doc = NewPath("job6.zalretra")
         Dim changed As String = Nothing

@@ -165,10 +165,10 @@ Namespace DocumentObjects
 
 
                     Case "kubun_syoyuu"
-                        ' Writes Booleans, not "1" or "". "1" gives 共同所有 True and 単独所有 False, "0"
-                        ' gives the reverse, and any other value sets both to False.
-                        _document.Overview.SetValue(DocumentOverviewKeys.共同所有, _childNode.InnerText = "1")
-                        _document.Overview.SetValue(DocumentOverviewKeys.単独所有, _childNode.InnerText = "0")
+                        ' Writes "1" or "", as the page stores them. "1" gives 共同所有 "1" and 単独所有 "", "0"
+                        ' gives the reverse, and any other value clears both.
+                        _document.Overview.SetValue(DocumentOverviewKeys.共同所有, If(_childNode.InnerText = "1", "1", ""))
+                        _document.Overview.SetValue(DocumentOverviewKeys.単独所有, If(_childNode.InnerText = "0", "1", ""))
                     Case "etc1"
                         _document.Overview.SetValue(DocumentOverviewKeys.その他事項1, _childNode.InnerText)
                     Case "etc2"

@@ -42,10 +42,10 @@ Namespace DocumentObjects
                     ' The element is recognized but nothing is written for it.
                     Case "ken"
                     Case "kubun_syoyuu"
-                        ' Only "1" sets 単独 and only "0" sets 共有. Any other value, including an
-                        ' empty one, sets both to False.
-                        _document.Overview.SetValue(DocumentOverviewKeys.敷地面積単独, If(current.InnerText = "1", True, False))
-                        _document.Overview.SetValue(DocumentOverviewKeys.敷地面積共有, If(current.InnerText = "0", True, False))
+                        ' Only "1" sets 単独 and only "0" sets 共有 to "1", as the page stores them. Any
+                        ' other value, including an empty one, clears both.
+                        _document.Overview.SetValue(DocumentOverviewKeys.敷地面積単独, If(current.InnerText = "1", "1", ""))
+                        _document.Overview.SetValue(DocumentOverviewKeys.敷地面積共有, If(current.InnerText = "0", "1", ""))
 
                     ' Up to five floor rows, each with a floor (ko_kaiN) and an area (ko_menN). A
                     ' row number above 5 is ignored.
