@@ -11,6 +11,8 @@ Friend Module Program
         ' Both calls must come before any window or control is created.
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
+        ' Mono ends the program on an exception left to the message loop; .NET shows this dialog.
+        AddHandler Application.ThreadException, Sub(s, e) If New ThreadExceptionDialog(e.Exception).ShowDialog() = DialogResult.Abort Then Application.Exit()
 
         Dim rt As New Root(args)
         rt.Run()
