@@ -41,6 +41,17 @@ Public Class PagesTests
         root.Commands.GetWorkPageCommandFromWorkPageKey(key).Click()
     End Sub
 
+    ''' <summary>
+    ''' Clicks a shown item of the left strip as a user does. A group header also opens the first
+    ''' page of its group; where that is a generated (WPF) form, Mono cannot load it and only that fails.
+    ''' </summary>
+    Private Shared Sub ClickStrip(root As Root, name As String)
+        Dim item = Member(Of ToolStrip)(root.MainWindow, "_workPagesToolStrip").Items(name)
+        Assert.True(item.Visible, name)
+        Dim ex = Record.Exception(AddressOf item.PerformClick)
+        If ex IsNot Nothing Then Assert.IsType(Of TypeInitializationException)(ex)
+    End Sub
+
     ''' <summary>Fills 物件情報 for design + long-term.</summary>
     Private Shared Sub FillHome(root As Root, Optional longTerm As Boolean = True)
         Dim home = root.ActiveWorkPage.WorkPageForm
@@ -174,7 +185,8 @@ Public Class PagesTests
                            GoTo_(root, WorkPageKeys.申請内容の選択等)
                            Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_evaluationAllCheckButton").PerformClick()
                            Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_offerNo").Checked = True
-                           GoTo_(root, WorkPageKeys.等級評価方法)
+                           ClickStrip(root, "_designDetailTitleLabel")
+                           ClickStrip(root, "_designBasicEvaluationButton")
                            Assert.Equal(WorkPageKeys.等級評価方法, root.ActiveWorkPage.Key)
                            ui.Answer = DialogResult.No   ' 「このまま移動しますか?」に いいえ
                            Assert.False(root.ActiveWorkPage.CanLeave())
@@ -189,7 +201,8 @@ Public Class PagesTests
                    Find(Of ComboBox)(home, "_applicationDtStyle").SelectedIndex = 0
                    FillHome(root)
                    Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
-                   GoTo_(root, WorkPageKeys.長期_活用状況)
+                   ClickStrip(root, "_designDetailTitleLabel")
+                   ClickStrip(root, "_longTermDetailEvaluationButton")
                    Dim page = root.ActiveWorkPage.WorkPageForm
                    Assert.IsType(Of UseSituation)(page)
                    Find(Of TextBox)(page, "_number1_1").Text = "TK-001"
@@ -199,13 +212,18 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job8_ZoomCommandsStepTheScale()
+    Public Sub Job8_ZoomButtonsStepTheScale()
         RunApp(Sub(root, ui)
+                   FillHome(root, False)
+                   ' the zoom buttons show with the 詳細情報 group
+                   ClickStrip(root, "_designDetailTitleLabel")
+                   Dim zoomIn = Member(Of ToolStripButton)(root.MainWindow, "_zoomInToolStripButton")
+                   Dim zoomOut = Member(Of ToolStripButton)(root.MainWindow, "_zoomOutToolStripButton")
                    Assert.Equal(1.0, root.MainWindow.ScaleValue)
-                   root.Commands.ZoomIn.Click()
+                   zoomIn.PerformClick()
                    Assert.Equal(1.1, root.MainWindow.ScaleValue)
-                   root.Commands.ZoomOut.Click()
-                   root.Commands.ZoomOut.Click()
+                   zoomOut.PerformClick()
+                   zoomOut.PerformClick()
                    Assert.Equal(0.9, root.MainWindow.ScaleValue)
                End Sub)
     End Sub
