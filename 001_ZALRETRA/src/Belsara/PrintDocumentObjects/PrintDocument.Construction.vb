@@ -71,6 +71,7 @@ Partial Public Class PrintDocumentOfConstructionReport
         If MakePrint7_1 Then
 
             _findStr = "+" & 71.ToString
+            _sourceSheet = Nothing
             For Each kvp In _tempSheetNameDic
                 If kvp.Value.EndsWith(_findStr) Then
                     _sourceSheet = tempWorks.Item(kvp.Key)
@@ -125,7 +126,7 @@ Partial Public Class PrintDocumentOfConstructionReport
             _targetRange.Dispose()
 
 
-            _targetRange = tw.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+            _targetRange = tw.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
             _sourceRange.Copy(_targetRange)
             If _breakRow <> 0 Then
                 With tw.Rows(_breakRow)
@@ -150,6 +151,7 @@ Partial Public Class PrintDocumentOfConstructionReport
         If MakePrint7_2 Then
 
             _findStr = "+" & 72.ToString
+            _sourceSheet = Nothing
             For Each kvp In _tempSheetNameDic
                 If kvp.Value.EndsWith(_findStr) Then
                     _sourceSheet = tempWorks.Item(kvp.Key)
@@ -208,7 +210,7 @@ Partial Public Class PrintDocumentOfConstructionReport
                 _targetRange.Dispose()
             End If
 
-            _targetRange = tw.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+            _targetRange = tw.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
             _sourceRange.Copy(_targetRange)
             If _breakRow <> 0 Then
                 With tw.Rows(_breakRow)
@@ -266,6 +268,7 @@ Partial Public Class PrintDocumentOfConstructionReport
 
 
         _findStr = "+" & 81.ToString
+        _sourceSheet = Nothing
         For Each kvp In _tempSheetNameDic
             If kvp.Value.EndsWith(_findStr) Then
                 _sourceSheet = tempWorks.Item(kvp.Key)
@@ -313,13 +316,13 @@ Partial Public Class PrintDocumentOfConstructionReport
         _sectionTopRange.Dispose()
         _targetRange.Dispose()
 
-        _targetRange = sw.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+        _targetRange = sw.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
         _sourceRange.Copy(_targetRange)
         _targetRange.Dispose()
         ' Re-read the pasted rows as one value matrix, limited to columns 1 to _pageEndCol, so the
         ' grade markers can be replaced and written back in a single assignment. Markers right of
         ' _pageEndCol are left as they are.
-        _targetRange = sw.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+        _targetRange = sw.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
         _targetMatrix = _targetRange.Value
         ' Conditional formats that came with the copied rows go to OffsetFormatConditionRows
         ' before the matrix is written back.
@@ -479,6 +482,7 @@ Partial Public Class PrintDocumentOfConstructionReport
 
                     End Select
 
+                    _sourceSheet = Nothing
                     For Each pair In _tempSheetNameDic
                         If pair.Value.EndsWith(_findStr) Then
                             _sourceSheet = tempWorks.Item(pair.Key)
@@ -539,10 +543,10 @@ Partial Public Class PrintDocumentOfConstructionReport
                         _targetRange.Dispose()
                     End If
 
-                    _targetRange = sw.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                    _targetRange = sw.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                     _sourceRange.Copy(_targetRange)
                     _targetRange.Dispose()
-                    _targetRange = sw.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                    _targetRange = sw.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                     _targetMatrix = _targetRange.Value
                     FCs = _targetRange.FormatConditions
                     If FCs.Count > 0 Then
