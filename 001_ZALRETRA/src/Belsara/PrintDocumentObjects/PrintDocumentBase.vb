@@ -199,8 +199,8 @@ Namespace Belsara.PrintDocumentObjects
                     '----------------------------------------------------
                     'EXCEL関連
                     If Me._ownerCollection.RunExcelLateBinding() Then
-                        ' If Excel cannot be started, the copied template stays unfilled and
-                        ' CreateFile still returns True.
+                        ' If Excel cannot be started, CreateFile returns False and the copied
+                        ' template is deleted.
                         OnProgressChanged(New ProgressChangedEventArgs("「" & Text & "」 読み込み中...", progressChangedArgment))
 
                         Dim excel As Izumi.ExcelLateBinding.Excel = _ownerCollection.ExcelLateBinding
@@ -209,21 +209,26 @@ Namespace Belsara.PrintDocumentObjects
                         'エクセル画面を表示しない
                         excel.ScreenUpdating = False
                         '---------------------------------
-                        Dim books As Izumi.ExcelLateBinding.WorkBooks = excel.WorkBooks()
-                        Dim book As Izumi.ExcelLateBinding.WorkBook = books.Open(outputFilePath)
+                        Dim books As Izumi.ExcelLateBinding.WorkBooks = Nothing
+                        Dim book As Izumi.ExcelLateBinding.WorkBook = Nothing
+                        Dim workSheets As Izumi.ExcelLateBinding.WorkSheets = Nothing
+                        Try
+                        books = excel.WorkBooks()
+                        book = books.Open(outputFilePath)
 
-                        Dim workSheets As Izumi.ExcelLateBinding.WorkSheets = book.WorkSheets()
+                        workSheets = book.WorkSheets()
                         _workSheets = workSheets
                         '-------------------------------------------------
                         'シート更新
                         '-------------------------------------------------
                         Try
-                            ' Any exception in a sheet update is swallowed here. It stops the
-                            ' updates for the remaining sheets, but the sheet removal and the save
-                            ' below still run.
+                            ' An exception in a sheet update is reported and makes CreateFile
+                            ' return False. It stops the updates for the remaining sheets, but the
+                            ' sheet removal and the save below still run.
                             UpdateWorkSheets(sheetUpdaters, _workSheets, progressChangedArgment)
                         Catch ex As Exception
-
+                            MessageBox.Show(FileName & " を作成できませんでした。" & vbNewLine & vbNewLine & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            result = False
                         End Try
 
                         '-------------------------------------------------
@@ -266,22 +271,29 @@ Namespace Belsara.PrintDocumentObjects
                         End If
 
                         book.Save()
+                        Finally
                         '---------------------------------
                         '納里
+                        If workSheets IsNot Nothing Then
                         _workSheets.Dispose()
                         ' The sheet, book and books wrappers are released before Excel is quit.
                         ' Each CreateFile call starts its own Excel instance and quits it.
                         workSheets.Dispose()
-                        book.Dispose()
-                        books.dispose()
+                        End If
+                        If book IsNot Nothing Then book.Dispose()
+                        If books IsNot Nothing Then books.dispose()
                         '---------------------------------
                         '___________________________________________________________________
                         'Excelの起動を終了
                         excel.ScreenUpdating = True
                         _ownerCollection.QuitExcelLateBinding()
+                        End Try
 
+                    Else
+                        result = False
                     End If
-                Else
+                End If
+                If Not result Then
                     'エラー処理
                     'EXCELの破棄処理
                     Try
