@@ -78,6 +78,7 @@ Namespace Belsara.PrintDocumentObjects
                 Try
                     ' Each path is opened with its associated application. A failure is recorded,
                     ' and the remaining files are still tried.
+                    If process IsNot Nothing Then process.Dispose()
                     process = Diagnostics.Process.Start(filePath)
                 Catch exi As Exception
                     ' Only the first failure is kept.
@@ -92,6 +93,8 @@ Namespace Belsara.PrintDocumentObjects
                 '現在起動しているアプリケーションの前面移動
                 PrintDocumentCollection.SetForegroundWindow(process.MainWindowHandle)
             End If
+            If process IsNot Nothing Then process.Dispose()
+            If ex IsNot Nothing Then Throw ex
 
         End Sub
 #Region "ExcelLateBindingの操作"
