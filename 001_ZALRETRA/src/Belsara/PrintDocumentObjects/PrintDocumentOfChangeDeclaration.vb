@@ -101,13 +101,17 @@ Namespace Belsara.PrintDocumentObjects
 
                 'Excel操作開始
                 Dim excel As New Izumi.ExcelLateBinding.Excel()
+                Dim books As Izumi.ExcelLateBinding.WorkBooks = Nothing
+                Dim book As Izumi.ExcelLateBinding.WorkBook = Nothing
+                Dim sheets As Izumi.ExcelLateBinding.WorkSheets = Nothing
+                Dim failed As Boolean = False
+                Try
                 ' Keeps Excel from asking to confirm each sheet deletion.
                 excel.DisplayAlerts = False
                 excel.ScreenUpdating = False
-                Dim books As Izumi.ExcelLateBinding.WorkBooks = excel.WorkBooks()
-                Dim book As Izumi.ExcelLateBinding.WorkBook = books.Open(exportTargetFilePath)
-                Dim sheets As Izumi.ExcelLateBinding.WorkSheets = book.WorkSheets()
-                Dim failed As Boolean = False
+                books = excel.WorkBooks()
+                book = books.Open(exportTargetFilePath)
+                sheets = book.WorkSheets()
 
                 failed = Not MakeSheet(sheets)
 
@@ -129,11 +133,13 @@ Namespace Belsara.PrintDocumentObjects
                     book.Save()
                 End If
 
+                Finally
                 ' Also runs on failure, so Excel is quit whether or not the book was saved.
                 If sheets IsNot Nothing Then sheets.Dispose()
                 If book IsNot Nothing Then book.Close()
                 If books IsNot Nothing Then books.Dispose()
                 If excel IsNot Nothing Then excel.Quit()
+                End Try
                 If failed Then
                     MessageBox.Show("EXCELの出力に失敗しました。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     result = False
