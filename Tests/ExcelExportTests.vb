@@ -134,4 +134,21 @@ Public Class ExcelExportTests
         End Try
         Assert.False(File.Exists(Path.Combine(Dir, "変更申告書_テスト邸.xlsx")))
     End Sub
+    <Fact>
+    Public Sub Job3_CompletionNoticeWithTwoStagesOfOneCountShowsTheFailureMessage()
+        ' 二つの工程が同じ回: シート名 第1回 が重なり、通知書は作れない。例外で止まらずメッセージを出す
+        Dim w = AppRunner.Run(Sub(rt, ww)
+                                  OpenExportPage(rt, "")
+                                  With rt.ActiveDocument.TemplateConstruction
+                                      .SetValue(DocumentConstructionKeys.第三面_予定年月日1_回, "1")
+                                      .SetValue(DocumentConstructionKeys.第三面_予定年月日1_検査時期, "基礎配筋工事の完了時")
+                                      .SetValue(DocumentConstructionKeys.第三面_予定年月日2_回, "1")
+                                      .SetValue(DocumentConstructionKeys.第三面_予定年月日2_検査時期, "竣工時")
+                                  End With
+                                  Export(rt, "検査対象工程完了通知")
+                              End Sub)
+        Assert.Contains("EXCELの出力に失敗しました。", w.Messages)
+        Assert.DoesNotContain("出力が完了しました。", w.Messages)
+        Assert.False(File.Exists(Path.Combine(Dir, "検査対象工程完了通知書_テスト邸.xlsx")))
+    End Sub
 End Class

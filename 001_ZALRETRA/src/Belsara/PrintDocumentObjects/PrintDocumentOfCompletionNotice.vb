@@ -106,16 +106,20 @@ Namespace Belsara.PrintDocumentObjects
             If isSuccess Then
                 ' ファイル作成。
                 Dim excelApp As New Excel
+                Dim wbs As WorkBooks = Nothing
+                Dim wb As WorkBook = Nothing
+                Dim wss As WorkSheets = Nothing
+
+                Dim isErr As Boolean = False
+                Try
                 ' This suppresses Excel prompts, such as the sheet-deletion confirmation, which
                 ' would otherwise block unattended output.
                 excelApp.DisplayAlerts = False
                 excelApp.ScreenUpdating = False
 
-                Dim wbs As WorkBooks = excelApp.WorkBooks()
-                Dim wb As WorkBook = wbs.Open(newFileName)
-                Dim wss As WorkSheets = wb.WorkSheets()
-
-                Dim isErr As Boolean = False
+                wbs = excelApp.WorkBooks()
+                wb = wbs.Open(newFileName)
+                wss = wb.WorkSheets()
 
                 ' シートを作成する
                 isErr = Not MakeSheet(wss)
@@ -190,10 +194,15 @@ Namespace Belsara.PrintDocumentObjects
                     wb.Save()
                 End If
 
+                Catch ex As Exception
+                    isErr = True
+                    Call InithializeVariables()
+                Finally
                 If wss IsNot Nothing Then wss.Dispose()
                 If wb IsNot Nothing Then wb.Close()
                 If wbs IsNot Nothing Then wbs.Dispose()
                 If excelApp IsNot Nothing Then excelApp.Quit()
+                End Try
 
                 If isErr Then
                     MessageBox.Show("EXCELの出力に失敗しました。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
