@@ -143,7 +143,7 @@ Partial Public Class PrintDocumentOfConstructionApplication
                                 Case 3410201 '変更の概要_2行目
                                     outval = Me._document.TemplateConstruction.GetValue(DocumentObjects.DocumentConstructionKeys.変更_第一面二名_変更の概要_2行目)
                                 Case 3410202 '変更の概要_3行目
-                                    outval = Me._document.TemplateConstruction.GetValue(DocumentObjects.DocumentConstructionKeys.変更_第一面二名_変更の概要_1行目)
+                                    outval = Me._document.TemplateConstruction.GetValue(DocumentObjects.DocumentConstructionKeys.変更_第一面二名_変更の概要_3行目)
                             End Select
                             values.SetValue(outval, rowIndex, columnIndex)
                         End If
