@@ -205,9 +205,8 @@ Partial Public Class PrintDocumentOfConstructionApplication
                 End Select
 
 
-                ' This flag alone picks which notes sheet is kept. It is independent of the
-                ' first-page choice above.
-                If Me._document.Properties.IsModifiedLontTerm = False Then
+                ' The same flag as the first-page choice above picks which notes sheet is kept.
+                If Me._document.Properties.IsModifiedConstruction = False Then
                     Me._sheetKeys.Add(TemplateKeys.申請書_建設注意事項)
                 Else
                     Me._sheetKeys.Add(TemplateKeys.申請書_変更建設注意事項)
@@ -614,7 +613,7 @@ Partial Public Class PrintDocumentOfConstructionApplication
                             Case 3310201 '変更の概要
                                 hozonData = Me._document.TemplateConstruction.GetValue(DocumentConstructionKeys.変更_第一面一名_変更の概要_2行目)
                             Case 3310202 '変更の概要
-                                hozonData = Me._document.TemplateConstruction.GetValue(DocumentConstructionKeys.変更_第一面一名_変更の概要_1行目)
+                                hozonData = Me._document.TemplateConstruction.GetValue(DocumentConstructionKeys.変更_第一面一名_変更の概要_3行目)
                         End Select
 
                         values.SetValue(hozonData, row, col)
