@@ -57,6 +57,7 @@ Namespace Belsara.PrintDocumentObjects
                     ' with "+115". The lookup is repeated for every floor, because the sheet and
                     ' its ranges are released at the end of each pass.
                     _findStr = "+" & 115.ToString
+                    _sourceSheet = Nothing
                     For Each tempDicPair As KeyValuePair(Of Integer, String) In _tempSheetNameDic
                         If tempDicPair.Value.EndsWith(_findStr) = True Then
                             _sourceSheet = tempWorks.Item(tempDicPair.Key)
@@ -120,14 +121,14 @@ Namespace Belsara.PrintDocumentObjects
                         _rowPointTotal = _rowTitlePoint
                     End If
 
-                    _targetRange = .Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                    _targetRange = .Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                     _sourceRange.Copy(_targetRange)
                     _targetRange.Dispose()
 
                     ' The pasted area, bounded by column _pageEndCol, is read back as one value
                     ' array. Placeholders can then be replaced in memory and written back with a
                     ' single assignment.
-                    _targetRange = .Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                    _targetRange = .Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                     _targetMatrix = _targetRange.Value
                     ' Conditional formats that came with the pasted rows are passed to
                     ' OffsetFormatConditionRows only when there are any; the collection wrapper is
