@@ -363,7 +363,7 @@ Namespace Belsara.PrintDocumentObjects
 
 
             For i As Integer = 0 To fConditions.Count - 1
-                oFormatCond = fConditions.item(0)
+                oFormatCond = fConditions.item(i)
 
                 Dim wkformula As String = ""
                 ' If reading the type or formula throws, wkformula stays empty and this condition
