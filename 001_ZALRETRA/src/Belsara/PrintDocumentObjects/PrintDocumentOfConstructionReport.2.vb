@@ -78,6 +78,7 @@ Namespace Belsara.PrintDocumentObjects
             Me._sourceRange.Dispose()
             Me._targetRange.Dispose()
             Me._sourceSheet.Dispose()
+            Me._sourceSheet = Nothing
 
             '付加4種の上に構造作成
             Me._findStr = "+"
@@ -138,6 +139,7 @@ Namespace Belsara.PrintDocumentObjects
             Me._sourceRange.Dispose()
             ' Without a count marker there is nothing to copy.
             If Me._connectRowCount = 0 Then
+                Me._sourceSheet.Dispose()
                 Return False
             End If
 
@@ -145,13 +147,13 @@ Namespace Belsara.PrintDocumentObjects
             ' Only the sheet is released here. _sourceRange stays alive until the end of the
             ' method.
             Me._sourceSheet.Dispose()
-            Me._targetRange = pastSheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount)
+            Me._targetRange = pastSheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount - 1)
 
             Me._sourceRange.Copy(Me._targetRange)
             Me._targetRange.Dispose()
             ' The read range also takes in column _pageEndCol + 1, so the copied "#Break" cell
             ' gets cleared as well.
-            Me._targetRange = pastSheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount, _pageEndCol + 1)
+            Me._targetRange = pastSheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount - 1, _pageEndCol + 1)
             Me._targetMatrix = CType(Me._targetRange.Value, Object(,))
 
 
