@@ -54,6 +54,7 @@ Namespace Belsara.PrintDocumentObjects
                 _sectionTopRange = _sourceSheet.Rows(1)
                 _sectionTopPoint = _sectionTopRange.Height
                 _sourceSheet.Dispose()
+                _sourceSheet = Nothing
 
                 If setumei = True Then
                     _findStr = "+" & 21.ToString
@@ -118,13 +119,13 @@ Namespace Belsara.PrintDocumentObjects
                     _targetRange.Dispose()
 
                     'データ領域
-                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                     _sourceRange.Copy(_targetRange)
                     _targetRange.Dispose()
 
                     ' Only columns up to _pageEndCol are read, so placeholders to the right of
                     ' that column are left as they are.
-                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                     _targetMatrix = _targetRange.Value
 
                     ' This step is skipped when the pasted block carries no conditional formats.
@@ -167,6 +168,7 @@ Namespace Belsara.PrintDocumentObjects
                     _sourceMatrix = Nothing
                     _sourceRange.Dispose()
                     _sourceSheet.Dispose()
+                    _sourceSheet = Nothing
                 End If
 
                 If keiryu = True Then
@@ -220,11 +222,11 @@ Namespace Belsara.PrintDocumentObjects
                     End If
 
                     'データ領域
-                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                     _sourceRange.Copy(_targetRange)
                     _targetRange.Dispose()
 
-                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                     _targetMatrix = _targetRange.Value
 
                     Using conditions As FormatConditions = _targetRange.FormatConditions()
@@ -290,6 +292,7 @@ Namespace Belsara.PrintDocumentObjects
                     _sourceMatrix = Nothing
                     _sourceRange.Dispose()
                     _sourceSheet.Dispose()
+                    _sourceSheet = Nothing
                 End If
 
                 If kaitou = True Then
@@ -343,11 +346,11 @@ Namespace Belsara.PrintDocumentObjects
                     End If
 
                     'データ領域
-                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                     _sourceRange.Copy(_targetRange)
                     _targetRange.Dispose()
 
-                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                     _targetMatrix = _targetRange.Value
 
                     Using conditions As FormatConditions = _targetRange.FormatConditions()
@@ -394,6 +397,7 @@ Namespace Belsara.PrintDocumentObjects
                     _sourceMatrix = Nothing
                     _sourceRange.Dispose()
                     _sourceSheet.Dispose()
+                    _sourceSheet = Nothing
                 End If
 
                 If (gijyutu = True) Then
@@ -456,11 +460,11 @@ Namespace Belsara.PrintDocumentObjects
                     End If
 
                     'データ領域
-                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                     _sourceRange.Copy(_targetRange)
                     _targetRange.Dispose()
 
-                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                     _targetMatrix = _targetRange.Value
 
                     Using conditions As FormatConditions = _targetRange.FormatConditions()
@@ -513,6 +517,7 @@ Namespace Belsara.PrintDocumentObjects
                     _sourceMatrix = Nothing
                     _sourceRange.Dispose()
                     _sourceSheet.Dispose()
+                    _sourceSheet = Nothing
                 End If
             End If
             ' This clears only the local copy; _targetSheet keeps its reference.
