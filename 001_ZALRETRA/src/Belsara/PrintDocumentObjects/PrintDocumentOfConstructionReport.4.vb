@@ -72,6 +72,7 @@ Partial Public Class PrintDocumentOfConstructionReport
                 _findStr = "+" & 23.ToString
 
                 'シートキー辞書走査～キー発見
+                _sourceSheet = Nothing
                 For Each pair In _tempSheetNameDic
                     If pair.Value.EndsWith(_findStr) Then
                         _sourceSheet = tempWorks.Item(pair.Key)
@@ -152,13 +153,13 @@ Partial Public Class PrintDocumentOfConstructionReport
                 _targetRange.Dispose()
 
                 'ターゲットレンジ設定
-                _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                 'レンジコピー
                 _sourceRange.Copy(_targetRange)
                 _targetRange.Dispose()
 
                 'ターゲットレンジ設定
-                _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
 
                 'ターゲットマトリックス設定
                 _targetMatrix = _targetRange.Value
@@ -246,6 +247,7 @@ Partial Public Class PrintDocumentOfConstructionReport
                         _findStr = "+" & 24.ToString
                     End If
                 End If
+                _sourceSheet = Nothing
 
                 'シートキー辞書走査～キー発見
                 For Each pair In _tempSheetNameDic
@@ -317,13 +319,13 @@ Partial Public Class PrintDocumentOfConstructionReport
                 End If
 
                 'ターゲットレンジ設定
-                _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                 'レンジコピー
                 _sourceRange.Copy(_targetRange)
                 _targetRange.Dispose()
 
                 'ターゲットレンジ設定
-                _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
 
                 'ターゲットマトリックス設定
                 _targetMatrix = _targetRange.Value
@@ -484,6 +486,7 @@ Partial Public Class PrintDocumentOfConstructionReport
                     End Select
 
                     'シートキー辞書走査～キー発見
+                    _sourceSheet = Nothing
                     For Each spair In _tempSheetNameDic
                         If spair.Value.EndsWith(_findStr) Then
                             _sourceSheet = tempWorks.Item(spair.Key)
@@ -553,13 +556,13 @@ Partial Public Class PrintDocumentOfConstructionReport
                     End If
 
                     'ターゲットレンジ設定
-                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                     'レンジコピー
                     _sourceRange.Copy(_targetRange)
                     _targetRange.Dispose()
 
                     'ターゲットレンジ設定
-                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
 
                     'ターゲットマトリックス設定
                     _targetMatrix = _targetRange.Value
