@@ -45,6 +45,7 @@ Partial Public Class PrintDocumentOfConstructionReport
         ' Only the sheet object is released here. _sectionTopRange stays in use and is disposed on
         ' every later exit path.
         Me._sourceSheet.Dispose()
+        Me._sourceSheet = Nothing
 
         '低下ありかどうか
         Dim degOccurence As Boolean = False
@@ -123,12 +124,12 @@ Partial Public Class PrintDocumentOfConstructionReport
         Me._rowPointTotal += _sectionTopPoint : Me._nextPasteRow += 1
         Me._sectionTopRange.Dispose() : Me._targetRange.Dispose()
 
-        Me._targetRange = sheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount)
+        Me._targetRange = sheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount - 1)
         Me._sourceRange.Copy(Me._targetRange)
         Me._targetRange.Dispose()
 
         '全セルを確認して今回の書類に対する設定を行う
-        Me._targetRange = sheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount, Me._pageEndCol)
+        Me._targetRange = sheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount - 1, Me._pageEndCol)
         Me._targetMatrix = CType(_targetRange.Value, Object(,))
         Dim fcs As FormatConditions = Me._targetRange.FormatConditions
         If fcs.Count > 0 Then
@@ -211,6 +212,7 @@ Partial Public Class PrintDocumentOfConstructionReport
         ' Only the sheet object is released here. The heading row range stays in use until it is
         ' pasted.
         Me._sourceSheet.Dispose()
+        Me._sourceSheet = Nothing
         '維持管理項目
         Me._findStr = "+" & 106.ToString
         For Each key As KeyValuePair(Of Integer, String) In _tempSheetNameDic
@@ -264,12 +266,12 @@ Partial Public Class PrintDocumentOfConstructionReport
         Me._rowPointTotal += _sectionTopPoint : Me._nextPasteRow += 1
         Me._sectionTopRange.Dispose() : Me._targetRange.Dispose()
 
-        Me._targetRange = sheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount)
+        Me._targetRange = sheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount - 1)
         Me._sourceRange.Copy(Me._targetRange)
         Me._targetRange.Dispose()
 
         '全セルを確認して今回の書類に対する設定を行う
-        Me._targetRange = sheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount, Me._pageEndCol)
+        Me._targetRange = sheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount - 1, Me._pageEndCol)
         Me._targetMatrix = CType(_targetRange.Value, Object(,))
         Dim fcs As FormatConditions = Me._targetRange.FormatConditions
         If fcs.Count > 0 Then
@@ -316,6 +318,7 @@ Partial Public Class PrintDocumentOfConstructionReport
         Me._sourceMatrix = Nothing : Me._sourceRange.Dispose() : Me._sourceSheet.Dispose()
 
         ' The second body has no heading of its own. It follows directly after the first body.
+        Me._sourceSheet = Nothing
         Me._findStr = "+" & 107.ToString
         For Each key As KeyValuePair(Of Integer, String) In _tempSheetNameDic
             If key.Value.EndsWith(_findStr) Then
@@ -356,12 +359,12 @@ Partial Public Class PrintDocumentOfConstructionReport
             Me._rowPointTotal = Me._rowTitlePoint
         End If
 
-        Me._targetRange = sheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount)
+        Me._targetRange = sheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount - 1)
         Me._sourceRange.Copy(Me._targetRange)
         Me._targetRange.Dispose()
 
         '全セルを確認して今回の書類に対する設定を行う
-        Me._targetRange = sheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount, Me._pageEndCol)
+        Me._targetRange = sheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount - 1, Me._pageEndCol)
         Me._targetMatrix = CType(_targetRange.Value, Object(,))
         fcs = Me._targetRange.FormatConditions
         If fcs.Count > 0 Then
@@ -437,6 +440,7 @@ Partial Public Class PrintDocumentOfConstructionReport
         ' Only the sheet object is released here. The heading row range stays in use until it is
         ' pasted.
         Me._sourceSheet.Dispose()
+        Me._sourceSheet = Nothing
         '維持管理項目
         Me._findStr = "+" & 41.ToString
         For Each key As KeyValuePair(Of Integer, String) In _tempSheetNameDic
@@ -484,12 +488,12 @@ Partial Public Class PrintDocumentOfConstructionReport
         Me._rowPointTotal += _sectionTopPoint : Me._nextPasteRow += 1
         Me._sectionTopRange.Dispose() : Me._targetRange.Dispose()
 
-        Me._targetRange = sheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount)
+        Me._targetRange = sheet.Rows(Me._nextPasteRow, Me._nextPasteRow + Me._connectRowCount - 1)
         Me._sourceRange.Copy(Me._targetRange)
         Me._targetRange.Dispose()
 
         '全セルを確認して今回の書類に対する設定を行う
-        Me._targetRange = sheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount, Me._pageEndCol)
+        Me._targetRange = sheet.Range(Me._nextPasteRow, 1, Me._nextPasteRow + Me._connectRowCount - 1, Me._pageEndCol)
         Me._targetMatrix = CType(_targetRange.Value, Object(,))
         Dim fcs As FormatConditions = Me._targetRange.FormatConditions
         If fcs.Count > 0 Then
