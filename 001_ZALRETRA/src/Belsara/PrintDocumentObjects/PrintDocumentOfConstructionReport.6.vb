@@ -86,6 +86,7 @@ Namespace Belsara.PrintDocumentObjects
                             _findStr &= NSection.Thermal5_1.ToString
                     End Select
                 End If
+                _sourceSheet = Nothing
 
                 For Each tempPair As KeyValuePair(Of Integer, String) In _tempSheetNameDic
                     If tempPair.Value.EndsWith(_findStr) Then
@@ -142,13 +143,13 @@ Namespace Belsara.PrintDocumentObjects
                 _sectionTopRange.Dispose()
                 _targetRange.Dispose()
 
-                _targetRange = targetWorkSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                _targetRange = targetWorkSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                 _sourceRange.Copy(_targetRange)
                 _targetRange.Dispose()
 
                 ' This range reaches one column past the page's last column, so placeholders there
                 ' are replaced too. The 5.2 and 6.1 ranges stop at _pageEndCol.
-                _targetRange = targetWorkSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol + 1)
+                _targetRange = targetWorkSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol + 1)
                 _targetMatrix = CType(_targetRange.Value, Object(,))
 
                 Dim formatConditions As FormatConditions = _targetRange.FormatConditions
@@ -262,6 +263,7 @@ Namespace Belsara.PrintDocumentObjects
                             _findStr &= NSection.Thermal5_4.ToString
                     End Select
                 End If
+                _sourceSheet = Nothing
 
                 For Each tempPair As KeyValuePair(Of Integer, String) In _tempSheetNameDic
                     If tempPair.Value.EndsWith(_findStr) Then
@@ -337,10 +339,6 @@ Namespace Belsara.PrintDocumentObjects
                 If _rowPointTotal + checkHeight > _rowPointPageMax Then
                     _breakRow = _nextPasteRow
                     If tempPageBreakRow <> 0 Then
-                        ' Turns the template row of the break marker into a row on the report
-                        ' sheet. Example: marker on template row 20, block pasted from report row
-                        ' 100, so the break goes on row 119.
-                        tempPageBreakRow = tempPageBreakRow + (_nextPasteRow - 1)
                         Dim tempRange = _sourceSheet.Rows(tempPageBreakRow, _connectRowCount)
                         _rowPointTotal = _rowTitlePoint + tempRange.Height
                         tempRange.Dispose()
@@ -348,6 +346,12 @@ Namespace Belsara.PrintDocumentObjects
                         _rowPointTotal = _rowTitlePoint
                     End If
 
+                End If
+                If tempPageBreakRow <> 0 Then
+                    ' Turns the template row of the break marker into a row on the report
+                    ' sheet. Example: marker on template row 20, block pasted from report row
+                    ' 100, so the break goes on row 119.
+                    tempPageBreakRow = tempPageBreakRow + (_nextPasteRow - 1)
                 End If
 
                 _sourceSheet.Dispose()
@@ -357,18 +361,18 @@ Namespace Belsara.PrintDocumentObjects
                     _sectionTopRange.Copy(_targetRange)
                     _rowPointTotal += _sectionTopPoint
                     _nextPasteRow += 1
-                    tempPageBreakRow = tempPageBreakRow + 1
+                    If tempPageBreakRow <> 0 Then tempPageBreakRow = tempPageBreakRow + 1
                     _sectionTopRange.Dispose()
                     _targetRange.Dispose()
                 End If
 
-                _targetRange = targetWorkSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                _targetRange = targetWorkSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                 _sourceRange.Copy(_targetRange)
                 _targetRange.Dispose()
 
                 ' Unlike 5.1, this range stops at _pageEndCol, so the "#Break" column is not
                 ' rewritten.
-                _targetRange = targetWorkSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                _targetRange = targetWorkSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                 _targetMatrix = CType(_targetRange.Value, Object(,))
 
                 Dim formatConditions As FormatConditions = _targetRange.FormatConditions
@@ -430,7 +434,9 @@ Namespace Belsara.PrintDocumentObjects
                         Range.XlPageBreak.xlPageBreakManual
                     breakRange.Dispose()
                 End If
-                _rowPointTotal += _targetRange.Height
+                If _breakRow = 0 OrElse tempPageBreakRow = 0 Then
+                    _rowPointTotal += _targetRange.Height
+                End If
                 _nextPasteRow += _connectRowCount
 
                 _targetMatrix = Nothing
@@ -487,6 +493,7 @@ Namespace Belsara.PrintDocumentObjects
 
             If enable61 = True Then
                 _findStr = "+" & NSection.AirTightness1.ToString
+                _sourceSheet = Nothing
                 For Each tempPair As KeyValuePair(Of Integer, String) In _tempSheetNameDic
                     If tempPair.Value.EndsWith(_findStr) Then
                         _sourceSheet = tempWorks.Item(tempPair.Key)
@@ -537,11 +544,11 @@ Namespace Belsara.PrintDocumentObjects
                 _sectionTopRange.Dispose()
                 _targetRange.Dispose()
 
-                _targetRange = targetWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                _targetRange = targetWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                 _sourceRange.Copy(_targetRange)
                 _targetRange.Dispose()
 
-                _targetRange = targetWorksheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                _targetRange = targetWorksheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                 _targetMatrix = CType(_targetRange.Value, Object(,))
 
                 Dim formatConditions As FormatConditions = _targetRange.FormatConditions
@@ -609,6 +616,7 @@ Namespace Belsara.PrintDocumentObjects
 
             If enable62 = True Then
                 _findStr = "+" & NSection.AirTightness2.ToString
+                _sourceSheet = Nothing
                 For Each tempPair As KeyValuePair(Of Integer, String) In _tempSheetNameDic
                     If tempPair.Value.EndsWith(_findStr) Then
                         _sourceSheet = tempWorks.Item(tempPair.Key)
@@ -672,7 +680,7 @@ Namespace Belsara.PrintDocumentObjects
                 End If
 
                 ' The 6.2 block is pasted as it stands. None of its placeholders are replaced.
-                _targetRange = targetWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                _targetRange = targetWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                 _sourceRange.Copy(_targetRange)
 
                 If _breakRow <> 0 Then
