@@ -36,6 +36,7 @@ Namespace Belsara.PrintDocumentObjects
             _sectionTopRange = _sourceSheet.Rows(1)
             _sectionTopPoint = _sectionTopRange.Height
             _sourceSheet.Dispose()
+            _sourceSheet = Nothing
             '   コピー対象シート取得
             _findStr = "+" & 91.ToString
 
@@ -95,11 +96,11 @@ Namespace Belsara.PrintDocumentObjects
             _sectionTopRange.Dispose()
             _targetRange.Dispose()
             '   データーセット
-            _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+            _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
             _sourceRange.Copy(_targetRange)
             _targetRange.Dispose()
             '   マトリックス取得
-            _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+            _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
             _targetMatrix = _targetRange.Value
             Dim formats As FormatConditions = _targetRange.FormatConditions
             If formats.Count > 0 Then OffsetFormatConditionRows(formats)
@@ -199,6 +200,7 @@ Namespace Belsara.PrintDocumentObjects
             _sectionTopRange = _sourceSheet.Rows(1)
             _sectionTopPoint = _sectionTopRange.Height
             _sourceSheet.Dispose()
+            _sourceSheet = Nothing
             '   コピー対象シート取得
             _findStr = "+" & 113.ToString
 
@@ -250,11 +252,11 @@ Namespace Belsara.PrintDocumentObjects
             _sectionTopRange.Dispose()
             _targetRange.Dispose()
             '   データーセット
-            _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+            _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
             _sourceRange.Copy(_targetRange)
             _targetRange.Dispose()
             '   マトリックス取得
-            _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+            _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
             _targetMatrix = _targetRange.Value
             Dim formats As FormatConditions = _targetRange.FormatConditions
             If formats.Count > 0 Then OffsetFormatConditionRows(formats)
