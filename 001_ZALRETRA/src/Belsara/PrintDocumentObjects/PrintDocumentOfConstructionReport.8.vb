@@ -52,6 +52,7 @@ Namespace Belsara.PrintDocumentObjects
 
             'テーブルのヘッダーを出力 =============================================================
             _findStr = "+" & CellKeySecure10_1.必要措置.ToString
+            _sourceSheet = Nothing
             For Each work In _tempSheetNameDic
                 If work.Value.EndsWith(_findStr) Then
                     _sourceSheet = tempWorks.Item(work.Key)
@@ -106,14 +107,14 @@ Namespace Belsara.PrintDocumentObjects
             _targetRange.Dispose()
 
             'テーブル部分をコピー
-            _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+            _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
             ' A row copy carries formatting and conditional formats as well as values. The rows
             ' are then read back and rewritten below.
             _sourceRange.Copy(_targetRange)
             _targetRange.Dispose()
 
             '条件付き書式の調整
-            _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+            _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
             _targetMatrix = _targetRange.Value
             ' Conditional formats on the pasted rows are passed for adjustment only when the range
             ' has any.
@@ -249,6 +250,7 @@ Namespace Belsara.PrintDocumentObjects
                     ' The lookup is repeated for every floor, and the same template sheet is found
                     ' each time.
                     _findStr = "+" & CellKeySecure10_1.外壁面.ToString
+                    _sourceSheet = Nothing
                     For Each work2 In _tempSheetNameDic
                         If work2.Value.EndsWith(_findStr) Then
                             _sourceSheet = tempWorks.Item(work2.Key)
@@ -291,12 +293,12 @@ Namespace Belsara.PrintDocumentObjects
                     End If
 
                     'テーブル部分をコピー
-                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                    _targetRange = targetSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                     _sourceRange.Copy(_targetRange)
                     _targetRange.Dispose()
 
                     '条件付き書式の調整
-                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, _pageEndCol)
+                    _targetRange = targetSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, _pageEndCol)
                     _targetMatrix = _targetRange.Value
                     conditions = _targetRange.FormatConditions
                     If conditions.Count > 0 Then
