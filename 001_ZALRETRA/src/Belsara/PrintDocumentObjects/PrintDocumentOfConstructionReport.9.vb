@@ -37,6 +37,7 @@ Namespace Belsara.PrintDocumentObjects
                 _sectionTopRange = _sourceSheet.Rows(1)
                 _sectionTopPoint = _sectionTopRange.Height
                 _sourceSheet.Dispose()
+                _sourceSheet = Nothing
             End If
 
             ' The body rows come from the template sheet whose name ends in "+114".
@@ -94,12 +95,12 @@ Namespace Belsara.PrintDocumentObjects
             _sectionTopRange.Dispose()
             _targetRange.Dispose()
 
-            _targetRange = targetWorkSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+            _targetRange = targetWorkSheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
             _sourceRange.Copy(_targetRange)
             _targetRange.Dispose()
             ' Only columns up to the page end are scanned, so markers beyond the page width stay
             ' as they are.
-            _targetRange = targetWorkSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount, Me._pageEndCol)
+            _targetRange = targetWorkSheet.Range(_nextPasteRow, 1, _nextPasteRow + _connectRowCount - 1, Me._pageEndCol)
             _targetMatrix = _targetRange.Value
 
             Dim cdefs As Excel.FormatConditions = _targetRange.FormatConditions
