@@ -114,6 +114,8 @@ Public Class ExcelExportTests
         ' 混構造: 一部の構造 (RC) の節に一部の構造名が入る
         Assert.Equal("１．構造の安定に関すること(RC)", Cell("施工状況報告書(混構造)", "施工状況報告書(戸建)", "A3"))
         Assert.Equal("ＲＣ造（一般）", Cell("施工状況報告書(混構造)", "施工状況報告書(戸建)", "B4"))
+        ' 混構造の報告書にも表紙が付く
+        Assert.Equal("テスト邸", Cell("施工状況報告書(混構造)", "表紙", "C5"))
     End Sub
 
     <Fact>

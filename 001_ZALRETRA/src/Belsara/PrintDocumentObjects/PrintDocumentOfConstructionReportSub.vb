@@ -216,6 +216,10 @@ Namespace Belsara.PrintDocumentObjects
                     End If
 
                     If Not errored Then
+                        errored = Not Make_Cover(objWorksheets)
+                    End If
+
+                    If Not errored Then
                         If _document.Properties.ConstructionMethod = DocumentObjects.ConstructionMethodKeys.戸建て住宅 Then
                             ' A detached house must have exactly three names. The combination
                             ' house below needs four, and the units sheet is built only after the
@@ -895,12 +899,12 @@ Namespace Belsara.PrintDocumentObjects
             _sourceSheet.Dispose()
 
             'データの貼り付け
-            _targetRange = targWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+            _targetRange = targWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
             _sourceRange.Copy(_targetRange)
             _targetRange.Dispose()
 
             ' 再度のセル取得
-            _targetRange = targWorksheet.Range(_nextPasteRow, 1, (_nextPasteRow + _connectRowCount), _pageEndCol + 1)
+            _targetRange = targWorksheet.Range(_nextPasteRow, 1, (_nextPasteRow + _connectRowCount - 1), _pageEndCol + 1)
             _targetMatrix = _targetRange.Value
 
             ' 行の高さ
@@ -1216,12 +1220,12 @@ Namespace Belsara.PrintDocumentObjects
             _targetRange.Dispose()
 
             ' 該当範囲をコピー
-            _targetRange = targWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+            _targetRange = targWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
             _sourceRange.Copy(_targetRange)
             _targetRange.Dispose()
 
             ' 再度のセル取得
-            _targetRange = targWorksheet.Range(_nextPasteRow, 1, (_nextPasteRow + _connectRowCount), _pageEndCol)
+            _targetRange = targWorksheet.Range(_nextPasteRow, 1, (_nextPasteRow + _connectRowCount - 1), _pageEndCol)
             _targetMatrix = _targetRange.Value
 
             ' クリア
@@ -1418,12 +1422,12 @@ Namespace Belsara.PrintDocumentObjects
                 _targetRange.Dispose()
 
                 ' 該当データ範囲のコピー
-                _targetRange = targWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                _targetRange = targWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                 _sourceRange.Copy(_targetRange)
                 _targetRange.Dispose()
 
                 ' 再度のセル取得
-                _targetRange = targWorksheet.Range(_nextPasteRow, 1, (_nextPasteRow + _connectRowCount), _pageEndCol + 1)
+                _targetRange = targWorksheet.Range(_nextPasteRow, 1, (_nextPasteRow + _connectRowCount - 1), _pageEndCol + 1)
                 _targetMatrix = _targetRange.Value
 
                 ' クリア
@@ -1594,8 +1598,6 @@ Namespace Belsara.PrintDocumentObjects
                     ' 改ページいる
                     If _endBreakRow <> 0 Then
                         ' 該当データにブレーク有り
-                        '   改行位置を求める
-                        _endBreakRow += _nextPasteRow - 1
                         ' 該当データが次ページに移る位置を求める
                         Dim breakrow As Range = _sourceSheet.Rows(_endBreakRow, _connectRowCount)
                         ' After a break, the page that follows holds the heading rows plus the
@@ -1623,12 +1625,12 @@ Namespace Belsara.PrintDocumentObjects
                     _targetRange.Dispose()
                 End If
 
-                _targetRange = targWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount)
+                _targetRange = targWorksheet.Rows(_nextPasteRow, _nextPasteRow + _connectRowCount - 1)
                 _sourceRange.Copy(_targetRange)
                 _targetRange.Dispose()
 
                 ' 再度のセル取得
-                _targetRange = targWorksheet.Range(_nextPasteRow, 1, (_nextPasteRow + _connectRowCount), _pageEndCol)
+                _targetRange = targWorksheet.Range(_nextPasteRow, 1, (_nextPasteRow + _connectRowCount - 1), _pageEndCol)
                 _targetMatrix = _targetRange.Value
 
                 ' クリア
@@ -1674,7 +1676,7 @@ Namespace Belsara.PrintDocumentObjects
                 Next
                 _targetRange.Value = _targetMatrix
                 If _endBreakRow <> 0 Then
-                    Dim breakrowFirst As Range = targWorksheet.Rows(_endBreakRow)
+                    Dim breakrowFirst As Range = targWorksheet.Rows(_nextPasteRow + _endBreakRow - 1)
                     breakrowFirst.PageBreak = Range.XlPageBreak.xlPageBreakManual
                     breakrowFirst.Dispose()
                 End If
@@ -1684,7 +1686,9 @@ Namespace Belsara.PrintDocumentObjects
                     breakrow.Dispose()
                 End If
 
-                _rowPointTotal += _targetRange.Height
+                If _breakRow = 0 OrElse _endBreakRow = 0 Then
+                    _rowPointTotal += _targetRange.Height
+                End If
                 ' 書き込み開始行の更新
                 _nextPasteRow += _connectRowCount
 
@@ -1727,9 +1731,8 @@ Namespace Belsara.PrintDocumentObjects
                 Dim Formula1 As String
 
                 For i As Integer = 0 To fConditions.Count - 1
-                    ' The condition is always taken at index 0, once for each condition counted on
-                    ' entry.
-                    fCondition = CType(fConditions.item(0), FormatCondition)
+                    ' Each condition counted on entry is taken by its index in turn.
+                    fCondition = CType(fConditions.item(i), FormatCondition)
                     Formula1 = ""
 
                     ' If reading the type or formula throws, Formula1 stays empty and the
