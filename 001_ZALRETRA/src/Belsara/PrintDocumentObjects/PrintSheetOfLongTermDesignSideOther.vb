@@ -187,6 +187,12 @@ Public Class PrintSheetOfLongTermDesignSideOther
                 ' The values must be written back before Protect. Writing to a protected sheet
                 ' would fail.
                 .Value = DtValue
+                Select Case _struct
+                    Case ConstructionTypes.木造, ConstructionTypes.S造_軸組工法, ConstructionTypes.その他
+                        CellMask_WDST(workSheet)
+                    Case ConstructionTypes.RC造
+                        CellMask_RC(workSheet)
+                End Select
                 workSheet.Protect()
                 ' The range is disposed before the worksheet that owns it.
                 .Dispose()
