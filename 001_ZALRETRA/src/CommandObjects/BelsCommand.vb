@@ -104,7 +104,12 @@ Public Class BelsCommand
             ' With no resolver, external DTDs or entities referenced by the selected file are not
             ' fetched while loading.
             seinouhyouka_xml.XmlResolver = Nothing
-            seinouhyouka_xml.Load(targetXML)
+            Try
+                seinouhyouka_xml.Load(targetXML)
+            Catch ex As Exception
+                MessageBox.Show(Root.MainWindow, "データのロードに失敗しました。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Return
+            End Try
 
             Dim xmlSeinouHyoukaRoot As XmlElement = seinouhyouka_xml.DocumentElement
             Dim refFunc As New DocumentObjects.ReferenceXmlDocument(Root)

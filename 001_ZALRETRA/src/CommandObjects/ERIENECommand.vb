@@ -58,9 +58,9 @@ Namespace CommandObjects
 
         ''' <summary>
         ''' The order is: pick a file, load it, validate it, and only then clear and refill. A
-        ''' cancelled dialog, a file that fails a check, or malformed XML leaves the document
-        ''' unchanged, because XmlDocument.Load throws before clearCommon is reached. The page is
-        ''' refreshed after a failed check as well.
+        ''' cancelled dialog, a file that fails a check, or a file that cannot be loaded leaves the
+        ''' document unchanged, because each ends the import before clearCommon is reached. The
+        ''' page is refreshed after a failed check as well.
         ''' </summary>
         Private Sub importFromEriene()
             Dim filePath As String = ""
@@ -83,7 +83,12 @@ Namespace CommandObjects
             ' With no resolver, external DTDs and entities referenced by the file are not fetched
             ' while loading.
             xmlDocument.XmlResolver = Nothing
-            Call xmlDocument.Load(filePath)
+            Try
+                Call xmlDocument.Load(filePath)
+            Catch ex As Exception
+                MessageBox.Show(Root.MainWindow, "データのロードに失敗しました。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End Try
             Dim rootNode As Xml.XmlElement = xmlDocument.DocumentElement
 
             '' チェック

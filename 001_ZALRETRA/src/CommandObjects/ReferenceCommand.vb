@@ -121,9 +121,14 @@ Namespace CommandObjects
             ' With no resolver, external DTDs and entities referenced by the file are not fetched
             ' while loading.
             xmlDoc.XmlResolver = Nothing
-            ' Load throws on a missing or malformed file, and this method does not catch it.
-            ' Nothing in the document has been cleared at that point.
-            xmlDoc.Load(fileName)
+            ' A missing or malformed file is reported and ends the import. Nothing in the
+            ' document has been cleared at that point.
+            Try
+                xmlDoc.Load(fileName)
+            Catch ex As Exception
+                MessageBox.Show(Root.MainWindow, "データのロードに失敗しました。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End Try
             ' Every later search starts from this root element. GetElementsByTagName and the
             ' absolute XPath queries both reach its whole subtree.
             Dim rootNode As XmlElement = xmlDoc.DocumentElement
@@ -141,8 +146,8 @@ Namespace CommandObjects
 
             End If
 
-            ' Runs whether or not canImport accepted the file. Only the cancelled-dialog path
-            ' returns before this line.
+            ' Runs whether or not canImport accepted the file. Only a cancelled dialog or a failed
+            ' load returns before this line.
             Root.ActiveWorkPage.RefreshPage()
 
         End Sub
