@@ -215,6 +215,8 @@ Namespace CommandObjects
                     result = Planning_Selection
                 Case WorkPageKeys.等級評価方法
                     result = Planning_Measurement
+                Case WorkPageKeys.建築確認申請物件読込
+                    result = Planning_ReadVerify
                 Case WorkPageKeys.設計_申請書
                     result = Planning_Application
                 Case WorkPageKeys.設計_委任状
