@@ -260,6 +260,9 @@ Public Class DocumentTests
         Dim m = Import("_ERIENEToolStripButton", "<計画><基本情報><申請書種別>2</申請書種別><物件名>別種</物件名></基本情報></計画>", ".eriene",
             Sub(d) Assert.Equal("出力邸", d.Properties.SubjectName))
         Assert.Contains(m, Function(s) s.Contains("区分が異なるデータの為"))
+        ' a plan without 第一面 (allowed) is imported too
+        Import("_ERIENEToolStripButton", "<計画><基本情報><申請書種別>1</申請書種別><物件名>面なし邸</物件名></基本情報><計画書/></計画>", ".eriene",
+            Sub(d) Assert.Equal("面なし邸", d.Properties.SubjectName))
     End Sub
 
     <Fact>

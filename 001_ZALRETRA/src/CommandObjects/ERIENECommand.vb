@@ -249,7 +249,7 @@ Namespace CommandObjects
                     Dim element As Xml.XmlElement = planNodeList.Item(0)
                     ' 第一面 may be absent. When present, it must hold a 申請者 somewhere beneath it.
                     If element.GetElementsByTagName("第一面").Count > 0 Then
-                        If element.GetElementsByTagName("申請者").Count = 0 Then
+                        If CType(element.GetElementsByTagName("第一面").Item(0), Xml.XmlElement).GetElementsByTagName("申請者").Count = 0 Then
                             MessageBox.Show(Root.MainWindow, "データがありません。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             result = True
                         End If
@@ -374,7 +374,7 @@ Namespace CommandObjects
                     '' 申請者
                     Dim element As Xml.XmlElement = CType(planNodeList.Item(0), Xml.XmlElement).GetElementsByTagName("第一面").Item(0)
 
-                    If hasError = False Then
+                    If hasError = False AndAlso element IsNot Nothing Then
                         ' Only the first 申請者 under 第一面 fills the single-person 申請者 keys.
                         nodeList = element.GetElementsByTagName("申請者")
                         ''「住所」一旦全てクリア
@@ -1293,6 +1293,9 @@ Namespace CommandObjects
 
         Private Function getXmlContentsByElement(ByVal xmlElement As Xml.XmlElement, ByVal tagName As String) As String
             Dim result As String = ""
+            If xmlElement Is Nothing Then
+                Return result
+            End If
 
             Dim nodeList As Xml.XmlNodeList = xmlElement.GetElementsByTagName(tagName)
             If nodeList.Count > 0 Then
