@@ -96,7 +96,7 @@ Public Class OutputPDFSinglePageCommand : Inherits Command
                         Dim layoutManager As ExcelElements.ExcelLayoutManager = _templateItem.Layout
                         If isAddInitialSettings Then
                             _outputPdf.SetInitialSettings(layoutManager, _printMaxRow)
-                            isAddInitialSettings = True
+                            isAddInitialSettings = False
                         End If
                         _outputPdf.AddLayout(layoutManager)
                     ElseIf _templateItem.Type = ZALRETRA.TemplateItem.ItemType.タイトル行 Then
