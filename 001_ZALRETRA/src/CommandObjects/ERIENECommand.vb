@@ -183,12 +183,11 @@ Namespace CommandObjects
             Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_設計者5_建築士資格, DocumentApplicationSummaryKeys.建設_設計者5_電話番号)
             Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_設計者_その他必要な事項等1, DocumentApplicationSummaryKeys.建設_設計者_その他必要な事項等3)
 
-            ' Each 工事監理者 slot call names the same key as both bounds.
-            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者1_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者1_建築士資格)
-            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者2_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者2_建築士資格)
-            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者3_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者3_建築士資格)
-            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者4_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者4_建築士資格)
-            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者5_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者5_建築士資格)
+            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者1_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者1_電話番号)
+            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者2_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者2_電話番号)
+            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者3_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者3_電話番号)
+            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者4_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者4_電話番号)
+            Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者5_建築士資格, DocumentApplicationSummaryKeys.建設_工事監理者5_電話番号)
             Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事監理者_その他必要な事項等1, DocumentApplicationSummaryKeys.建設_工事監理者_その他必要な事項等3)
 
             Call doc.ApplicationSummary.RangeClear(DocumentApplicationSummaryKeys.建設_工事施工者1_会社名, DocumentApplicationSummaryKeys.建設_工事施工者1_電話番号)

@@ -245,11 +245,11 @@ Namespace CommandObjects
             doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_設計者5_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_設計者5_電話番号)
             doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_設計者_その他必要な事項等1, DocumentObjects.DocumentApplicationSummaryKeys.建設_設計者_その他必要な事項等3)
 
-            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者1_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者1_建築士資格)
-            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者2_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者2_建築士資格)
-            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者3_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者3_建築士資格)
-            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者4_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者4_建築士資格)
-            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者5_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者5_建築士資格)
+            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者1_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者1_電話番号)
+            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者2_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者2_電話番号)
+            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者3_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者3_電話番号)
+            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者4_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者4_電話番号)
+            doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者5_建築士資格, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者5_電話番号)
             doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者_その他必要な事項等1, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事監理者_その他必要な事項等3)
 
             doc.ApplicationSummary.RangeClear(DocumentObjects.DocumentApplicationSummaryKeys.建設_工事施工者1_会社名, DocumentObjects.DocumentApplicationSummaryKeys.建設_工事施工者1_電話番号)
@@ -366,10 +366,10 @@ Namespace CommandObjects
             '確認申請書_建築物/第一面が存在（申請者が存在する場合）申請者の存在チェック
             ' ----------------------------------------------------------------------------------------
             If ngFlg = False Then
-                ' The 申請者 check applies only when a 第一面 exists. Its search covers the whole first
-                ' 確認申請書_建築物 element, not only 第一面.
+                ' The 申請者 check applies only when a 第一面 exists. Its search covers only the first
+                ' 第一面 found below the first 確認申請書_建築物 element.
                 If CType(mainNodes.Item(0), XmlElement).GetElementsByTagName("第一面").Count > 0 Then
-                    If CType(mainNodes.Item(0), XmlElement).GetElementsByTagName("申請者").Count = 0 Then
+                    If CType(CType(mainNodes.Item(0), XmlElement).GetElementsByTagName("第一面").Item(0), XmlElement).GetElementsByTagName("申請者").Count = 0 Then
                         MessageBox.Show(Root.MainWindow, "データがありません。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         ngFlg = True
                     End If
@@ -554,7 +554,7 @@ Namespace CommandObjects
                     Dim sk2 As XmlElement = CType(sk.Item(0), XmlElement)
 
                     '高さノードの存在チェック
-                    If sk.Count = 0 Then
+                    If sk2.ChildNodes.Count > 0 Then
                         sk = sk2.GetElementsByTagName("高さ")
                         If sk.Count = 0 Then
                             MessageBox.Show(Root.MainWindow, "データがありません。", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -628,7 +628,7 @@ Namespace CommandObjects
                     '■■■■申請者処理
                     '----------------------------------
                     '会社名 Start
-                    If Not ngFlg Then
+                    If Not ngFlg AndAlso IsNothing(sk2) = False Then
                         ' Only the company and person name of the main applicant are copied. Kana
                         ' and address fields of this role are not written by this import.
                         sk = sk2.GetElementsByTagName("申請者")
