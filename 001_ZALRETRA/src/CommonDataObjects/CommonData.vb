@@ -22,6 +22,7 @@ Public Class CommonData
 	Protected _text As String = ""
 	Protected _filePath As String = ""
 	Protected _fileReadOnly As Boolean = False
+	<NonSerialized> Private _discardOnDispose As Boolean = False
 
 	Public Shared ReadOnly DefaultFileExtension As String = ".eriasu" '拡張子
 	Public Shared ReadOnly Version_1_00_0000 As String = "1.00.0000" 'このバージョン以降で保存
@@ -44,12 +45,13 @@ Public Class CommonData
 	End Sub
 
 	''' <summary>
-	''' An explicit dispose writes the document back to its current path before detaching it, and
-	''' Close reaches this through Dispose(True).
+	''' An explicit dispose writes the document back to its current path, when it has one and
+	''' Close(False) did not ask to discard changes, before detaching it, and Close reaches this
+	''' through Dispose(True).
 	''' </summary>
 	Protected Overrides Sub Dispose(ByVal disposing As Boolean)
 		If Not _disposed Then
-			If disposing Then
+			If disposing AndAlso Not _discardOnDispose AndAlso _filePath.Length <> 0 Then
 				Me.SaveDocument(_filePath)
 			End If
 
@@ -565,6 +567,7 @@ Public Class CommonData
 		End If
 
 		If success Then
+			_discardOnDispose = Not saveChanges
 			Me.Dispose(True)
 		End If
 
