@@ -135,7 +135,9 @@ Public Class CommonDatas
 			End If
 		Next
 
-		Me.Clear()
+		If success Then
+			Me.Clear()
+		End If
 
 		Return success
 	End Function
