@@ -10,7 +10,7 @@ Public Class DatePickerEx
     Public Property SelectedDate As DateTime
         Get
             Dim date_ As DateTime = DateTime.MinValue
-            If Me.IsChecked() Then
+            If Me.IsChecked() AndAlso Me._datePicker.SelectedDate.HasValue Then
                 date_ = Me._datePicker.SelectedDate
             End If
             Return date_
