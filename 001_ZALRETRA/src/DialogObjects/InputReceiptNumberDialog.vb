@@ -47,7 +47,9 @@ Public Class InputReceiptNumberDialog
         Dim chackFlag As Boolean = (Me._receiptNumberTextBox.Text.Trim().Length <> 8)
         If Not chackFlag Then
             Dim o As Integer = 0
-            If Not Integer.TryParse(Me._receiptNumberTextBox.Text, o) Then
+            If Not Integer.TryParse(Me._receiptNumberTextBox.Text,
+                                    System.Globalization.NumberStyles.AllowLeadingWhite Or System.Globalization.NumberStyles.AllowTrailingWhite,
+                                    System.Globalization.CultureInfo.InvariantCulture, o) Then
                 chackFlag = True
             End If
         End If
