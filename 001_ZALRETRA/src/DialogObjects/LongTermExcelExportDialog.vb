@@ -119,7 +119,7 @@ Public Class LongTermExcelExportDialog
                     Case DocumentObjects.ApplicationDtStyle.e_IIc, DocumentObjects.ApplicationDtStyle.e_III, DocumentObjects.ApplicationDtStyle.e_IV
                     Case Else
                         'シートの追加(シート6)
-                        printDoc.SelectedSheets.Add(New Belsara.PrintDocumentObjects.PrintSheetOfLongTermDesignSideOther(printDoc, detached, type))
+                        printDoc.SelectedSheets.Add(New Belsara.PrintDocumentObjects.PrintSheetOfLongTermDesignSideOther(printDoc, detached, type2))
                 End Select
 
             End If
