@@ -180,6 +180,35 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
+    Public Sub Job3_CommonFolderAcceptedThenLeftKeepsItsFile()
+        Dim home = NewDataHome()
+        Dim left = Path.Combine(home, "commonA"), chosen = Path.Combine(home, "commonB")
+        Directory.CreateDirectory(left) : Directory.CreateDirectory(chosen)
+        Dim name = CommonData.CommonFileName & CommonData.DefaultFileExtension
+        IO.File.WriteAllText(Path.Combine(left, name), "A")
+        Dim errors As New List(Of Exception)
+        Dim onForm = OnDialog(Of OptionDialog)(errors,
+                Sub(d)
+                    ' a folder that holds a data file is accepted (reuse answered OK), then another one
+                    Dim box = Member(Of TextBox)(d, "_localAppDataPathTextBox")
+                    For Each folder In {left, chosen}
+                        CallPrivate(d, "_localAppDataPathTextBox_GotFocus", box, EventArgs.Empty)
+                        box.Text = folder
+                        CallPrivate(d, "_localAppDataPathTextBox_LostFocus", box, EventArgs.Empty)
+                    Next
+                    Member(Of Button)(d, "_okButton").PerformClick()
+                End Sub)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", home)
+        AppRunner.Run(Sub(root, w)
+                          w.Answer = DialogResult.OK
+                          root.Commands.Option.Click()
+                      End Sub, onForm:=onForm)
+        If errors.Any() Then Throw New Exception(errors.First().ToString())
+        Assert.Equal("A", IO.File.ReadAllText(Path.Combine(left, name)))
+        Assert.True(IO.File.Exists(Path.Combine(chosen, name)))
+    End Sub
+
+    <Fact>
     Public Sub Job4_HelpItemsOpenTheirUrlOrFileAndAMissingFileIsReported()
         ' the help items start xdg-open, which returns at once; a stand-in first on PATH records its argument
         Dim bin = NewDataHome()

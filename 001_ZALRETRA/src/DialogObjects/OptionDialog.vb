@@ -86,6 +86,10 @@ Public Class OptionDialog
     ''' </summary>
     Private Sub commonFileCheck()
 
+        ' The data in memory belongs to the folder held in the settings, not to a folder picked
+        ' earlier in this dialog.
+        _oldCommonFilePath = Root.AppConfig.CommonFilePath
+
         If _newCommonFliePath.Length > 0 AndAlso _newCommonFliePath <> _oldCommonFilePath Then
 
             Dim commonFileName As String = "\" & CommonDataObjects.CommonData.CommonFileName &
@@ -244,6 +248,9 @@ Public Class OptionDialog
         Handles _localAppDataPathTextBox.LostFocus
         ' A folder that fails the check, or a reuse prompt answered with Cancel, puts the text
         ' back to the value held when focus arrived.
+        If _localAppDataPathTextBox.Text = _oldCommonFilePath Then
+            Return
+        End If
         If CheckNewFolder(_localAppDataPathTextBox.Text) Then
             _newCommonFliePath = _localAppDataPathTextBox.Text
         Else
@@ -258,8 +265,8 @@ Public Class OptionDialog
 
         fbd.Description = "共通データ保存フォルダを選択してください。"
         fbd.SelectedPath = _localAppDataPathTextBox.Text
-        ' The old path is taken from the text box, as in GotFocus, so commonFileCheck copies from
-        ' the folder that was shown.
+        ' The old path is taken from the text box, as in GotFocus, so picking the folder that was
+        ' shown is recognised.
         _oldCommonFilePath = _localAppDataPathTextBox.Text
 
         If fbd.ShowDialog() = DialogResult.OK Then
