@@ -446,6 +446,7 @@ Public Class RegionDialog
         Dim _targetRegion As EnergySavingRegion = CType(_energySavingRegionTypeListBox.Items(listIndex), EnergySavingRegion)
         Dim _targetMuncipalityText As String = ""
 
+        If _startPosition > _targetRegion.MunicipalityText.Length Then _startPosition = -1
         If _startPosition = -1 Then
             _targetMuncipalityText = _targetRegion.MunicipalityText
         Else
@@ -570,7 +571,7 @@ Public Class RegionDialog
         Dim _regionCount As Integer = _energySavingRegionTypeListBox.Items.Count
         Dim _searchLoopCount As Integer = 0
 
-        If _searchText.Length <> 0 Then
+        If _searchText.Length <> 0 AndAlso _regionCount <> 0 Then
 
             If _searchButton Is _searchPreviousButton Then
                 '--- 前へ
