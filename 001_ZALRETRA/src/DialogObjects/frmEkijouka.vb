@@ -613,11 +613,13 @@ Public Class frmEkijouka
             i_index += 1
         Next
         If Me._mode = 2 Then
+            Dim blankIndex As Integer = i_index
+            If i_Sort.Count > 0 Then blankIndex = Math.Max(i_index, i_Sort.Keys(i_Sort.Count - 1))
             For j As Integer = i_Sort.Count To 19
                 Dim _dataSet As New DataStructClass
                 _dataSet.GroupKey = Me._groupKey
                 _dataSet.DataKey = Root.MainWindow.MasterReferenceKey
-                _dataSet.DataIndex = i_index + 1
+                _dataSet.DataIndex = blankIndex + (j - i_Sort.Count) + 1
                 _dataSet.Value = ""
 
                 Me._originalData.Add(_dataSet)
@@ -634,7 +636,7 @@ Public Class frmEkijouka
     End Sub
     ''' <summary>
     ''' This redraws the grid from _originalData rather than the shared data, so it shows the state
-    ''' after the last load, commit or delete. In update mode the grid has exactly 20 rows.
+    ''' after the last load, commit or delete. In update mode the grid has at least 20 rows.
     ''' </summary>
     Private Sub tempDataView()
         Dim i_index As Integer = 0
@@ -647,7 +649,7 @@ Public Class frmEkijouka
                 Me.dgvEkijouka.Rows.Add(Me._originalData.Count)
             End If
         Else
-            Me.dgvEkijouka.Rows.Add(20)
+            Me.dgvEkijouka.Rows.Add(Math.Max(20, Me._originalData.Count))
         End If
 
         Dim i_Sort As New SortedList(Of Integer, String)
