@@ -797,16 +797,18 @@ Partial Public Class frmNinsyouTouroku
 
             '＜＜コピー＞＞
             If e.KeyCode = Keys.C AndAlso e.Control Then
-                ' Copy stores only the row index. Paste reads that row's values at paste time, and
-                ' before any copy it reads row 0.
+                ' Copy stores the row index and its grid. Paste reads that row's values at paste
+                ' time, and before any copy it reads row 0.
                 giRow = i
+                m_dgvCopy = dgv
             End If
 
             '＜＜貼り付け＞＞
-            If e.KeyCode = Keys.V AndAlso e.Control Then
+            If e.KeyCode = Keys.V AndAlso e.Control AndAlso CopySource(dgv) IsNot Nothing Then
                 ' Column 0 keeps the target's own number; only columns 1 onward are copied.
-                For j As Integer = 1 To dgv.ColumnCount - 1
-                    dgv(j, i).Value = dgv(j, giRow).Value
+                Dim src As DataGridView = CopySource(dgv)
+                For j As Integer = 1 To Math.Min(dgv.ColumnCount, src.ColumnCount) - 1
+                    dgv(j, i).Value = src(j, giRow).Value
                 Next
                 If TabControl1.SelectedIndex = 0 Then
                     DataView2(i)

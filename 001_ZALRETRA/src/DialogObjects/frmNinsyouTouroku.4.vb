@@ -4,6 +4,18 @@ Namespace DialogObjects
 Partial Public Class frmNinsyouTouroku
     Inherits DialogBase
 
+    Private m_dgvCopy As System.Windows.Forms.DataGridView
+
+    ''' <summary>
+    ''' The grid the row was copied from (the target itself before any copy), or Nothing when it
+    ''' was copied on the other tab, whose grids have other columns.
+    ''' </summary>
+    Private Function CopySource(dgv As System.Windows.Forms.DataGridView) As System.Windows.Forms.DataGridView
+        If m_dgvCopy Is Nothing Then Return dgv
+        If (m_dgvCopy Is dgvHyouka) <> (dgv Is dgvHyouka) Then Return Nothing
+        Return m_dgvCopy
+    End Function
+
     Private Sub dgv_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles dgvHyouka.MouseDown, DataGridView4.MouseDown, DataGridView5.MouseDown, DataGridView6.MouseDown, DataGridView7.MouseDown, DataGridView8.MouseDown
         Try
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
@@ -12,7 +24,10 @@ Partial Public Class frmNinsyouTouroku
 
                 ' The copy, paste and delete menu opens only from the number column. Elsewhere an
                 ' empty strip is attached, so nothing useful appears.
-                If dgv.SelectedCells(0).ColumnIndex = 0 Then
+                If dgv.ContextMenuStrip IsNot Nothing AndAlso dgv.ContextMenuStrip IsNot ContextMenuStrip1 Then
+                    dgv.ContextMenuStrip.Dispose()
+                End If
+                If dgv.HitTest(e.X, e.Y).ColumnIndex = 0 Then
                     dgv.ContextMenuStrip = ContextMenuStrip1
                 Else
                     dgv.ContextMenuStrip = New System.Windows.Forms.ContextMenuStrip
@@ -40,15 +55,18 @@ Partial Public Class frmNinsyouTouroku
                 ' this dispatch.
                 Select Case sender.ToString()
                     Case "コピー"
-                        ' Only the row index is kept. Paste reads that row from whichever grid is
-                        ' pasted into, as it is at paste time, and giRow is 0 until something is
-                        ' copied.
+                        ' The row index and its grid are kept. Paste reads that row from the grid
+                        ' it was copied from, as it is at paste time, and giRow is 0 until
+                        ' something is copied.
                         giRow = iRow
+                        m_dgvCopy = dgv
 
                     Case "貼り付け"
                         ' Column 0 is skipped so the pasted row keeps its own sequence number.
-                        For ii As Integer = 1 To dgv.ColumnCount - 1
-                            dgv.Item(ii, iRow).Value() = dgv.Item(ii, giRow).Value
+                        Dim src As System.Windows.Forms.DataGridView = CopySource(dgv)
+                        If src Is Nothing Then Exit Select
+                        For ii As Integer = 1 To Math.Min(dgv.ColumnCount, src.ColumnCount) - 1
+                            dgv.Item(ii, iRow).Value() = src.Item(ii, giRow).Value
                         Next
                         If TabControl1.SelectedIndex = 0 Then
                             '評価毎評価基準表示
