@@ -470,7 +470,10 @@ Partial Public Class frmNinsyouTouroku
                     Call WriteIniString(sData & iLoop.ToString, "bangou4", .bangou4, Me.g_strIniFile)
                 End With
             Next
-            If iCnt = 0 Then iCnt = 1
+            If iCnt = 0 Then
+                Call WriteIniString(sData & "0", Nothing, Nothing, Me.g_strIniFile)
+                iCnt = 1
+            End If
             Call WriteIniString(sData, "count", CStr(iCnt), Me.g_strIniFile)
         End If
     End Sub
