@@ -502,11 +502,13 @@ Partial Class frmNinsyouTouroku
         '
         Me.Column27.HeaderText = "条件5"
         Me.Column27.Name = "Column27"
+        Me.Column27.Visible = False
         '
         'Column28
         '
         Me.Column28.HeaderText = "内容5"
         Me.Column28.Name = "Column28"
+        Me.Column28.Visible = False
         '
         'Column11
         '
