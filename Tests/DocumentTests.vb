@@ -96,6 +96,18 @@ Public Class DocumentTests
         Assert.Contains(w.Messages, Function(m) m.Contains("ファイルバージョン1.00.0000のファイルはサポートされていない"))
     End Sub
 
+    <Fact>
+    Public Sub Job2_FileOfOtherKindRefused()
+        Dim file = NewPath("common.zalretra")
+        IO.File.WriteAllText(file, "<?xml version=""1.0"" encoding=""utf-8""?><UserMasterDocument DataID=""ZALRETRA"" DataVersion=""2.00.0000""><Datas/></UserMasterDocument>")
+        Dim w = Run(Sub(rt, ww)
+                        Dim before = rt.ActiveDocument
+                        Assert.False(rt.MainWindow.OpenDocument(file, False))
+                        Assert.Same(before, rt.ActiveDocument)
+                    End Sub)
+        Assert.Contains(w.Messages, Function(m) m.Contains("のファイルではありません"))
+    End Sub
+
     Private Shared Function Find(Of T As Control)(rt As Root, name As String) As T
         Return CType(rt.ActiveWorkPage.WorkPageForm.Controls.Find(name, True).Single(), T)
     End Function

@@ -110,6 +110,15 @@ Namespace DocumentObjects
 
                 If disposing = True Then
 
+                    If _documentFileLockFs IsNot Nothing Then
+                        Try
+                            _documentFileLockFs.Close()
+                            _documentFileLockFs.Dispose()
+                        Catch error_ As Exception
+                        End Try
+                        _documentFileLockFs = Nothing
+                    End If
+
                     If Not (_workPages Is Nothing) Then
 
                         'Delete workpages
@@ -313,9 +322,11 @@ Namespace DocumentObjects
                         preTempFilePath = _filePath
                     End If
 
-                    ' When no temporary file can be created, no comparison runs and the property
-                    ' reports saved.
-                    If afterTempFile IsNot Nothing Then
+                    ' When no temporary file can be created, or there is no file to compare against,
+                    ' no comparison runs and the property reports saved.
+                    If afterTempFile IsNot Nothing AndAlso preTempFilePath.Length = 0 Then
+                        Me._ownerCollection.Root.TemporaryFiles.Remove(afterTempFile)
+                    ElseIf afterTempFile IsNot Nothing Then
                         Dim preTempFile As TemporaryFile = Me._ownerCollection.Root.TemporaryFiles.AddFile()
                         File.Copy(preTempFilePath, preTempFile.FullPath, True)
                         ' File.Copy carries over the source's attributes, and resetting them to
@@ -439,7 +450,7 @@ Namespace DocumentObjects
             Dim fileTypeInf As New FileTypeInfo
             If errorStatus = OpenErrorType.Success Then
                 If GetFileDataInfo(openDocument, fileTypeInf) = False Then
-                    If IsNothing(fileTypeInf) Then
+                    If fileTypeInf.RootName Is Nothing Then
                         errorStatus = OpenErrorType.FileTypeError
                     Else
                         If fileTypeInf.DataVersion Is Nothing Then
@@ -447,6 +458,8 @@ Namespace DocumentObjects
                             errorStatus = OpenErrorType.NotSupportedOlderVersion
                         End If
                     End If
+                ElseIf fileTypeInf.DataID IsNot Nothing AndAlso CanLoad(fileTypeInf) = False Then
+                    errorStatus = OpenErrorType.FileTypeError
                 End If
             End If
 
@@ -627,15 +640,14 @@ Namespace DocumentObjects
                 End If
                 If tempFile1 IsNot Nothing Then
                     'ファイルも消す方がいい
-                    CType(tempFile1.OwnerCollection, TemporaryFiles).Remove(tempFile2)
+                    CType(tempFile1.OwnerCollection, TemporaryFiles).Remove(tempFile1)
                     tempFile1 = Nothing
-                    Root.TemporaryFiles.Remove(tempFile1)
                 End If
 
             End Try
 
             If tempFile1 IsNot Nothing Then
-                CType(tempFile1.OwnerCollection, TemporaryFiles).Remove(tempFile2)
+                CType(tempFile1.OwnerCollection, TemporaryFiles).Remove(tempFile1)
                 tempFile1 = Nothing
             End If
 
@@ -793,12 +805,9 @@ Namespace DocumentObjects
             'すでに開かれていたものが登録されていた場合、それをデフォルトに変える
             Dim currentDocumentFilePath As String = GetDefaultSaveFilePath()
             ' For an amended application the dialog starts from the active document's path.
-            ' Otherwise that path is cleared, and through the FilePath setter this also empties
-            ' the tab text and marks the document unsaved.
+            ' Otherwise it starts from the default save path.
             If Properties.IsModifiedDesign OrElse Properties.IsModifiedConstruction OrElse Properties.IsModifiedLontTerm Then
                 currentDocumentFilePath = Me.Root.ActiveDocument.FilePath
-            Else
-                Me.Root.ActiveDocument.FilePath = ""
             End If
 
             Dim sfd As New SaveFileDialog()
@@ -829,6 +838,9 @@ Namespace DocumentObjects
                 ret = SaveDocument(currentDocumentFilePath)
 
                 'セーブしたものをロックする
+                If ret Then
+                    _openAtReadOnly = False
+                End If
                 LockDocumentFile(currentDocumentFilePath)
 
                 Me.EndWaitCursor()
@@ -1394,7 +1406,11 @@ Namespace DocumentObjects
             ' The lock stream lets others only read, so it is released before Close(True) may save
             ' over the file.
             UnLockDocumentFile()
-            Return Me.Close(True)
+            Dim result As Boolean = Me.Close(True)
+            If result = False AndAlso _openAtReadOnly = False Then
+                LockDocumentFile()
+            End If
+            Return result
         End Function
 
         Public Function Close(ByVal saveChanges As Boolean) As Boolean
