@@ -101,7 +101,7 @@ Namespace DocumentObjects
             _document.TemplateConstruction.SetValue(DocumentConstructionKeys.評価方法戸建_認定番号等1_4_2, str)
 
             '評価方法戸建_評価方法1_5	
-            str = GetMethodString(_document.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法1_2))
+            str = GetMethodString(_document.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法1_5))
             _document.TemplateConstruction.SetValue(DocumentConstructionKeys.評価方法戸建_評価方法1_5, str)
 
             '評価方法戸建_認定番号等1_5_1	
