@@ -245,6 +245,7 @@ Namespace DocumentObjects
             SetValue(DocumentDesignKeys.戸建併用火災_2_6_該当無, IIf(_intValue = 91, "True", ""))
 
             _sixLen = _document.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法2_6)
+            _tokurei1_4 = False
             _targetkya1 = False
             _kannitekyya1i = False
             _oizumitekya = False
