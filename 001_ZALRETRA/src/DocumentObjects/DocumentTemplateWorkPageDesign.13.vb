@@ -507,10 +507,11 @@ Partial Public Class DocumentTemplateWorkPageDesign
 
         Dim targetRank As Integer = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級9_2)
 
-        ' The not-applicable box is only ever set to True here. Any other rank leaves it with its
-        ' existing value.
+        ' Rank 91 ticks the not-applicable box. Any other rank clears it.
         If targetRank = 91 Then
             SetValue(DocumentDesignKeys.併用高齢者該当なし_9_2_該当無, CStr(True))
+        Else
+            SetValue(DocumentDesignKeys.併用高齢者該当なし_9_2_該当無, "")
         End If
 
     End Sub
