@@ -79,6 +79,12 @@ Partial Public Class DocumentTemplateWorkPageDesign
           If strValue.Length = 0 OrElse IsNumeric(strValue) = False Then
             strValue = "0"
           End If
+          If ConvertValue.ToDecimal(strValue) <= 0 Then
+            thisChange = valueChange(dLAKey, "")
+            change = If(thisChange, thisChange, change)
+            thisChange = valueChange(hrKey, "")
+            change = If(thisChange, thisChange, change)
+          Else
           ' For 1 to 4 bound sides, δlA = 10^(-(5.4·log10(h2') + b) / 40); e.g. h2' = 100, b = 0
           ' gives 10^-0.27 ≈ 0.537.
           Dim dlAValue As Decimal = CDec(10 ^ (-(5.4 * Math.Log10(ConvertValue.ToDecimal(strValue)) + valueBase) / 40))
@@ -90,6 +96,7 @@ Partial Public Class DocumentTemplateWorkPageDesign
           Dim hrValue = (ConvertValue.ToDecimal(GetValue(h1Key)) * dlAValue)
           thisChange = valueChange(hrKey, ConvertValue.RoundUp(hrValue, 2).ToString)
           change = If(thisChange, thisChange, change)
+          End If
         End If
       ' Covers BindSides.none, which clears both δlA and hr.
       Case Else
