@@ -104,8 +104,8 @@ Namespace DocumentObjects
                 LineNo = 5
             End If
 
-            ' If no slot is flagged, LineNo stays -1 and the second-applicant fields are not
-            ' written at all, so they keep whatever they held before.
+            ' If no slot is flagged, LineNo stays -1 and the second-applicant fields are
+            ' written as empty strings, so nothing from an earlier run remains.
             If LineNo <> -1 Then
                 '2名目に印刷する依頼者が見つかったら情報を取得して記入
                 Dim Address As String = ""
@@ -162,6 +162,10 @@ Namespace DocumentObjects
 
                 '代表者の氏名
                 SetValue(DocumentLongTermKeys.確認_第一面_代表者の氏名_2名目, UserName)
+            Else
+                SetValue(DocumentLongTermKeys.確認_第一面_申請者の住所_2名目, "")
+                SetValue(DocumentLongTermKeys.確認_第一面_申請者の氏名又は名称_2名目, "")
+                SetValue(DocumentLongTermKeys.確認_第一面_代表者の氏名_2名目, "")
             End If
         End Sub
 #End Region

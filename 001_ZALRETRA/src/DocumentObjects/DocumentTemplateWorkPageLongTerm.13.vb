@@ -38,7 +38,7 @@ Partial Public Class DocumentTemplateWorkPageLongTerm
 
         ' 依頼者通し番号 holds the first applicant, from 1 to 5, whose 第一面に表示 flag is set. Later flags
         ' are ignored. It stays -1 when no flag is set, and then the second-applicant fields on
-        ' page one are not written.
+        ' page one are written as empty strings.
         Dim 入力値 As String
 
         '■申請者１
@@ -158,12 +158,14 @@ Partial Public Class DocumentTemplateWorkPageLongTerm
                     氏名 = _document.ApplicationSummary.GetValue(DocumentApplicationSummaryKeys.長期_依頼者5_氏名)
             End Select
 
-            ' These fields are written only when an applicant was chosen. When 依頼者通し番号 is -1 they
-            ' keep whatever they held before.
             SetValue(DocumentLongTermKeys.変更確認_第一面_申請者の住所_2名目, 住所)
             SetValue(DocumentLongTermKeys.変更確認_第一面_申請者の氏名又は名称_2名目, 会社名)
             SetValue(DocumentLongTermKeys.変更確認_第一面_代表者の氏名_2名目, 氏名)
 
+        Else
+            SetValue(DocumentLongTermKeys.変更確認_第一面_申請者の住所_2名目, "")
+            SetValue(DocumentLongTermKeys.変更確認_第一面_申請者の氏名又は名称_2名目, "")
+            SetValue(DocumentLongTermKeys.変更確認_第一面_代表者の氏名_2名目, "")
         End If
 
         ' Only 戸建て住宅 and 併用住宅 write this field. For any other construction method it keeps its
