@@ -496,7 +496,7 @@ Namespace DocumentObjects
                     SetValue(DocumentLongTermKeys.長期活用状況_ERI用_型式7_4, value)
                     '認定書7
                     value = _document.Mearsurement.GetValue(DocumentMeasurementKeys.認証書7)
-                    SetValue(DocumentLongTermKeys.長期活用状況_認定書6, value)
+                    SetValue(DocumentLongTermKeys.長期活用状況_ERI用_認定書7, value)
                     '確認書7
                     value = _document.Mearsurement.GetValue(DocumentMeasurementKeys.確認書7)
                     SetValue(DocumentLongTermKeys.長期活用状況_ERI用_確認書7, value)
