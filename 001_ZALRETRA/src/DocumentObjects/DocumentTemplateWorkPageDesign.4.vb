@@ -119,10 +119,10 @@ Partial Public Class DocumentTemplateWorkPageDesign : Inherits SimpleDocumentBas
                     _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_有り, tempStr)
 
                     tempStr = GetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_除外規定適用)
-                    _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_認定書等, tempStr)
+                    _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_除外規定適用, tempStr)
 
                     tempStr = GetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_認定書等)
-                    _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_除外規定適用, tempStr)
+                    _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_認定書等, tempStr)
 
                     ' The design-page drawing rows without a 5_1 in their key (仕上表, 平面図, 立面図, 矩計図,
                     ' 建具表, 計算書 and the free-entry pair) belong to the 5-1 checklist. On the
@@ -633,10 +633,10 @@ Partial Public Class DocumentTemplateWorkPageDesign : Inherits SimpleDocumentBas
                     _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_有り, tempStr)
 
                     tempStr = GetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_除外規定適用)
-                    _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_認定書等, tempStr)
+                    _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_除外規定適用, tempStr)
 
                     tempStr = GetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_認定書等)
-                    _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_除外規定適用, tempStr)
+                    _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_認定書等, tempStr)
 
                     tempStr = GetValue(DocumentDesignKeys.戸建併用RC_仕上表)
                     ' On the mixed-use form the prefix rule is the reverse of the detached form.

@@ -259,9 +259,9 @@ Partial Public Class DocumentTemplateWorkPageLongTerm
                     value = GetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_有り)
                     _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_有り, value)
                     value = GetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_認定書等)
-                    _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_除外規定適用, value)
-                    value = GetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_除外規定適用)
                     _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_認定書等, value)
+                    value = GetValue(DocumentLongTermKeys.戸建ＲＣ第三面_熱橋部対策_除外規定適用)
+                    _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_除外規定適用, value)
                     ' The detached RC sheet uses the same 省エネ_ prefix as detached timber for the
                     ' 5-1 drawing checks. Here they land in the 戸建併用RC_ drawing keys.
                     value = GetValue(DocumentLongTermKeys.戸建ＲＣ第三面_省エネ_仕上表)
@@ -589,9 +589,9 @@ Partial Public Class DocumentTemplateWorkPageLongTerm
                     value = GetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_有り)
                     _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_有り, value)
                     value = GetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_認定書等)
-                    _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_除外規定適用, value)
-                    value = GetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_除外規定適用)
                     _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_認定書等, value)
+                    value = GetValue(DocumentLongTermKeys.併用ＲＣ第五面_熱橋部対策_除外規定適用)
+                    _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_熱橋部対策_除外規定適用, value)
                     ' Mixed-use RC follows the mixed-use timber layout. Unprefixed drawing keys
                     ' feed the RC 5-1 drawing slots.
                     value = GetValue(DocumentLongTermKeys.併用ＲＣ第五面_仕上表)
