@@ -252,6 +252,7 @@ Namespace DocumentObjects
                         Case Me.GetBoolValue(DocumentLongTermKeys.依頼書_二名用_h28_4免震建築物)
 
                             _document.Mearsurement.SetValue(DocumentMeasurementKeys.等級1_3, 1 + 10)
+                            _document.Mearsurement.SetValue(DocumentMeasurementKeys.等級1_1, 90)
                         Case Me.GetBoolValue(DocumentLongTermKeys.依頼書_二名用_h28_4耐震等級２)
 
                             _document.Mearsurement.SetValue(DocumentMeasurementKeys.等級1_3, 2 + 10)
