@@ -149,7 +149,7 @@ Namespace DocumentObjects
                     Exit For
                 End If
             Next
-            Me.Clear()
+            If result Then Me.Clear()
             Return result
         End Function
 
