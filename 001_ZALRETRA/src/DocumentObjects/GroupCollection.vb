@@ -53,11 +53,12 @@ Namespace DocumentObjects
         End Property
 
         Public Overrides Sub Clear()
-            MyBase.Clear()
-            ' Also empties the data of every group still enumerable after the base Clear.
+            ' Also empties the data of every group before the base Clear removes them.
             For Each sg As Group In DirectCast(Me, IEnumerable(Of Group))
                 sg.Clear()
             Next
+            MyBase.Clear()
+            _activeGroup = Nothing
         End Sub
 
     End Class
