@@ -86,6 +86,7 @@ Partial Public Class OutputXmlDocument
                 XmlTools.AppendElement(tmpElment4, "kaidan", nyuusitu)
 
                 Dim roukaChoice As Boolean = True
+                nyuusitu = ""
                 If roukaChoice = IIf(_document.TemplateDesign.GetValue(DocumentDesignKeys.第四面_共用廊下_無) <> "", _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.第四面_共用廊下_無), False) Then
                     nyuusitu = "0"
                 ElseIf roukaChoice = IIf(_document.TemplateDesign.GetValue(DocumentDesignKeys.第四面_共用廊下_有) <> "", _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.第四面_共用廊下_有), False) Then
@@ -94,6 +95,7 @@ Partial Public Class OutputXmlDocument
                 XmlTools.AppendElement(tmpElment4, "rouka", nyuusitu)
 
                 Dim elevatorChoice As Boolean = True
+                nyuusitu = ""
                 If elevatorChoice = IIf(_document.TemplateDesign.GetValue(DocumentDesignKeys.第四面_エレベーター_無) <> "", _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.第四面_エレベーター_無), False) Then
                     nyuusitu = "0"
                 ElseIf elevatorChoice = IIf(_document.TemplateDesign.GetValue(DocumentDesignKeys.第四面_エレベーター_有) <> "", _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.第四面_エレベーター_有), False) Then
@@ -102,6 +104,7 @@ Partial Public Class OutputXmlDocument
                 XmlTools.AppendElement(tmpElment4, "elv", nyuusitu)
 
                 Dim kaiChoice As Boolean = True
+                nyuusitu = ""
                 If kaiChoice = IIf(_document.TemplateDesign.GetValue(DocumentDesignKeys.第四面_界壁の有無_無) <> "", _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.第四面_界壁の有無_無), False) Then
                     nyuusitu = "0"
                 ElseIf kaiChoice = IIf(_document.TemplateDesign.GetValue(DocumentDesignKeys.第四面_界壁の有無_有) <> "", _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.第四面_界壁の有無_有), False) Then
@@ -110,6 +113,7 @@ Partial Public Class OutputXmlDocument
                 XmlTools.AppendElement(tmpElment4, "kaiheki", nyuusitu)
 
                 Dim jhChoice As Boolean = True
+                nyuusitu = ""
                 If jhChoice = IIf(_document.TemplateDesign.GetValue(DocumentDesignKeys.第四面_界床の有無_無) <> "", _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.第四面_界床の有無_無), False) Then
                     nyuusitu = "0"
                 ElseIf jhChoice = IIf(_document.TemplateDesign.GetValue(DocumentDesignKeys.第四面_界床の有無_有) <> "", _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.第四面_界床の有無_有), False) Then
