@@ -165,6 +165,19 @@ Public Class DocumentTests
         Assert.Equal({"seino_hyoka_sekkei", "seino_hyoka_kensetsu", "gijyutu_shinsa"}, roots)
     End Sub
 
+    <Fact>
+    Public Sub Job5_OutputXmlInfoWithNoBoxCheckedIsEmpty()
+        Dim file As String = Nothing
+        Run(Sub(rt, w)
+                FillHome(rt)
+                Mode(rt, "_modeDesignToolStripButton")
+                rt.ActiveDocument.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_液状化マップ_備考, "地図の備考")
+                file = OutputXml(rt)
+            End Sub)
+        Dim rireki = XDocument.Load(file).Descendants().First(Function(e) e.Name.LocalName = "rireki_info")
+        Assert.Equal("", rireki.Elements().First(Function(e) e.Name.LocalName = "info").Value)
+    End Sub
+
     ''' <summary>Runs the message loop until cond holds (posted messages such as PostOpenDocument).</summary>
     Private Shared Sub Pump(cond As Func(Of Boolean))
         Dim until = Now.AddSeconds(10)

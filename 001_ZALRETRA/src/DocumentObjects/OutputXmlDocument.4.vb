@@ -62,6 +62,7 @@ Partial Public Class OutputXmlDocument
         XmlTools.AppendElement(wEkijyoukaKobetuInfoNode, "bikou", wText, True)
 
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "rireki_info")
+        wText = ""
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_液状化履歴_情報_有)
             Case True
                 wText = "0"
@@ -91,6 +92,7 @@ Partial Public Class OutputXmlDocument
 
         '<chikei>
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "chikei")
+        wText = ""
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_地形分類_情報_有)
             Case True
                 wText = "0"
@@ -109,6 +111,7 @@ Partial Public Class OutputXmlDocument
         XmlTools.AppendElement(wEkijyoukaKobetuInfoNode, "bikou", wText, True)
 
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "rireki_data")
+        wText = ""
 
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_情報_有)
             Case True
@@ -148,6 +151,7 @@ Partial Public Class OutputXmlDocument
 
         '<sikiti_rec>
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "sikiti_rec")
+        wText = ""
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_敷地の地盤調査_情報_有)
             Case True
                 wText = "0"
@@ -182,6 +186,7 @@ Partial Public Class OutputXmlDocument
 
         '<suii_info>
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "suii_info")
+        wText = ""
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_地下水位_情報_有)
             Case True
                 wText = "0"
@@ -224,6 +229,7 @@ Partial Public Class OutputXmlDocument
 
         '<zousei_rec>
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "zousei_rec")
+        wText = ""
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_宅地造成工事記録_情報_有)
             Case True
                 wText = "0"
@@ -253,6 +259,7 @@ Partial Public Class OutputXmlDocument
 
         '<kouji_rec>
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "kouji_rec")
+        wText = ""
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_地盤工事記録_情報_有)
             Case True
                 wText = "0"
@@ -293,6 +300,7 @@ Partial Public Class OutputXmlDocument
 
         '<other_rec>
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "other_rec")
+        wText = ""
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_その他工事記録_情報_有)
             Case True
                 wText = "0"
@@ -336,6 +344,7 @@ Partial Public Class OutputXmlDocument
         ' kouji_rec appears again here under kiso_info, distinguished only by its parent. This one
         ' has no report_sel element.
         wEkijyoukaKobetuInfoNode = XmlTools.AppendElement(wEkijyoukaKouikiInfoNode, "kouji_rec")
+        wText = ""
         Select Case _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.申出書別添_住宅基礎等工事記録_情報_有)
             Case True
                 wText = "0"
