@@ -58,6 +58,7 @@ Namespace DocumentObjects
             blnHistorySentakuFlag = False
 
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_液状化履歴_情報_有) Then
                 val = "0"
                 ' Only 有 enables the 敷地周辺の履歴 answer below.
@@ -70,6 +71,7 @@ Namespace DocumentObjects
             XmlTools.AppendElement(mapNode, "info", val, True)
 
             '敷地周辺の履歴
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_液状化履歴_敷地周辺の履歴_あり) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_液状化履歴_敷地周辺の履歴_なし) Then
@@ -89,6 +91,7 @@ Namespace DocumentObjects
             '－－－地形分類－－－－－－－－－－－－－－－－－－－－－－－－－－－－－
             mapNode = XmlTools.AppendElement(kouId, "chikei")
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地形分類_情報_有) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地形分類_情報_無) Then
@@ -108,6 +111,7 @@ Namespace DocumentObjects
             '－－－その他土地利用履歴－－－－－－－－－－－－－－－－－－
             mapNode = XmlTools.AppendElement(kouId, "rireki_data")
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_情報_有) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_情報_無) Then
@@ -140,6 +144,7 @@ Namespace DocumentObjects
             '敷地の地盤調査－－－－－－－－－－－－－－－－－－－－－－－－
             mapNode = XmlTools.AppendElement(kouId, "sikiti_rec")
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_敷地の地盤調査_情報_有) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_敷地の地盤調査_情報_無) Then
@@ -155,6 +160,7 @@ Namespace DocumentObjects
             val = _document.TemplateConstruction.GetValue(DocumentConstructionKeys.申出書別添_敷地の地盤調査_仕様)
             XmlTools.AppendElement(mapNode, "siyou", val, True)
             '試料採取
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_敷地の地盤調査_試料採取_あり) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_敷地の地盤調査_試料採取_なし) Then
@@ -170,6 +176,7 @@ Namespace DocumentObjects
             '－－－－地下水位－－－－－－－－－－－－－－－－－－－
             mapNode = XmlTools.AppendElement(kouId, "suii_info")
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地下水位_情報_有) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地下水位_情報_無) Then
@@ -192,6 +199,7 @@ Namespace DocumentObjects
             '－－－－－地盤調査から得た指標－－－－－－－－－－－－－－－－－－－－－－－
             mapNode = XmlTools.AppendElement(kouId, "sihyou")
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地盤調査から得た指標_情報_有) Then
                 ' This section offers only 有 ("0") and 無 ("1"); there is no 不明 code here.
                 val = "0"
@@ -209,6 +217,7 @@ Namespace DocumentObjects
             '情報
             blnHistorySentakuFlag = False
             ' Reset here because the flag still holds the rireki_info result.
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_宅地造成工事記録_情報_有) Then
                 val = "0"
                 blnHistorySentakuFlag = True
@@ -220,6 +229,7 @@ Namespace DocumentObjects
             XmlTools.AppendElement(mapNode, "info", val, True)
 
             '造成図面  
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_宅地造成工事記録_造成図面_あり) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_宅地造成工事記録_造成図面_なし) Then
@@ -239,6 +249,7 @@ Namespace DocumentObjects
             '－－－－地盤工事記録－－－－－－－－－－－－－－－－－－－－－－－－－－－－
             mapNode = XmlTools.AppendElement(kouId, "kouji_rec")
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地盤工事記録_情報_有) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地盤工事記録_情報_無) Then
@@ -260,6 +271,7 @@ Namespace DocumentObjects
             val = _document.TemplateConstruction.GetValue(DocumentConstructionKeys.申出書別添_地盤工事記録_工事内容)
             XmlTools.AppendElement(mapNode, "naiyou", val, True)
             '工事報告
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地盤工事記録_工事報告書_あり) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_地盤工事記録_工事報告書_なし) Then
@@ -275,6 +287,7 @@ Namespace DocumentObjects
             '－－－－その他工事記録－－－－－－－－－－－－－－－－－－－－－－－－－－－－
             mapNode = XmlTools.AppendElement(kouId, "other_rec")
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_その他工事記録_情報_有) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_その他工事記録_情報_無) Then
@@ -296,6 +309,7 @@ Namespace DocumentObjects
             val = _document.TemplateConstruction.GetValue(DocumentConstructionKeys.申出書別添_その他工事記録_工事内容)
             XmlTools.AppendElement(mapNode, "naiyou", val, True)
             '工事報告
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_その他工事記録_工事報告書_あり) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_その他工事記録_工事報告書_なし) Then
@@ -313,6 +327,7 @@ Namespace DocumentObjects
             '住宅基礎等工事記録－－－－－－－－－－－－－－－－－－－－－－－－－－－－－－
             mapNode = XmlTools.AppendElement(kouId, "kouji_rec")
             '情報
+            val = ""
             If True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_住宅基礎等工事記録_情報_有) Then
                 val = "0"
             ElseIf True = _document.TemplateConstruction.GetBoolValue(DocumentConstructionKeys.申出書別添_住宅基礎等工事記録_情報_無) Then
