@@ -300,7 +300,7 @@ Namespace DocumentObjects
             temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_4))
             ' -1:"等級の設定なし", 93:"等級")
             ' taifuu1-4 = 0：等級の設定なし 1:等級(1) 2:等級(2) 3:等級(3)
-            temp_int = If(temp_int = -1, 0, temp_int)
+            temp_int = If(temp_int = 93 OrElse temp_int = -1, 0, temp_int)
             XmlTools.AppendElement(node, "taifuu1-4", temp_int.ToString, True)
 
 
