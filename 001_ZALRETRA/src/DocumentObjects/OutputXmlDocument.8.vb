@@ -210,7 +210,7 @@ Partial Public Class OutputXmlDocument
                      ApplicationDtStyle.断熱のみ_H28基準,
                      ApplicationDtStyle.一次エネルギーのみ_H28基準
                     If _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.戸建併用_5_2_設計一次エネルギー消費量の値を評価書に記載する) Then
-                        If CBool(If(CInt(rank = rank) = 91, "0", CStr(rank))) Then
+                        If rank <> 91 Then
                             '# 平成28年モデル
                             ' ENERGY 
                             value = _document.TemplateDesign.GetValue(DocumentDesignKeys.戸建併用_5_2_設計一次エネルギー消費量の値)
@@ -219,7 +219,7 @@ Partial Public Class OutputXmlDocument
                     End If
                 Case Else
                     If _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.戸建併用_5_2_設計一次エネルギー消費量の値を評価書に記載する) Then
-                        If CBool(If(CInt(rank = rank) = 91, "0", CStr(rank))) Then
+                        If rank <> 91 Then
                             '# 平成28年モデル
                             ' ENERGY 
                             value = _document.TemplateDesign.GetValue(DocumentDesignKeys.戸建併用_5_2_設計一次エネルギー消費量の値)
@@ -227,7 +227,7 @@ Partial Public Class OutputXmlDocument
                         End If
                     End If
                     If _document.TemplateDesign.GetBoolValue(DocumentDesignKeys.戸建併用_5_2_設計一次エネルギー消費量の削減率を評価書に記載する) Then
-                        If CBool(If(CInt(rank = rank) = 91, "0", CStr(rank))) Then
+                        If rank <> 91 AndAlso rank <> -1 Then
                             value = ZALRETRAConstants.GetRankName(rank)
                             If value >= "6" Then
 
@@ -574,7 +574,10 @@ Partial Public Class OutputXmlDocument
     ''' </remarks>
     Private Sub selfElderlyPersons(ByVal groupNode As XmlElement)
         ' 9-1 : 移動等に対する安全性
-        XmlTools.AppendElement(XmlTools.AppendElement(groupNode, "koureisya"), "kourei9-1", _document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級9_1).ToString(), True)
+        Dim rank As Integer = _document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級9_1)
+        Dim value As String = IIf(rank = 91, "0", CStr(rank))
+        value = IIf(rank = -1, "", value)
+        XmlTools.AppendElement(XmlTools.AppendElement(groupNode, "koureisya"), "kourei9-1", value, True)
     End Sub
 
 #End Region
