@@ -178,6 +178,19 @@ Public Class DocumentTests
         Assert.Equal("", rireki.Elements().First(Function(e) e.Name.LocalName = "info").Value)
     End Sub
 
+    <Fact>
+    Public Sub Job5_OutputXmlNotSavedIsNotMarkedCreated()
+        Run(Sub(rt, w)
+                FillHome(rt)
+                Mode(rt, "_modeDesignToolStripButton")
+                GoTo_(rt, WorkPageKeys.申請ファイル作成)
+                Find(Of TextBox)(rt, "_fileNameTextBox").Text = NewPath(Path.Combine("no-such-folder", "out.xml"))
+                Find(Of CheckBox)(rt, "_openOutputFolderCheckBox").Checked = False
+                Find(Of Button)(rt, "_outputXMLButton").PerformClick()
+                Assert.False(rt.ActiveDocument.Properties.IsDesignCreatedXML)
+            End Sub)
+    End Sub
+
     ''' <summary>Runs the message loop until cond holds (posted messages such as PostOpenDocument).</summary>
     Private Shared Sub Pump(cond As Func(Of Boolean))
         Dim until = Now.AddSeconds(10)

@@ -33,6 +33,9 @@ Namespace DocumentObjects
         ''' <summary>複数用途フラグ</summary>
         Private _isMultipurpose As Boolean = False
 
+        ''' <summary>保存失敗フラグ</summary>
+        Private _saveFailed As Boolean = False
+
         ''' <summary>
         ''' コンストラクタ
         ''' </summary>
@@ -56,9 +59,10 @@ Namespace DocumentObjects
 
             ' The result stays False unless the whole dispatch finishes without throwing.
             OutputXmlFile = False
+            _saveFailed = False
 
-            ' Errors while saving are shown and swallowed inside the Save methods, so they do not
-            ' reach this Catch and the result stays True. Only exceptions thrown while building
+            ' Errors while saving are shown inside the Save methods and do not reach this Catch,
+            ' but they leave the result False. Exceptions thrown while building
             ' the document end up here and leave the result False. An operation mode with no
             ' matching Case writes nothing and still returns True.
             Try
@@ -97,7 +101,7 @@ Namespace DocumentObjects
                 End Select
 
                 '終了フラグ設定
-                OutputXmlFile = True
+                OutputXmlFile = Not _saveFailed
 
             Catch ex As Exception
                 ' Only the exception message is shown here, with the product name as the caption.
@@ -203,6 +207,7 @@ Namespace DocumentObjects
                 MessageBox.Show(_root.MainWindow, ex.ToString(), 0, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 ' After a failed save the full exception text is shown, and the completion message
                 ' is skipped.
+                _saveFailed = True
                 Exit Sub
             End Try
 
@@ -343,6 +348,7 @@ Namespace DocumentObjects
             Catch ex As System.Exception
                 '保存エラー
                 MessageBox.Show(_root.MainWindow, ex.ToString(), 0, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                _saveFailed = True
                 Exit Sub
             End Try
 
@@ -424,6 +430,7 @@ Namespace DocumentObjects
             Catch ex As System.Exception
                 '保存エラー
                 MessageBox.Show(_root.MainWindow, ex.ToString(), 0, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                _saveFailed = True
                 Exit Sub
             End Try
 
@@ -489,6 +496,7 @@ Namespace DocumentObjects
             Catch ex As System.Exception
                 '保存エラー
                 MessageBox.Show(_root.MainWindow, ex.ToString(), 0, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                _saveFailed = True
                 Exit Sub
             End Try
 
