@@ -234,6 +234,17 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
+    Public Sub ApplicationXmlReadsBackEscapeFlags2_4()
+        Run(Sub(rt, w)
+                FillHome(rt)
+                Mode(rt, "_modeDesignToolStripButton")
+                rt.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.等級2_4, "1011")
+                Assert.True(rt.MainWindow.OpenDocument(OutputXml(rt), False))
+                Assert.Equal("1011", rt.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.等級2_4))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job6_StartModifyCopiesToChangeDocument()
         Dim doc = NewPath("job6.zalretra")
         Dim changed As String = Nothing

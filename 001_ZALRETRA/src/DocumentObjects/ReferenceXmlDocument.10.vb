@@ -51,9 +51,9 @@ Namespace DocumentObjects
                                             ' value stays four flag characters long.
                                             Mid(dasyutsu, 4, 1) = gaitou
                                     End Select
-                                    ' 等級2_4 receives the assembled dasyutsu only when a gaitou
-                                    ' element is read. Baruko flags therefore reach it only if
-                                    ' baruko comes before gaitou in document order.
+                                    ' 等級2_4 receives the assembled dasyutsu whenever a gaitou or
+                                    ' baruko element is read, so it holds the flags read so far
+                                    ' whichever element comes first in document order.
                                     _document.Mearsurement.SetValue(DocumentMeasurementKeys.等級2_4, dasyutsu)
                                 Case "baruko"
                                     Dim baruko As String = cnode.InnerText
@@ -66,7 +66,7 @@ Namespace DocumentObjects
                                         Mid(dasyutsu, 2, 1) = Mid(baruko, 3, 1)
                                         Mid(dasyutsu, 3, 1) = Mid(baruko, 4, 1)
                                     End If
-                                    _document.Mearsurement.SetValue(DocumentMeasurementKeys.等級2_4, "00000")
+                                    _document.Mearsurement.SetValue(DocumentMeasurementKeys.等級2_4, dasyutsu)
                                 Case "hinan"
                                     Dim yogu As String = cnode.InnerText
                                     ' Each of the eight positions is the flag for one escape
@@ -196,12 +196,10 @@ Namespace DocumentObjects
                                             _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_UAの値を評価書に表示するの値, cnode.InnerText)
                                             '5.1 UAは基準適合に入力されていれば、チェックを付ける
                                             If cnode.InnerText.Length > 0 AndAlso cnode.InnerText <> "0" Then
-                                                If cnode.InnerText.Length > 0 AndAlso cnode.InnerText <> "0" Then
-                                                    _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_UAの基準に適合, "True")
-                                                    _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_UAの値を評価書に表示するチェック, "True")
-                                                Else
-                                                    _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_UAの値を評価書に表示するチェック, "")
-                                                End If
+                                                _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_UAの基準に適合, "True")
+                                                _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_UAの値を評価書に表示するチェック, "True")
+                                            Else
+                                                _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用RC_5_1_UAの値を評価書に表示するチェック, "")
                                             End If
                                         Case ConstructionTypes.木造, ConstructionTypes.鉄骨
                                             _document.TemplateDesign.SetValue(DocumentDesignKeys.戸建併用木造鉄骨_5_1_UAの値を評価書に表示するの値, cnode.InnerText)
