@@ -107,7 +107,7 @@ Partial Public Class ReferenceXmlDocument
                     Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_1層_ドア_非該当, If(colNode.InnerText = "1", True, False))
 
                 Case "chk_3"
-                    Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_1層_全て, If(colNode.InnerText = "1", True, False))
+                    Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_2層_全て, If(colNode.InnerText = "1", True, False))
                 Case "rank_1_me"
                 Case "floor_3"
                     ' Worked case: <floor_3>5</floor_3> stores "5" under 出入口階以外住戸_2層_階, because
@@ -147,7 +147,7 @@ Partial Public Class ReferenceXmlDocument
                     Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_2層_ドア_非該当, If(colNode.InnerText = "1", True, False))
 
                 Case "chk_4"
-                    Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_1層_全て, If(colNode.InnerText = "1", True, False))
+                    Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_3層_全て, If(colNode.InnerText = "1", True, False))
                 Case "rank_1_me"
                 Case "floor_4"
                     Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_3層_階, colNode.InnerText)
@@ -185,7 +185,7 @@ Partial Public Class ReferenceXmlDocument
                     Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_3層_ドア_非該当, If(colNode.InnerText = "1", True, False))
 
                 Case "chk_5"
-                    Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_1層_全て, If(colNode.InnerText = "1", True, False))
+                    Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_4層_全て, If(colNode.InnerText = "1", True, False))
                 Case "rank_1_me"
                 Case "floor_5"
                     Me._document.TemplateDesign.SetValue(DocumentDesignKeys.併用防犯_出入口階以外住戸_4層_階, colNode.InnerText)
