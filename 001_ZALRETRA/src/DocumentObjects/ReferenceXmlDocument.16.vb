@@ -304,7 +304,7 @@ Namespace DocumentObjects
                             _document.TemplateLongTerm.SetValue(DocumentLongTermKeys.依頼書_二名用_申請予定日_年月日, Node.InnerText)
                         End If
                     Case "nintei_katsuyou"
-                        iraisyo_nintei_katsuyou(dataNode)
+                        iraisyo_nintei_katsuyou(Node)
                     Case "jyuutaku"
                         iraisyo_jyuutaku(Node)
                     Case "tekigousyo_no"

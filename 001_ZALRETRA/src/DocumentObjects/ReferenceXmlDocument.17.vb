@@ -135,7 +135,7 @@ Partial Public Class ReferenceXmlDocument
                     End If
                     _document.Overview.SetValue(DocumentOverviewKeys.着手予定日, elem.InnerText)
                 Case "nintei_katsuyou"
-                    Call iraisyo_nintei_katsuyou(dataNode)
+                    Call iraisyo_nintei_katsuyou(elem)
                 Case "jyuutaku"
                     Call iraisyo_jyuutaku(elem)
                 Case "tekigousyo_no"
