@@ -245,6 +245,17 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
+    Public Sub ConstructionXmlReadsBackItem7_1()
+        Run(Sub(rt, w)
+                FillHome(rt)
+                Mode(rt, "_modeConstructionToolStripButton")
+                rt.ActiveDocument.IndicationConstruction.SetValue(DocumentIndicationKeys.性能表示項目7_1, "1")
+                Assert.True(rt.MainWindow.OpenDocument(OutputXml(rt), False))
+                Assert.Equal("1", rt.ActiveDocument.IndicationConstruction.GetValue(DocumentIndicationKeys.性能表示項目7_1))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job6_StartModifyCopiesToChangeDocument()
         Dim doc = NewPath("job6.zalretra")
         Dim changed As String = Nothing

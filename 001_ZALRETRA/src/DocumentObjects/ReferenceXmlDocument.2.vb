@@ -542,7 +542,6 @@ Namespace DocumentObjects
                                         ' only. IndicationDesign is left untouched, unlike the
                                         ' SEL_ items above.
                                         Case 2
-                                            _document.IndicationConstruction.SetValue(DocumentIndicationKeys.性能表示項目7_1, val)
                                             If val.Length > 0 Then
                                                 _document.IndicationConstruction.SetValue(DocumentIndicationKeys.液状化情報提供する, val)
                                             Else
