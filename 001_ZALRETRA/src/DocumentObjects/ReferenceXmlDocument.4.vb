@@ -141,12 +141,17 @@ Partial Public Class ReferenceXmlDocument
                     End If
 
                 Case "koufu_comp"
-                    ' Always writes into the one-name fields, whatever applIdx is, using the
+                    ' Writes into the one-name or two-name fields, chosen by applIdx, using the
                     ' configured organization and person names.
                     If element.InnerText.Trim = "1" Then
                         flg = True
-                        Me._document.TemplateDesign.SetValue(DocumentDesignKeys.変更_第一面一名_交付者_上段, Me._root.AppConfig.EvaluationOrganizationName)
-                        Me._document.TemplateDesign.SetValue(DocumentDesignKeys.変更_第一面一名_交付者_下段, Me._root.AppConfig.PersonName)
+                        If applIdx = -1 Then
+                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.変更_第一面一名_交付者_上段, Me._root.AppConfig.EvaluationOrganizationName)
+                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.変更_第一面一名_交付者_下段, Me._root.AppConfig.PersonName)
+                        Else
+                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.変更_第一面二名_交付者_上段, Me._root.AppConfig.EvaluationOrganizationName)
+                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.変更_第一面二名_交付者_下段, Me._root.AppConfig.PersonName)
+                        End If
                     End If
 
                 Case "koufu_kikan"
