@@ -173,10 +173,10 @@ Namespace DocumentObjects
                                                             ' "1010" ticks uses 1 and 3 and clears uses 2 and 4,
                                                             ' and any character other than "1", such as "0" or
                                                             ' "x", counts as unticked.
-                                                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_土地の用途1, If(Mid(element3.InnerText, 1, 1) <> "1", False, True))
-                                                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_土地の用途2, If(Mid(element3.InnerText, 2, 1) <> "1", False, True))
-                                                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_土地の用途3, If(Mid(element3.InnerText, 3, 1) <> "1", False, True))
-                                                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_土地の用途4, If(Mid(element3.InnerText, 4, 1) <> "1", False, True))
+                                                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_土地の用途1, If(Mid(element3.InnerText.Trim, 1, 1) <> "1", False, True))
+                                                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_土地の用途2, If(Mid(element3.InnerText.Trim, 2, 1) <> "1", False, True))
+                                                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_土地の用途3, If(Mid(element3.InnerText.Trim, 3, 1) <> "1", False, True))
+                                                            Me._document.TemplateDesign.SetValue(DocumentDesignKeys.申出書別添_その他土地利用履歴_土地の用途4, If(Mid(element3.InnerText.Trim, 4, 1) <> "1", False, True))
                                                     End Select
                                                 ' other holds the free-text description that goes
                                                 ' with the land-use choices. It is written
@@ -545,10 +545,10 @@ Namespace DocumentObjects
                                                             ' Positions 1 to 4 map to uses 1 to 4, and each call
                                                             ' writes True or False. For example, "0001" clears
                                                             ' uses 1 to 3 and ticks use 4.
-                                                            Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_土地の用途1, If(Mid(element3.InnerText, 1, 1) <> "1", False, True))
-                                                            Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_土地の用途2, If(Mid(element3.InnerText, 2, 1) <> "1", False, True))
-                                                            Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_土地の用途3, If(Mid(element3.InnerText, 3, 1) <> "1", False, True))
-                                                            Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_土地の用途4, If(Mid(element3.InnerText, 4, 1) <> "1", False, True))
+                                                            Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_土地の用途1, If(Mid(element3.InnerText.Trim, 1, 1) <> "1", False, True))
+                                                            Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_土地の用途2, If(Mid(element3.InnerText.Trim, 2, 1) <> "1", False, True))
+                                                            Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_土地の用途3, If(Mid(element3.InnerText.Trim, 3, 1) <> "1", False, True))
+                                                            Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_土地の用途4, If(Mid(element3.InnerText.Trim, 4, 1) <> "1", False, True))
                                                     End Select
                                                 Case "other"
                                                     Me._document.TemplateConstruction.SetValue(DocumentConstructionKeys.申出書別添_その他土地利用履歴_その他内容, element3.InnerText)
