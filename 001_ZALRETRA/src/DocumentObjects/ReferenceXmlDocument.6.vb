@@ -38,7 +38,7 @@ Partial Public Class ReferenceXmlDocument
 									Select Case data.Name
 										Case "map"
 											'地歴図情報に係る申出書・別添
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														' The info codes map 0 to 有, 1 to 無 and 2 to 不明. The
@@ -78,7 +78,7 @@ Partial Public Class ReferenceXmlDocument
 											Next
 										Case "rireki"
 											'液状化情報に係る申出書・別添
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -112,7 +112,7 @@ Partial Public Class ReferenceXmlDocument
 											Next
 										Case "chikei"
 											'地形分類情報に係る申出書・別添
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -137,7 +137,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "rireki_data"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -152,7 +152,7 @@ Partial Public Class ReferenceXmlDocument
 														' data_sel is a four-character flag string, one
 														' position per source. For example, "1010" sets 航空写真
 														' True, 地形図 False, 字図 True and 古地図 False.
-														Dim rirekiSelect As String = rec.InnerText
+														Dim rirekiSelect As String = rec.InnerText.Trim
 														' The length is checked after trimming. Any other
 														' length leaves all four source fields as they were,
 														' rather than setting them to False.
@@ -191,7 +191,7 @@ Partial Public Class ReferenceXmlDocument
 									Select Case data.Name
 										Case "sikiti_rec"
 											'敷地の地盤調査
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -222,7 +222,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "suii_info"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -245,7 +245,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "sihyou"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														' This section has only two codes, so a value of 2,
@@ -264,7 +264,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "zousei_rec"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -289,7 +289,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "kouji_rec"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -327,7 +327,7 @@ Partial Public Class ReferenceXmlDocument
 										' kouji_rec but writes to the その他工事記録 keys. Changing an
 										' element name in one does not change the other.
 										Case "other_rec"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -366,7 +366,7 @@ Partial Public Class ReferenceXmlDocument
 									' The literal is written first, but under Option Compare Text
 									' the comparison is still case-insensitive.
 									If "kouji_rec" = data.Name Then
-										For Each rec As XmlElement In child.ChildNodes
+										For Each rec As XmlElement In data.ChildNodes
 											' The foundation record has no report_sel case, so a
 											' report_sel element here is ignored, unlike in the
 											' ground and other works records.
@@ -405,7 +405,7 @@ Partial Public Class ReferenceXmlDocument
 									Select Case data.Name
 										Case "map"
 											'地歴図情報に係る申出書・別添
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														' The codes are the same as in the first branch: 0
@@ -434,7 +434,7 @@ Partial Public Class ReferenceXmlDocument
 											Next
 										Case "rireki"
 											'液状化情報に係る申出書・別添
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -467,7 +467,7 @@ Partial Public Class ReferenceXmlDocument
 											Next
 										Case "chikei"
 											'地形分類情報に係る申出書・別添
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -492,7 +492,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "rireki_data"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -506,7 +506,7 @@ Partial Public Class ReferenceXmlDocument
 													Case "data_sel"
 														' The same four-flag string is used as in the first
 														' branch. For example, "0001" sets only 古地図 True.
-														Dim rirekiSelect As String = rec.InnerText
+														Dim rirekiSelect As String = rec.InnerText.Trim
 														' A trimmed length other than 4 leaves all four
 														' source fields untouched.
 														If rirekiSelect.Trim.Length = 4 Then
@@ -535,7 +535,7 @@ Partial Public Class ReferenceXmlDocument
 									Select Case data.Name
 										Case "sikiti_rec"
 											'敷地の地盤調査
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -562,7 +562,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "suii_info"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -583,7 +583,7 @@ Partial Public Class ReferenceXmlDocument
 											Next
 										' This section again has two codes only, so 2 is ignored.
 										Case "sihyou"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -597,7 +597,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "zousei_rec"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -620,7 +620,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "kouji_rec"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -651,7 +651,7 @@ Partial Public Class ReferenceXmlDocument
 												End Select
 											Next
 										Case "other_rec"
-											For Each rec As XmlElement In child.ChildNodes
+											For Each rec As XmlElement In data.ChildNodes
 												Select Case rec.Name
 													Case "info"
 														Select Case rec.InnerText
@@ -688,7 +688,7 @@ Partial Public Class ReferenceXmlDocument
 							Case "kiso_info"
 								For Each data As XmlElement In child.ChildNodes
 									If "kouji_rec" = data.Name Then
-										For Each rec As XmlElement In child.ChildNodes
+										For Each rec As XmlElement In data.ChildNodes
 											Select Case rec.Name
 												Case "info"
 													Select Case rec.InnerText
