@@ -206,6 +206,7 @@ Namespace ExcelToWPF
             End Set
         End Property
         Private _ChkFlg As Integer = 0
+        Private _initiallyDisabledElements As HashSet(Of FrameworkElement) = New HashSet(Of FrameworkElement)
 #End Region
 
 #Region "General Options"
@@ -510,6 +511,8 @@ Namespace ExcelToWPF
             Me.CheckBoxCount = 0
             Me.ComboBoxCount = 0
             Me.DatePickerCount = 0
+            Me._checkGroupManagers.Clear()
+            Me._initiallyDisabledElements.Clear()
 
             'EMのデータも削除
             Me.ExcelCellManagers.Clear()
@@ -702,6 +705,7 @@ Namespace ExcelToWPF
 
                 If elem IsNot Nothing Then
                     elem.Tag = cell
+                    If Not elem.IsEnabled Then Me._initiallyDisabledElements.Add(elem)
                     ' A direct location is used only when both X and Y are positive. A vertically
                     ' merged check box that is not centred therefore has X set but Y 0, and falls
                     ' back to the cell position. A direct size applies when either dimension is
@@ -1455,17 +1459,16 @@ Namespace ExcelToWPF
                 Dim c As FrameworkElement = pair.Value
 
                 Dim val As String = ""
-                Dim bTextBlockNoText As Boolean = False 'テキストブロックでテキストが空の場合（＝Spacer）
+                Dim bTextBlockNoText As Boolean = False 'テキストブロックの場合
 
                 Select Case Me.GetCellType(c)
                     Case ExcelCellTypes.カラセル
                         Dim textBlock As TextBlock = CType(c, TextBlock)
 
                         If textBlock.Tag IsNot Nothing AndAlso TypeOf textBlock.Tag Is CellBase Then
-                            ' Labels never yield a value. A label whose template text is empty
-                            ' keeps its dictionary entry untouched, while a label with template
-                            ' text has its entry removed below.
-                            bTextBlockNoText = CType(textBlock.Tag, CellBase).Text.Length = 0
+                            ' Labels never yield a value, so a label keeps its dictionary entry
+                            ' untouched.
+                            bTextBlockNoText = True
                         End If
                     Case ExcelCellTypes.テキストボックス
                         Dim textbox As TextBox = CType(c, TextBox)
@@ -1591,10 +1594,10 @@ Namespace ExcelToWPF
                             If IsDate(val) Then
                                 Dim newVal As String = Format(DateTime.Parse(val), "yyyy/MM/dd")
                                 Dim cultrureInfo As CultureInfo = New CultureInfo("ja-JP", True)
-                                ' Values whose formatted year starts with "20" are parsed with the
-                                ' Gregorian calendar; any other year is parsed again with the
-                                ' Japanese calendar.
-                                If Mid(newVal, 1, 2) = "20" Then
+                                ' Values whose formatted year starts with "19" or "20" are parsed
+                                ' with the Gregorian calendar; any other year is parsed again with
+                                ' the Japanese calendar.
+                                If Mid(newVal, 1, 2) = "20" OrElse Mid(newVal, 1, 2) = "19" Then
                                     cultrureInfo.DateTimeFormat.Calendar = New System.Globalization.GregorianCalendar
                                 Else
                                     cultrureInfo.DateTimeFormat.Calendar = New System.Globalization.JapaneseCalendar
@@ -1775,9 +1778,9 @@ Namespace ExcelToWPF
                 If Not bMatched Then
                     Dim cell As CellBase = Nothing
                     If elem.Tag IsNot Nothing AndAlso TypeOf (elem.Tag) Is CellBase Then cell = DirectCast(elem.Tag, CellBase)
-                    ' Unmasked controls are re-enabled only when they have no relation parent.
-                    ' Children are set afterwards by RefreshRelatedControlls.
-                    If cell IsNot Nothing AndAlso cell.ParentDataKey = 0 Then elem.IsEnabled = True
+                    ' Unmasked controls are re-enabled only when they have no relation parent and
+                    ' were enabled when created. Children are set afterwards by RefreshRelatedControlls.
+                    If cell IsNot Nothing AndAlso cell.ParentDataKey = 0 AndAlso Not Me._initiallyDisabledElements.Contains(elem) Then elem.IsEnabled = True
                     If TypeOf elem Is TextBlock Then
                         If elem.Tag IsNot Nothing AndAlso TypeOf (elem.Tag) Is CellBase Then
                             Dim _cell As CellBase = DirectCast(elem.Tag, CellBase)
