@@ -8,7 +8,7 @@ Public Class MaskedTextBoxEx
     Protected Overrides Sub OnGotFocus(ByVal e As System.EventArgs)
         MyBase.OnGotFocus(e)
 
-        Me.SelectAll()
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.SelectAll))
     End Sub
 
 End Class

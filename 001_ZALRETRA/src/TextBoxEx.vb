@@ -11,7 +11,7 @@ Public Class TextBoxEx
 
         MyBase.OnGotFocus(e)
 
-        Me.SelectAll()
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.SelectAll))
 
     End Sub
 

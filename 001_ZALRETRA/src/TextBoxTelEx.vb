@@ -8,7 +8,7 @@ Public Class TextBoxTelEx
 
         MyBase.OnGotFocus(e)
 
-        Me.SelectAll()
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.SelectAll))
 
     End Sub
 
