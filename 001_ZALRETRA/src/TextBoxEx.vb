@@ -32,9 +32,9 @@ Public Class TextBoxEx
         End If
         '桁数チェック
         If e.KeyChar >= "0"c And e.KeyChar <= "9"c Then
-            ' The length is tested before the new digit is added and ignores any selection, so the
-            ' box can reach iKetaAll + 1 characters. For example, iKetaAll 5 allows 6 digits.
-            If Len(txtbox.Text) > iKetaAll Then
+            ' The length is tested before the new digit is added, less any selected text that the
+            ' digit replaces, so the box holds at most iKetaAll characters.
+            If Len(txtbox.Text) - txtbox.SelectionLength >= iKetaAll Then
                 '整数のバイト数を超えた
                 e.Handled = True
             End If
@@ -98,7 +98,7 @@ Public Class TextBoxEx
         '桁数チェック
         If e.KeyChar >= "0"c And e.KeyChar <= "9"c Then
             ' iKetaAll counts the whole text, including the dot.
-            If Len(txtbox.Text) > iKetaAll Then
+            If Len(txtbox.Text) - txtbox.SelectionLength >= iKetaAll Then
                 '整数のバイト数を超えた
                 e.Handled = True
                 Exit Sub
