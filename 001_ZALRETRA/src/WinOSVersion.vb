@@ -71,7 +71,7 @@ Public Class WinOSVersion
                         Case 0
                             sResult = "Windows 95"
                         Case 10
-                            If _osInfo.Version.Revision.ToString() = "2222A" Then
+                            If _osInfo.Version.Build = 2222 Then
                                 sResult = "Windows 98 Second Edition"
                             Else
                                 sResult = "Windows 98"
