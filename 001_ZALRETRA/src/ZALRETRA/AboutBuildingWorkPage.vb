@@ -124,8 +124,14 @@ Public Class AboutBuildingWorkPage
                         ' The text in the inner picker is copied into SelectedDate before the
                         ' range checks, so the bound check applies to what is typed, even if it
                         ' has not yet been committed.
-                        If .SelectedDate <> CDate(._datePicker.Text) Then
-                            .SelectedDate = CDate(._datePicker.Text)
+                        Dim _startTyped As Date
+                        If Not Date.TryParse(._datePicker.Text, _startTyped) Then
+                            MessageBox.Show("着手予定年月日を入力してください。", Me.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            _startDate.Select()
+                            Return False
+                        End If
+                        If .SelectedDate <> _startTyped Then
+                            .SelectedDate = _startTyped
                         End If
                     End With
 
@@ -163,8 +169,14 @@ Public Class AboutBuildingWorkPage
                 '#367
                 If Not _document.Properties.IsModifiedLontTerm Then
                     With CType(_applicationDate.Child, DatePickerEx)
-                        If .SelectedDate <> CDate(._datePicker.Text) Then
-                            .SelectedDate = CDate(._datePicker.Text)
+                        Dim _applicationTyped As Date
+                        If Not Date.TryParse(._datePicker.Text, _applicationTyped) Then
+                            MessageBox.Show("認定申請予定日を入力してください。", Me.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            _applicationDate.Select()
+                            Return False
+                        End If
+                        If .SelectedDate <> _applicationTyped Then
+                            .SelectedDate = _applicationTyped
                         End If
                     End With
 
