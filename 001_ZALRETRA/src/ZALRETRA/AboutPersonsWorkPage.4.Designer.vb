@@ -1075,7 +1075,7 @@ Partial Public Class AboutPersonsWorkPage
         'Label589
         '
         Me.Label589.BackColor = System.Drawing.SystemColors.Control
-        Me.Label589.Location = New System.Drawing.Point(3, -26)
+        Me.Label589.Location = New System.Drawing.Point(3, 4)
         Me.Label589.Name = "Label589"
         Me.Label589.Size = New System.Drawing.Size(90, 15)
         Me.Label589.TabIndex = 107
