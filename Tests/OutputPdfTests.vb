@@ -104,6 +104,9 @@ Public Class OutputPdfTests
                        Assert.Equal(TemplateKeys.None, New TemplateManager.TemplateItem("a/第二面.xml").ID)
 
                        ' 画面用のページ: <%1> は評価機関名に、日付と文字は種類ごとのセルに
+                       doc.Properties.IsAndLongTerm = True
+                       doc.Properties.IsWarekiDate = True
+                       doc.Overview.SetValue(DocumentOverviewKeys.着手予定日, "2018/05/01")
                        doc.TemplateDesign.SyncDesignAll()
                        Using info As New TemplateWorkPageInfo(doc, WorkPageKeys.設計_申請書)
                            Dim first = info.Pages(0)
@@ -114,6 +117,8 @@ Public Class OutputPdfTests
                            Assert.Equal(root.AppConfig.EvaluationOrganizationName & "　殿", org.Text)
                        End Using
                        doc.Saved = True
+                       ' 和暦: 改元日より前の日付は旧年号で
+                       Assert.StartsWith("平成 30 年", doc.TemplateDesign.GetValue(DocumentDesignKeys.第二面_工事着手予定年月日))
                    End Sub)
     End Sub
 

@@ -763,6 +763,7 @@ Namespace ZALRETRA
             ' years 2000 to 2099 are converted.
             longDateString = Format(Date.Parse(longDateString), "yyyy/MM/dd")
 
+            Dim originalCulture As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
             Try
                 If IsDate(value) AndAlso Mid(longDateString, 1, 2) = "20" Then
                     cultureInfo.DateTimeFormat.Calendar = New System.Globalization.JapaneseCalendar
@@ -774,10 +775,10 @@ Namespace ZALRETRA
                     ' read as a Gregorian year.
                     Dim defineDate As Date = Date.Parse(Me.GenDt, japanCultureInfo, Globalization.DateTimeStyles.AssumeLocal)
 
-                    If retDate < defineDate Then  '設定年月日より前の古い日にちには旧年号を付す
+                    If value < defineDate Then  '設定年月日より前の古い日にちには旧年号を付す
                         ' The era name and year come from JapaneseCalendar through the "gg y"
                         ' format.
-                        retDate = Format(retDate, "gg y")
+                        retDate = Format(value, "gg y")
                     Else
                         ' Year in the new era. With GenDt in 2019, the year 2019 gives 1 and 2024
                         ' gives 6.
@@ -797,16 +798,17 @@ Namespace ZALRETRA
 
                     ' For 2024-03-05 with the default settings the result is "令和  6 年  3 月  5 日".
                     retDate = retDate & " 年 " & smonth & " 月 " & sdate & " 日"
-                    ' Leaves the thread culture as ja-JP Gregorian, whatever it was on entry.
+                    ' Switches to ja-JP Gregorian; the culture from entry is restored in Finally.
                     cultureInfo.DateTimeFormat.Calendar = New System.Globalization.GregorianCalendar
                     Thread.CurrentThread.CurrentCulture = cultureInfo
                 End If
 
                 Return retDate
             Catch ex As Exception
-                ' Any exception returns Nothing. The thread culture then stays as it was at the
-                ' point of failure.
+                ' Any exception returns Nothing. The thread culture is restored in Finally.
                 Return Nothing
+            Finally
+                Thread.CurrentThread.CurrentCulture = originalCulture
             End Try
         End Function
 
