@@ -1133,7 +1133,7 @@ Partial Public Class AutoGenerateWorkPageBase
     End Sub
 
     Public Overrides Sub RefreshSelectedTabPage()
-        TabInformations.Clear()
+        ReleasePageData()
 
         _mainTabControl.TabPages.Clear()
 
@@ -1278,7 +1278,7 @@ Partial Public Class AutoGenerateWorkPageBase
                 ' tmpObj is Nothing here, so tmpDate1 starts at Date's default value.
                 Dim tmpDate1 As Date = tmpObj
                 Dim chkflag1 As Boolean = Date.TryParse(tmpString1, tmpDate1)
-                tmpObj = tmpDate1
+                If chkflag1 Then tmpObj = tmpDate1
 
                 If chkflag1 Then
                     If IsNothing(tmpObj) Then
