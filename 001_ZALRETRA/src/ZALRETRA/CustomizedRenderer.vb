@@ -128,10 +128,10 @@ Public Class CustomizedRenderer
         g.DrawLine(borderColor, (r.X + r.Width) - 1, r.Y, (r.X + r.Width) - 1, r.Height - 1)
         Dim parent As ToolStrip = control.Owner
         ' This looks one pixel below the item's bottom edge in the owner's coordinates, and
-        ' anything found there must be a ToolStripButton for the cast to succeed. The bottom line
-        ' is drawn only when nothing is there, because a stacked button below draws its own top
+        ' anything found there that is not a ToolStripButton counts as no neighbor. The bottom line
+        ' is drawn only when no button is there, because a stacked button below draws its own top
         ' line.
-        Dim item As ToolStripButton = DirectCast(control.Owner.GetItemAt(control.Bounds.X, control.Bounds.Bottom + 1), ToolStripButton)
+        Dim item As ToolStripButton = TryCast(control.Owner.GetItemAt(control.Bounds.X, control.Bounds.Bottom + 1), ToolStripButton)
         ' Draw bottom border for no upper neighbor
         If item Is Nothing Then
 
@@ -191,7 +191,8 @@ Public Class CustomizedRenderer
             ' The cast requires a ToolStripLabel; other item types throw InvalidCastException.
             Dim lab As ToolStripLabel = DirectCast(e.Item, ToolStripLabel)
             Dim tsp = e.Item.GetCurrentParent()
-            Dim cp As Point = Control.MousePosition
+            Dim cp As Point = e.ToolStrip.PointToClient(Control.MousePosition)
+            cp.Offset(-e.Item.Bounds.X, -e.Item.Bounds.Y)
             If e.Item.ContentRectangle.Contains(cp) = True Then
                 startColor = Color.LightGray
             End If
@@ -352,7 +353,7 @@ Public Class CustomizedRenderer
 
         g.DrawLine(borderColor, r.X + r.Width - 1, r.Y, r.X + r.Width - 1, r.Height - 1)
         Dim parent As ToolStrip = control.Owner
-        Dim item As ToolStripButton = DirectCast(control.Owner.GetItemAt(control.Bounds.X, control.Bounds.Bottom + 1), ToolStripButton)
+        Dim item As ToolStripButton = TryCast(control.Owner.GetItemAt(control.Bounds.X, control.Bounds.Bottom + 1), ToolStripButton)
         ' Draw bottom border for no upper neighbor
         If item Is Nothing Then
             g.DrawLine(borderColor, r.X, r.Height - 1, r.X + r.Width - 1, r.Height - 1)
@@ -436,9 +437,9 @@ Public Class CustomizedRenderer
 
         g.DrawLine(borderColor, r.X + r.Width - 1, r.Y, r.X + r.Width - 1, r.Height - 1)
         Dim parent As ToolStrip = control.Owner
-        ' The same neighbor rule and cast requirement apply as in
+        ' The same neighbor rule applies as in
         ' OnRenderDropDownButtonBackground.
-        Dim item As ToolStripButton = DirectCast(control.Owner.GetItemAt(control.Bounds.X, control.Bounds.Bottom + 1), ToolStripButton)
+        Dim item As ToolStripButton = TryCast(control.Owner.GetItemAt(control.Bounds.X, control.Bounds.Bottom + 1), ToolStripButton)
         ' Draw bottom border for no upper neighbor
         If item Is Nothing Then
             g.DrawLine(borderColor, r.X, r.Height - 1, r.X + r.Width - 1, r.Height - 1)
