@@ -92,12 +92,12 @@ Public Class ExcelExportWorkPage
 
         Dim checkedExists As Boolean = False
         For Each node As TreeNode In treeNodeList
-            If node.Checked Then
+            If node.Checked AndAlso TypeOf node.Tag Is Belsara.PrintDocumentObjects.PrintDocumentBase Then
                 checkedExists = True
                 Exit For
             End If
         Next
-        ' Export is possible only while at least one node is checked.
+        ' Export is possible only while at least one document node is checked.
         Me._exportButton.Enabled = checkedExists
     End Sub
 
