@@ -91,9 +91,9 @@ Partial Public Class MainWindow
             End If
         Next
 
-        ' Darkens the system control colour by 20 per channel; for example, 240,240,240 becomes
-        ' 220,220,220.
-        Dim c As Color = Color.FromArgb(255, SystemColors.Control.R - 20, SystemColors.Control.G - 20, SystemColors.Control.B - 20)
+        ' Darkens the system control colour by up to 20 per channel, stopping at 0; for example,
+        ' 240,240,240 becomes 220,220,220.
+        Dim c As Color = Color.FromArgb(255, Math.Max(0, SystemColors.Control.R - 20), Math.Max(0, SystemColors.Control.G - 20), Math.Max(0, SystemColors.Control.B - 20))
         _workPagesToolStrip.BackColor = c
 
         RefreshToolStripItems()
