@@ -91,11 +91,15 @@ Public Class PagesTests
     Public Sub Job2_ModeSwitchAndPageMovesKeepPageThatCannotBeLeft()
         Dim w = RunApp(Sub(root, ui)
                            FillHome(root)
+                           ' without the 変更申請 group the 結果出力 header still opens its first page
+                           root.ActiveDocument.Properties.IsModifiedConstruction = True
                            Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
                            Assert.Equal(MainWindow.OperationModeKeys.長期優良, root.MainWindow.OperationMode)
                            Member(Of ToolStripButton)(root.MainWindow, "_modeDesignToolStripButton").PerformClick()
                            GoTo_(root, WorkPageKeys.申請者等の概要)
                            Assert.Equal(WorkPageKeys.申請者等の概要, root.ActiveWorkPage.Key)
+                           ClickStrip(root, "_resultTitleLabel")
+                           Assert.Equal(WorkPageKeys.PDF出力, root.ActiveWorkPage.Key)
                            GoTo_(root, WorkPageKeys.Home)
                            Find(Of TextBox)(root.ActiveWorkPage.WorkPageForm, "_designReceiptNumber").Text = "12"
                            GoTo_(root, WorkPageKeys.申請内容の選択等)

@@ -188,9 +188,9 @@ Namespace ZALRETRA
                         AddHandler menuParzentButton.Click, AddressOf OnToolLabelClicked
                         button = Me.CreateMenuButton(WorkPageKeys.変更設計の開始)
                         _workPagesToolStrip.Items.Add(button)
+                        menuParzentButton.Tag = button
 
                     End If
-                    menuParzentButton.Tag = button
 
                 Case OperationModeKeys.建設評価
 
