@@ -13,7 +13,7 @@ Partial Public Class MainWindow
     ''' Marshal.GetLastWin32Error then gives the reason.
     ''' </summary>
     <DllImport("user32.dll", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Private Shared Function PostMessage(ByVal hWnd As IntPtr, ByVal Msg As UInt32, ByVal wParam As IntPtr, ByRef lParam As IntPtr) As Boolean
+    Private Shared Function PostMessage(ByVal hWnd As IntPtr, ByVal Msg As UInt32, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As Boolean
     End Function
 
     ''' <summary>
