@@ -391,7 +391,7 @@ Partial Public Class MeasurementWorkPage
                 If containerView Then
                     '詳細の高さ変更
                     _container8_details.Height = detailY
-                    _container8.Height = _header2.Height + _container8_details.Height
+                    _container8.Height = _header8.Height + _container8_details.Height
                     '(TOP)のY座標をずらす
                     _container8.Location = New Drawing.Point(_container8.Location.X, currentPos)
                     '()内に入らない要素の高さ分ずらす
