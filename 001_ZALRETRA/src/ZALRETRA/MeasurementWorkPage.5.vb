@@ -49,10 +49,9 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            ' Focus goes to this item's first number field before the next item is tested, so a
-            ' later block that runs takes focus over. Once ret is set, no later block runs and
-            ' focus stays on this item.
-            If (Not IsNothing(ret)) Then Me._number1_1_1.Focus()
+            ' Focus goes to this item's first number field only when its number is missing. Once
+            ' ret is set, no later block runs and focus stays on this item.
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number1_1_1.Focus()
         End If
 
 
@@ -78,7 +77,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number1_2_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number1_2_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -102,7 +101,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number1_3_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number1_3_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -126,7 +125,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number1_4_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number1_4_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -150,7 +149,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number1_5_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number1_5_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -173,7 +172,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number1_6_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number1_6_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -192,7 +191,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number1_7_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number1_7_1.Focus()
         End If
 
         Return ret
@@ -225,7 +224,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number2_1_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number2_1_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -249,7 +248,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number2_2_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number2_2_1.Focus()
         End If
 
 
@@ -274,7 +273,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number2_4_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number2_4_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -297,7 +296,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number2_5_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number2_5_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -321,7 +320,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number2_6_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number2_6_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -344,7 +343,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number2_7_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number2_7_1.Focus()
         End If
 
         Return ret
@@ -379,7 +378,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number3_1_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number3_1_1.Focus()
         End If
 
         Return ret
@@ -412,7 +411,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number4_1_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number4_1_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -435,7 +434,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number4_2_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number4_2_1.Focus()
         End If
 
 
@@ -459,7 +458,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number4_3_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number4_3_1.Focus()
         End If
 
         Return ret
@@ -530,7 +529,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number5_1_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number5_1_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -575,7 +574,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number5_2_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number5_2_1.Focus()
         End If
 
         Return ret
@@ -615,7 +614,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number6_1_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number6_1_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -636,7 +635,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number6_2_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number6_2_1.Focus()
         End If
 
         Return ret
@@ -669,7 +668,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number7_1_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number7_1_1.Focus()
         End If
 
         If ret = ErrorTypes.None Then
@@ -691,7 +690,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If (Not IsNothing(ret)) Then Me._number7_2_1.Focus()
+            If (ret = ErrorTypes.NumberNotEntered) Then Me._number7_2_1.Focus()
         End If
 
         Return ret

@@ -65,7 +65,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If Not IsNothing(ErrorCheck8) Then _number8_1_1.Focus()
+            If ErrorCheck8 = ErrorTypes.NumberNotEntered Then _number8_1_1.Focus()
         End If
 
         If ErrorCheck8 = ErrorTypes.None Then
@@ -103,7 +103,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If Not IsNothing(ErrorCheck8) Then _number8_2_1.Focus()
+            If ErrorCheck8 = ErrorTypes.NumberNotEntered Then _number8_2_1.Focus()
         End If
 
         If ErrorCheck8 = ErrorTypes.None Then
@@ -143,7 +143,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If Not IsNothing(ErrorCheck8) Then _number8_3_1.Focus()
+            If ErrorCheck8 = ErrorTypes.NumberNotEntered Then _number8_3_1.Focus()
         End If
 
         If ErrorCheck8 = ErrorTypes.None Then
@@ -203,7 +203,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If Not IsNothing(ErrorCheck8) Then _number8_4_1.Focus()
+            If ErrorCheck8 = ErrorTypes.NumberNotEntered Then _number8_4_1.Focus()
         End If
     End Function
 
@@ -250,7 +250,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If Not IsNothing(ErrorCheck9) Then _number9_1_1.Focus()
+            If ErrorCheck9 = ErrorTypes.NumberNotEntered Then _number9_1_1.Focus()
         End If
 
         If ErrorCheck9 = ErrorTypes.None Then
@@ -291,7 +291,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If Not IsNothing(ErrorCheck9) Then _number9_2_1.Focus()
+            If ErrorCheck9 = ErrorTypes.NumberNotEntered Then _number9_2_1.Focus()
         End If
     End Function
 
@@ -332,7 +332,7 @@ Partial Public Class MeasurementWorkPage
                     End If
                 End If
             End If
-            If Not IsNothing(ErrorCheck10) Then _number10_1_1.Focus()
+            If ErrorCheck10 = ErrorTypes.NumberNotEntered Then _number10_1_1.Focus()
         End If
 
     End Function
@@ -724,6 +724,7 @@ Partial Public Class MeasurementWorkPage
         _rank9_2_3.Checked = False
         _rank9_2_4.Checked = False
         _rank9_2_5.Checked = False
+        _rank9_2_6.Checked = False
         _method9_2_1.Checked = False
         _method9_2_2.Checked = False
         _method9_2_3.Checked = False
