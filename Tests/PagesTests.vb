@@ -194,6 +194,9 @@ Public Class PagesTests
                            Assert.Equal(WorkPageKeys.等級評価方法, root.ActiveWorkPage.Key)
                            ui.Answer = DialogResult.No   ' 「このまま移動しますか?」に いいえ
                            Assert.False(root.ActiveWorkPage.CanLeave())
+                           ' no grade chosen for 5-2 stores none
+                           root.ActiveWorkPage.StorePage()
+                           Assert.Equal("", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.等級5_2))
                        End Sub)
         Assert.Contains(w.Messages, Function(m) m.Contains("等級が選択されていない項目があります"))
     End Sub

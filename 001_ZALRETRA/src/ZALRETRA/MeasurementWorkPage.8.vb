@@ -68,9 +68,9 @@ Partial Class MeasurementWorkPage
                 ' the 5_1 row wherever an earlier branch put it.
                 _rank5_2_4.Visible = True
                 _rank5_2_5.Visible = True
-                _rank5_2_5.Checked = True
+                _rank5_2_5.Checked = False
                 _rank5_2_6.Visible = True
-                _rank5_2_6.Checked = True
+                _rank5_2_6.Checked = False
                 _rank5_2_6.Left = 6
                 _rank5_2_5.Left = 65
                 _rank5_2_4.Left = 124
@@ -180,16 +180,16 @@ Partial Class MeasurementWorkPage
         If _document.Properties(DocumentIndicationKeys.性能表示項目5_2) Then
             Dim rank = _document.Mearsurement.GetIntValue(DocumentObjects.DocumentMeasurementKeys.等級5_2)
 
-            ' Codes 16 to 18 are read back under 新基準2 and 新基準3. Under any style past 新基準1 outside
-            ' those two, only 16 is read.
+            ' Only code 16 is read back under 新基準2 and 新基準3. Under any style past 新基準1 outside
+            ' those two, codes 16 to 18 are read.
             Select Case _document.Properties.ApplicationDtStyle
                 Case DocumentObjects.ApplicationDtStyle.新基準, DocumentObjects.ApplicationDtStyle.新基準1
                 Case DocumentObjects.ApplicationDtStyle.新基準2, DocumentObjects.ApplicationDtStyle.新基準3
                     _rank5_2_4.Checked = (rank = 16)
-                    _rank5_2_5.Checked = (rank = 17)
-                    _rank5_2_6.Checked = (rank = 18)
                 Case Else
                     _rank5_2_4.Checked = (rank = 16)
+                    _rank5_2_5.Checked = (rank = 17)
+                    _rank5_2_6.Checked = (rank = 18)
             End Select
 
             ' Only grades 5, 4 and 1 have controls in this row, so a rank of 3 or 2 checks none of
