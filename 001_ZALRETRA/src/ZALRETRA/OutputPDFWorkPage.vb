@@ -271,6 +271,8 @@ Public Class OutputPDFWorkPage
                     ' Kept so that the pages tagged on its nodes stay held until Cleanup disposes
                     ' it.
                     _templateInformations.Add(wpInfo)
+                Else
+                    wpInfo.Dispose()
                 End If
             Next
             pdfCustomerBaseNode.Expand()
@@ -774,6 +776,8 @@ Public Class OutputPDFWorkPage
 
             End Try
         End If
+
+        saveFileDialog.Dispose()
     End Sub
 
     Private Sub rdoPDF_CheckedChanged(sender As Object, e As EventArgs) Handles rdoFENLANIX.CheckedChanged, _
