@@ -185,6 +185,10 @@ Public Class Root
             Me._documents.Dispose()
             Me._documents = Nothing
         End If
+        If Not (Me._commonDatas Is Nothing) Then
+            Me._commonDatas.Dispose()
+            Me._commonDatas = Nothing
+        End If
         If Not (Me._appConfig Is Nothing) Then
             Me._appConfig.Dispose()
             Me._appConfig = Nothing
