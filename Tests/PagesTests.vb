@@ -183,6 +183,26 @@ Public Class PagesTests
     End Sub
 
     <Fact>
+    Public Sub Job5_ConstructionSelectionShowsItem2_3OfConstructionData()
+        RunApp(Sub(root, ui)
+                   FillHome(root, False)
+                   Find(Of CheckBox)(root.ActiveWorkPage.WorkPageForm, "_constructionSelected").Checked = True
+                   Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_combinedHouse").Checked = True
+                   GoTo_(root, WorkPageKeys.申請内容の選択等)
+                   Find(Of Button)(root.ActiveWorkPage.WorkPageForm, "_evaluationAllCheckButton").PerformClick()
+                   Find(Of RadioButton)(root.ActiveWorkPage.WorkPageForm, "_offerNo").Checked = True
+                   Member(Of ToolStripButton)(root.MainWindow, "_modeConstructionToolStripButton").PerformClick()
+                   GoTo_(root, WorkPageKeys.申請内容の選択等)
+                   Dim box = Find(Of CheckBox)(root.ActiveWorkPage.WorkPageForm, "_dwelling2_3")
+                   ' nothing is selected yet for construction: the tick of the design page does not stay
+                   Assert.False(box.Checked)
+                   root.ActiveDocument.IndicationConstruction.SetValue(DocumentIndicationKeys.性能表示項目2_3, "1")
+                   root.ActiveWorkPage.RefreshPage()
+                   Assert.True(box.Checked)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job6_MeasurementChecksOnLeaving()
         Dim w = RunApp(Sub(root, ui)
                            FillHome(root, False)

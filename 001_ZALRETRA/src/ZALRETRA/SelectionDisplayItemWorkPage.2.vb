@@ -420,6 +420,8 @@ Partial Public Class SelectionDisplayItemWorkPage
                                 Me._dwelling2_1.Checked = (Me._dwelling2_1.Enabled AndAlso demo = "1")
                             Case DocumentObjects.DocumentIndicationKeys.性能表示項目2_2
                                 Me._dwelling2_2.Checked = (Me._dwelling2_2.Enabled AndAlso demo = "1")
+                            Case DocumentObjects.DocumentIndicationKeys.性能表示項目2_3
+                                Me._dwelling2_3.Checked = (Me._dwelling2_3.Enabled AndAlso demo = "1")
                             Case DocumentObjects.DocumentIndicationKeys.性能表示項目2_4
                                 Me._dwelling2_4.Checked = (Me._dwelling2_4.Enabled AndAlso demo = "1")
                             Case DocumentObjects.DocumentIndicationKeys.性能表示項目2_5
