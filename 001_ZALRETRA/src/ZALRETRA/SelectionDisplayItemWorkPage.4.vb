@@ -73,10 +73,9 @@ Partial Public Class SelectionDisplayItemWorkPage
         ' here so it cannot be unticked. Unticking 6_3 enables it again but leaves it ticked.
         _formaldehyde.Enabled = Not _separate6_3.Checked
 
-        ' Visible reads back False while this page or any parent is hidden, even right after being
-        ' set to True. So while the page is not on screen, this test takes the Else branch even
-        ' for a ticked box. The _dwelling6_3 handler tests the checkbox itself instead.
-        If _materialGroupBox.Visible Then
+        ' Tests the checkbox directly, so the result does not depend on whether the page is
+        ' currently displayed.
+        If _separate6_3.Checked Then
             _formaldehyde.Checked = True
             ' The panel grows from 90 to 183, that is 93 more, to make room for the material group
             ' box that is now visible.
