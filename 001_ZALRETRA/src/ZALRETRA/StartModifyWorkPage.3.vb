@@ -101,6 +101,7 @@ Partial Public Class StartModifyWorkPage
                                 ' ApplicationDtStyle. Any style declared between those two members
                                 ' also allows deleting this item. Outside the range the delete
                                 ' control is always disabled and the label turns LightCyan.
+                                _separate5_1.Checked = (ind = "1")
                                 Select Case _document.Properties.ApplicationDtStyle
                                     Case ApplicationDtStyle.新築 To ApplicationDtStyle.新築_H28
                                         _separate5_1del.Enabled = _separate5_1.Checked
@@ -109,10 +110,10 @@ Partial Public Class StartModifyWorkPage
                                         _separate5_1del.Enabled = False
                                         Label77.BackColor = Drawing.Color.LightCyan
                                 End Select
-                                _separate5_1.Checked = (ind = "1")
                                 _separate5_1new.Checked = _document.Alteration.GetBoolValue(DocumentAlterationKeys.設計_評価事項5_1)
 
                             Case DocumentIndicationKeys.性能表示項目5_2
+                                _separate5_2.Checked = (ind = "1")
                                 Select Case _document.Properties.ApplicationDtStyle
                                     Case ApplicationDtStyle.新築 To ApplicationDtStyle.新築_H28
                                         _separate5_2del.Enabled = _separate5_2.Checked
@@ -121,7 +122,6 @@ Partial Public Class StartModifyWorkPage
                                         _separate5_2del.Enabled = False
                                         Label76.BackColor = Drawing.Color.LightCyan
                                 End Select
-                                _separate5_2.Checked = (ind = "1")
                                 _separate5_2new.Checked = _document.Alteration.GetBoolValue(DocumentAlterationKeys.設計_評価事項5_2)
 
                             Case DocumentIndicationKeys.性能表示項目6_1
@@ -231,6 +231,7 @@ Partial Public Class StartModifyWorkPage
                                 _dwelling4_3new.Checked = _document.Alteration.GetBoolValue(DocumentAlterationKeys.設計_評価事項4_3)
 
                             Case DocumentIndicationKeys.性能表示項目5_1
+                                _dwelling5_1.Checked = (ind = "1")
                                 Select Case _document.Properties.ApplicationDtStyle
                                     Case ApplicationDtStyle.新築 To ApplicationDtStyle.新築_H28
                                         _dwelling5_1del.Enabled = _dwelling5_1.Checked
@@ -239,10 +240,10 @@ Partial Public Class StartModifyWorkPage
                                         _dwelling5_1del.Enabled = False
                                         Label168.BackColor = Drawing.Color.LightCyan
                                 End Select
-                                _dwelling5_1.Checked = (ind = "1")
                                 _dwelling5_1new.Checked = _document.Alteration.GetBoolValue(DocumentAlterationKeys.設計_評価事項5_1)
 
                             Case DocumentIndicationKeys.性能表示項目5_2
+                                _dwelling5_2.Checked = (ind = "1")
                                 Select Case _document.Properties.ApplicationDtStyle
                                     Case ApplicationDtStyle.新築 To ApplicationDtStyle.新築_H28
                                         _dwelling5_2del.Enabled = _dwelling5_2.Checked
@@ -251,7 +252,6 @@ Partial Public Class StartModifyWorkPage
                                         _dwelling5_2del.Enabled = False
                                         Label167.BackColor = Drawing.Color.LightCyan
                                 End Select
-                                _dwelling5_2.Checked = (ind = "1")
                                 _dwelling5_2new.Checked = _document.Alteration.GetBoolValue(DocumentAlterationKeys.設計_評価事項5_2)
 
                             Case DocumentIndicationKeys.性能表示項目6_1
