@@ -281,6 +281,26 @@ Public Class DocumentTests
         Assert.NotEqual(doc, changed)
     End Sub
 
+    <Fact>
+    Public Sub Job6_StartModifyRefusedOverwriteLeavesDocument()
+        Dim doc = NewPath("job6-keep.zalretra")
+        Dim w = Run(Sub(rt, ww)
+                        FillHome(rt)
+                        rt.Commands.SaveAs.Click()
+                        Mode(rt, "_modeDesignToolStripButton")
+                        OutputXml(rt)
+                        GoTo_(rt, WorkPageKeys.変更設計の開始)
+                        Find(Of RadioButton)(rt, "_designHasNotChange").Checked = True
+                        IO.File.WriteAllText(Find(Of TextBox)(rt, "_fileNameTextBox").Text, "")
+                        ' Yes to starting the change, then No to overwriting the file already there
+                        ww.AnswerOf = Function(m) If(m.Contains("上書きしますか"), DialogResult.No, DialogResult.Yes)
+                        Find(Of Button)(rt, "_startModifyButton").PerformClick()
+                        Assert.Equal(doc, rt.ActiveDocument.FilePath)
+                        Assert.False(rt.ActiveDocument.Properties.IsModifiedDesign)
+                    End Sub, Q(doc))
+        Assert.Contains(w.Messages, Function(m) m.Contains("上書きしますか"))
+    End Sub
+
     ''' <summary>A tool-strip import (建築確認/BELS/省エネ) on 申請者等の概要 (menu group 基本情報), its OK/Cancel question answered OK; returns the messages.</summary>
     Private Shared Function Import(button As String, content As String, ext As String, check As Action(Of Document)) As List(Of String)
         Dim file = NewPath("import-" & Guid.NewGuid().ToString("N") & ext)

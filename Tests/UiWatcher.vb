@@ -11,6 +11,8 @@ Public Class UiWatcher
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Forms As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    ''' <summary>When set, gives the answer for each message box text instead of Answer.</summary>
+    Public AnswerOf As Func(Of String, DialogResult)
     Public OnForm As Action(Of Form)
     Private ReadOnly _timer As New Timer With {.Interval = 200}
     Private ReadOnly _seen As New HashSet(Of Form)
@@ -29,7 +31,7 @@ Public Class UiWatcher
                 _seen.Add(f)
                 Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
                 Messages.Add(CStr(text))
-                f.DialogResult = Answer
+                f.DialogResult = If(AnswerOf Is Nothing, Answer, AnswerOf(CStr(text)))
                 f.Close()
             ElseIf f.Modal Then
                 ' Other modal windows go to OnForm; with none given they are cancelled.

@@ -322,6 +322,22 @@ Partial Public Class StartModifyWorkPage
         If MessageBox.Show(message1, _
                            Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
 
+            Dim destFile = _fileNameTextBox.Text
+            ' File.Exists returns False for a folder path, so a name that points to an existing
+            ' folder gets no overwrite prompt.
+            If System.IO.File.Exists(destFile) Then
+                message1 = destFile & vbCrLf & vbCrLf & _
+                    "は既に存在しています。" & vbCrLf & _
+                    "上書きしますか?"
+                ' Button2 makes No the default button, so pressing Enter keeps the existing file.
+                If MessageBox.Show(message1, _
+                                   Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) _
+                    = DialogResult.Yes Then
+                Else
+                    Exit Sub
+                End If
+            End If
+
             StoreDocumentOnSubmit()
 
             Select Case mode
@@ -340,22 +356,6 @@ Partial Public Class StartModifyWorkPage
                         Me._root.ActiveDocument.Properties.ApplicationDtStyle = DocumentObjects.ApplicationDtStyle.旧基準
                     End If
             End Select
-
-            Dim destFile = _fileNameTextBox.Text
-            ' File.Exists returns False for a folder path, so a name that points to an existing
-            ' folder gets no overwrite prompt.
-            If System.IO.File.Exists(destFile) Then
-                message1 = destFile & vbCrLf & vbCrLf & _
-                    "は既に存在しています。" & vbCrLf & _
-                    "上書きしますか?"
-                ' Button2 makes No the default button, so pressing Enter keeps the existing file.
-                If MessageBox.Show(message1, _
-                                   Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) _
-                    = DialogResult.Yes Then
-                Else
-                    Exit Sub
-                End If
-            End If
 
             Me._root.MainWindow.PostOpenDocument(destFile)
 
@@ -602,7 +602,7 @@ Partial Public Class StartModifyWorkPage
     End Sub
 
     Private Sub Add_CheckedChanged(sender As Object, e As EventArgs) _
-    Handles _separate1_1new.CheckedChanged, _separate1_2new.CheckedChanged, _separate1_4new.CheckedChanged, _separate1_5new.CheckedChanged, _separate1_6new.CheckedChanged, _separate1_7new.CheckedChanged, _separate2_1new.CheckedChanged, _separate2_4new.CheckedChanged, _separate2_5new.CheckedChanged, _separate2_6new.CheckedChanged, _separate3_1new.CheckedChanged, _
+    Handles _separate1_1new.CheckedChanged, _separate1_2new.CheckedChanged, _separate1_3new.CheckedChanged, _separate1_4new.CheckedChanged, _separate1_5new.CheckedChanged, _separate1_6new.CheckedChanged, _separate1_7new.CheckedChanged, _separate2_1new.CheckedChanged, _separate2_4new.CheckedChanged, _separate2_5new.CheckedChanged, _separate2_6new.CheckedChanged, _separate3_1new.CheckedChanged, _
         _separate4_1new.CheckedChanged, _separate5_1new.CheckedChanged, _separate5_2new.CheckedChanged, _separate6_1new.CheckedChanged, _separate6_2new.CheckedChanged, _separate7_1new.CheckedChanged, _separate7_2new.CheckedChanged, _separate8_4new.CheckedChanged, _separate9_1new.CheckedChanged, _separate10_1new.CheckedChanged, _dwelling1_1new.CheckedChanged, _dwelling1_2new.CheckedChanged, _dwelling1_3new.CheckedChanged, _dwelling1_4new.CheckedChanged, _dwelling1_5new.CheckedChanged, _dwelling1_6new.CheckedChanged, _dwelling1_7new.CheckedChanged, _dwelling2_1new.CheckedChanged, _dwelling2_2new.CheckedChanged, _dwelling2_3new.CheckedChanged, _
         _dwelling2_4new.CheckedChanged, _dwelling2_5new.CheckedChanged, _dwelling2_6new.CheckedChanged, _dwelling2_7new.CheckedChanged, _dwelling3_1new.CheckedChanged, _dwelling4_1new.CheckedChanged, _dwelling4_2new.CheckedChanged, _dwelling4_3new.CheckedChanged, _dwelling5_1new.CheckedChanged, _dwelling5_2new.CheckedChanged, _dwelling6_1new.CheckedChanged, _dwelling6_2new.CheckedChanged, _dwelling7_1new.CheckedChanged, _dwelling7_2new.CheckedChanged, _dwelling8_1new.CheckedChanged, _
         _dwelling8_2new.CheckedChanged, _dwelling8_3new.CheckedChanged, _dwelling8_4new.CheckedChanged, _dwelling9_1new.CheckedChanged, _dwelling9_2new.CheckedChanged, _dwelling10_1new.CheckedChanged
