@@ -239,6 +239,23 @@ Public Class PagesTests
     End Sub
 
     <Fact>
+    Public Sub Job7_UseSituationCertificateClearsOlderTypeNumbers()
+        RunApp(Sub(root, ui)
+                   Find(Of ComboBox)(root.ActiveWorkPage.WorkPageForm, "_applicationDtStyle").SelectedIndex = 0
+                   FillHome(root)
+                   Member(Of ToolStripButton)(root.MainWindow, "_modeLongTermToolStripButton").PerformClick()
+                   ClickStrip(root, "_designDetailTitleLabel")
+                   ClickStrip(root, "_longTermDetailEvaluationButton")
+                   ' a fifth type number of section 6 left by an earlier save
+                   root.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号5_1_5, "KS-005")
+                   Find(Of TextBox)(root.ActiveWorkPage.WorkPageForm, "_number6_1").Text = "TK-006"
+                   root.ActiveWorkPage.StorePage()
+                   Assert.Equal("TK-006", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.認定書番号5_1_1))
+                   Assert.Equal("", root.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.認定書番号5_1_5))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job8_ZoomButtonsStepTheScale()
         RunApp(Sub(root, ui)
                    FillHome(root, False)

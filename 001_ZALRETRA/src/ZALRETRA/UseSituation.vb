@@ -343,6 +343,10 @@ Public Class UseSituation
             _document.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号5_1_2, If(list.Length > 1, list(1), ""))
             _document.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号5_1_3, If(list.Length > 2, list(2), ""))
             _document.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号5_1_4, If(list.Length > 3, list(3), ""))
+            _document.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号5_1_5, "")
+            _document.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号5_1_6, "")
+            _document.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号5_1_7, "")
+            _document.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号5_1_8, "")
         End If
         bitValue = _document.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法5_1)
         If bitValue.Length = 4 Then
