@@ -134,6 +134,7 @@ Namespace ZALRETRA
                 ' Creates the form if needed so its caption can be read.
                 NewForm()
 
+                If Me._workPageForm Is Nothing Then Return ""
                 Return Me._workPageForm.Text
             End Get
         End Property
@@ -261,7 +262,7 @@ Namespace ZALRETRA
                     ' Reset before PageActivated, so PageActivated may start another activation.
                     _activating = False
 
-                    Me._workPageForm.PageActivated()
+                    If Not (_workPageForm Is Nothing) Then Me._workPageForm.PageActivated()
                 End If
             End If
         End Sub
