@@ -155,7 +155,7 @@ Public Class clsValueCheck
         Try
             'NGWORDSファイルを読む
             If System.IO.File.Exists(sPath) = False Then Exit Sub
-            Dim objCSVFile As New IO.StreamReader(sPath, System.Text.Encoding.GetEncoding("utf-8"))
+            Using objCSVFile As New IO.StreamReader(sPath, System.Text.Encoding.GetEncoding("utf-8"))
 
             While objCSVFile.Peek > -1
                 Dim sItemArray As String
@@ -184,6 +184,7 @@ Public Class clsValueCheck
                     End Select
                 End If
             End While
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
