@@ -17,6 +17,8 @@ Public Class MainForm
         ByVal cbFileInfo As Integer, _
         ByVal uFlags As Integer) As IntPtr
 
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
     <StructLayout(LayoutKind.Sequential)> _
     Private Structure SHFILEINFO
         Public hIcon As IntPtr
@@ -93,6 +95,8 @@ Public Class MainForm
              Else
                 Dim _icon As System.Drawing.Icon = System.Drawing.Icon.FromHandle(_sfi.hIcon)
                 pic.Image = _icon.ToBitmap()
+                _icon.Dispose()
+                DestroyIcon(_sfi.hIcon)
             End If
         Else
             ' A missing file clears the image instead of keeping an earlier one.
