@@ -52,6 +52,20 @@ Public Class LauncherTests
             Assert.Empty(w.Messages)
         End Using
         Assert.Equal(doc & "|", WaitFor(out))
+        ' Without 2.0, the installed 1.2 program starts, alone and beside 1.0.
+        For Each other In {"", Path.Combine(_dir, "fake12.sh")}
+            File.Delete(out)
+            Using key = Registry.LocalMachine.CreateSubKey(KeyPath)
+                key.DeleteValue("ZALRETRA 2.0", False)
+                key.SetValue("ZALRETRA 1.20", Path.Combine(_dir, "fake20.sh"))
+                key.SetValue("ZALRETRA", other)
+            End Using
+            Using w As New UiWatcher()
+                RunMain("TELLARA", doc)
+                Assert.Empty(w.Messages)
+            End Using
+            Assert.Equal(doc & "|", WaitFor(out))
+        Next
     End Sub
 
     <Fact>

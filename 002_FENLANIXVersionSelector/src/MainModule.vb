@@ -108,14 +108,20 @@ Module MainModule
                         Case _pathTELLARA20.Length > 0
                             _selectedPath = _pathTELLARA20
                         Case _pathTELLARA12.Length > 0
+                            _selectedPath = _pathTELLARA12
                         Case _pathTELLARA.Length > 0
+                            _selectedPath = _pathTELLARA
                     End Select
                 End If
             Else
-                ' Only the 2.0 program can be chosen on this branch.
+                ' The one installed program, if any, is chosen on this branch.
                 If _pathTELLARA20.Length > 0 Then
                     ' TELLARA20が選択されている
                     _selectedPath = _pathTELLARA20
+                ElseIf _pathTELLARA12.Length > 0 Then
+                    _selectedPath = _pathTELLARA12
+                ElseIf _pathTELLARA.Length > 0 Then
+                    _selectedPath = _pathTELLARA
                 End If
             End If
 
@@ -204,9 +210,10 @@ Module MainModule
         Try
             ' A missing key or value ends in NullReferenceException, which maps to "". Other
             ' exceptions, such as denied access, are not caught here.
-            Dim _key As RegistryKey = Registry.LocalMachine.OpenSubKey(keyRegistry)
-            _res = _key.GetValue(valueRegistry).ToString
-            _key.Close()
+            Using _key As RegistryKey = Registry.LocalMachine.OpenSubKey(keyRegistry)
+                _res = _key.GetValue(valueRegistry).ToString
+                _key.Close()
+            End Using
         Catch ex As System.NullReferenceException
             ' NULL値の参照
             _res = String.Empty
