@@ -68,7 +68,7 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
-    Public Sub Job1_AuthorizedNumbersAreEditedSavedAndSelectedIntoTheDocument()
+    Public Sub AuthorizedNumbersAreEditedSavedAndSelectedIntoTheDocument()
         Dim home = NewDataHome()
         Dim errors As New List(Of Exception)
         Dim onForm = OnDialog(Of frmNinsyouTouroku)(errors,
@@ -108,7 +108,7 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
-    Public Sub Job2_LiquefactionPhrasesAreAddedDeletedAndWrittenToTheCell()
+    Public Sub LiquefactionPhrasesAreAddedDeletedAndWrittenToTheCell()
         Dim home = NewDataHome()
         Dim key = AboutLiquefaction.LiquefactionDataKey.地形分類_備考n出典
         Dim errors As New List(Of Exception)
@@ -146,7 +146,7 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
-    Public Sub Job3_OptionsAreStoredAndUsedAfterTheNextStart()
+    Public Sub OptionsAreStoredAndUsedAfterTheNextStart()
         Dim home = NewDataHome()
         Dim newCommon = Path.Combine(home, "common2")
         Directory.CreateDirectory(newCommon)
@@ -180,7 +180,7 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
-    Public Sub Job3_CommonFolderAcceptedThenLeftKeepsItsFile()
+    Public Sub CommonFolderAcceptedThenLeftKeepsItsFile()
         Dim home = NewDataHome()
         Dim left = Path.Combine(home, "commonA"), chosen = Path.Combine(home, "commonB")
         Directory.CreateDirectory(left) : Directory.CreateDirectory(chosen)
@@ -209,7 +209,7 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
-    Public Sub Job4_HelpItemsOpenTheirUrlOrFileAndAMissingFileIsReported()
+    Public Sub HelpItemsOpenTheirUrlOrFileAndAMissingFileIsReported()
         ' the help items start xdg-open, which returns at once; a stand-in first on PATH records its argument
         Dim bin = NewDataHome()
         Directory.CreateDirectory(bin)
@@ -246,7 +246,7 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
-    Public Sub Job5_AboutShowsTheSplashImageAndTheVersion()
+    Public Sub AboutShowsTheSplashImageAndTheVersion()
         Dim errors As New List(Of Exception)
         Dim shown As String = Nothing
         RunApp(NewDataHome(), Sub(root) root.Commands.About.Click(),

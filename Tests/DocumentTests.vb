@@ -49,7 +49,7 @@ Public Class DocumentTests
     End Function
 
     <Fact>
-    Public Sub Job1_NewAsksToSaveChangedDocument()
+    Public Sub NewAsksToSaveChangedDocument()
         Dim w = Run(Sub(rt, ww)
                         Dim first = rt.ActiveDocument
                         Assert.Equal("", first.FilePath)
@@ -64,8 +64,8 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job2And3_SaveAsThenReopenGivesBackValues()
-        Dim file = NewPath("job3.zalretra")
+    Public Sub SaveAsThenReopenGivesBackValues()
+        Dim file = NewPath("saved.zalretra")
         Run(Sub(rt, w)
                 rt.ActiveDocument.Properties.SubjectName = "保存テスト邸"
                 rt.ActiveDocument.Properties.IsDesignSelected = True
@@ -85,7 +85,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job2_OtherMajorVersionRefused()
+    Public Sub OtherMajorVersionRefused()
         Dim file = NewPath("old.zalretra")
         IO.File.WriteAllText(file, "<?xml version=""1.0"" encoding=""utf-8""?><Document DataID=""ZALRETRA"" DataVersion=""1.00.0000""><Datas/></Document>")
         Dim w = Run(Sub(rt, ww)
@@ -97,7 +97,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job2_FileOfOtherKindRefused()
+    Public Sub FileOfOtherKindRefused()
         Dim file = NewPath("common.zalretra")
         IO.File.WriteAllText(file, "<?xml version=""1.0"" encoding=""utf-8""?><UserMasterDocument DataID=""ZALRETRA"" DataVersion=""2.00.0000""><Datas/></UserMasterDocument>")
         Dim w = Run(Sub(rt, ww)
@@ -146,8 +146,8 @@ Public Class DocumentTests
     End Function
 
     <Fact>
-    Public Sub Job5_OutputXmlForEachMode()
-        Dim doc = NewPath("job5.zalretra")
+    Public Sub OutputXmlForEachMode()
+        Dim doc = NewPath("output.zalretra")
         Dim files As New List(Of String)
         Run(Sub(rt, w)
                 FillHome(rt)
@@ -166,7 +166,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job5_OutputXmlInfoWithNoBoxCheckedIsEmpty()
+    Public Sub OutputXmlInfoWithNoBoxCheckedIsEmpty()
         Dim file As String = Nothing
         Run(Sub(rt, w)
                 FillHome(rt)
@@ -179,7 +179,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job5_OutputXmlNotSavedIsNotMarkedCreated()
+    Public Sub OutputXmlNotSavedIsNotMarkedCreated()
         Run(Sub(rt, w)
                 FillHome(rt)
                 Mode(rt, "_modeDesignToolStripButton")
@@ -201,8 +201,8 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job4_ApplicationXmlRebuildsUntitledDocument()
-        Dim doc = NewPath("job4.zalretra")
+    Public Sub ApplicationXmlRebuildsUntitledDocument()
+        Dim doc = NewPath("application.zalretra")
         Run(Sub(rt, w)
                 FillHome(rt)
                 rt.Commands.SaveAs.Click()
@@ -215,8 +215,8 @@ Public Class DocumentTests
                     Assert.Equal("出力邸", .Properties.SubjectName)
                 End With
                 rt.Commands.Save.Click()
-                Assert.Equal(NewPath("job4-rebuilt.zalretra"), rt.ActiveDocument.FilePath)
-            End Sub, Q(doc, NewPath("job4-rebuilt.zalretra")))
+                Assert.Equal(NewPath("rebuilt.zalretra"), rt.ActiveDocument.FilePath)
+            End Sub, Q(doc, NewPath("rebuilt.zalretra")))
     End Sub
 
     <Fact>
@@ -256,8 +256,8 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job6_StartModifyCopiesToChangeDocument()
-        Dim doc = NewPath("job6.zalretra")
+    Public Sub StartModifyCopiesToChangeDocument()
+        Dim doc = NewPath("modify.zalretra")
         Dim changed As String = Nothing
         Dim w = Run(Sub(rt, ww)
                         FillHome(rt)
@@ -282,8 +282,8 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job6_StartModifyRefusedOverwriteLeavesDocument()
-        Dim doc = NewPath("job6-keep.zalretra")
+    Public Sub StartModifyRefusedOverwriteLeavesDocument()
+        Dim doc = NewPath("modify-keep.zalretra")
         Dim w = Run(Sub(rt, ww)
                         FillHome(rt)
                         rt.Commands.SaveAs.Click()
@@ -316,7 +316,7 @@ Public Class DocumentTests
     End Function
 
     <Fact>
-    Public Sub Job7_ImportBuildingConfirmation()
+    Public Sub ImportBuildingConfirmation()
         Import("_referToolStripButton", "<申請><基本情報><区分>1</区分><申請書種別>1</申請書種別><物件名>確認邸</物件名></基本情報>" &
             "<確認申請書_建築物><第一面><申請者><会社名>確認工務店</会社名><氏名>確認太郎</氏名></申請者></第一面>" &
             "<第三面><地名地番><都道府県>東京都</都道府県></地名地番><住居表示/><都市計画区域の内外の別等/><都市計画区域区分/><防火地域/><敷地面積/>" &
@@ -330,7 +330,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job7_ImportEnergyPlanAndWrongKind()
+    Public Sub ImportEnergyPlanAndWrongKind()
         Import("_ERIENEToolStripButton", "<計画><基本情報><申請書種別>1</申請書種別><物件名>省エネ邸</物件名></基本情報>" &
             "<計画書><第一面><申請者><住所>東京都千代田区</住所><会社名>省エネ工務店</会社名><氏名>省エネ花子</氏名></申請者></第一面></計画書></計画>", ".eriene",
             Sub(d)
@@ -346,7 +346,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job7_ImportBels()
+    Public Sub ImportBels()
         Import("_BelsToolStripButton", "<bels><shinsei><basic_info><t_name>BELS邸</t_name></basic_info><shinsei_gaiyou>" &
             "<shinseisya><kaisya_kana>ベルス</kaisya_kana><kaisya>BELS工務店</kaisya><name_kana/><name>BELS次郎</name></shinseisya></shinsei_gaiyou></shinsei></bels>", ".xml",
             Sub(d)
@@ -356,8 +356,8 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job2_CommandLineArgumentAndRecentFileOpen()
-        Dim file = NewPath("job2.zalretra")
+    Public Sub CommandLineArgumentAndRecentFileOpen()
+        Dim file = NewPath("argument.zalretra")
         Run(Sub(rt, w)
                 rt.ActiveDocument.Properties.SubjectName = "引数邸"
                 rt.Commands.SaveAs.Click()
@@ -373,7 +373,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job5_NgWordInGroundImprovementDisablesOutput()
+    Public Sub NgWordInGroundImprovementDisablesOutput()
         Run(Sub(rt, w)
                 FillHome(rt)
                 Mode(rt, "_modeDesignToolStripButton")
@@ -391,7 +391,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub Job8_NewDocumentImportsOldCommonIniIntoEmptyRegister()
+    Public Sub NewDocumentImportsOldCommonIniIntoEmptyRegister()
         Run(Sub(rt, w)
                 Assert.Equal(0, rt.CommonData.RegisteredCompanies.Count)
                 Directory.CreateDirectory(rt.AppConfig.CommonFilePath)

@@ -70,7 +70,7 @@ Public Class ExcelExportTests
     End Function
 
     <Fact>
-    Public Sub Job1_ExportWritesEachCheckedFormWithDocumentValues()
+    Public Sub ExportWritesEachCheckedFormWithDocumentValues()
         Dim all = {"施工状況報告書", "施工状況報告書(混構造)", "検査対象工程完了通知", "変更申告書", "申請者等変更届"}
         ' 出力のあとフォルダは xdg-open に渡る: PATH の先頭に置いた代わりの xdg-open が引数を書き留める
         Dim bin = Path.Combine(Dir, "bin"), log = Path.Combine(Dir, "opened.txt")
@@ -119,7 +119,7 @@ Public Class ExcelExportTests
     End Sub
 
     <Fact>
-    Public Sub Job2_MissingTemplateShowsTheMessageAndWritesNothing()
+    Public Sub MissingTemplateShowsTheMessageAndWritesNothing()
         AppFolder.Prepare()
         Dim template = Path.Combine(Application.StartupPath, "Templates", "施工状況報告書", "変更申告書.xlsx")
         File.Move(template, template & ".bak")
@@ -137,7 +137,7 @@ Public Class ExcelExportTests
         Assert.False(File.Exists(Path.Combine(Dir, "変更申告書_テスト邸.xlsx")))
     End Sub
     <Fact>
-    Public Sub Job3_CompletionNoticeWithTwoStagesOfOneCountShowsTheFailureMessage()
+    Public Sub CompletionNoticeWithTwoStagesOfOneCountShowsTheFailureMessage()
         ' 二つの工程が同じ回: シート名 第1回 が重なり、通知書は作れない。例外で止まらずメッセージを出す
         Dim w = AppRunner.Run(Sub(rt, ww)
                                   OpenExportPage(rt, "")

@@ -66,7 +66,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job1_HomeSetsTargetsAndEnablesModes()
+    Public Sub HomeSetsTargetsAndEnablesModes()
         RunApp(Sub(root, ui)
                    Assert.IsType(Of HomeWorkPage)(root.ActiveWorkPage.WorkPageForm)
                    Assert.Equal(MainWindow.OperationModeKeys.申請対象未選択, root.MainWindow.OperationMode)
@@ -88,7 +88,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job2_ModeSwitchAndPageMovesKeepPageThatCannotBeLeft()
+    Public Sub ModeSwitchAndPageMovesKeepPageThatCannotBeLeft()
         Dim w = RunApp(Sub(root, ui)
                            FillHome(root)
                            ' without the 変更申請 group the 結果出力 header still opens its first page
@@ -110,7 +110,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job3_PersonsRegisterReferenceCopyClear()
+    Public Sub PersonsRegisterReferenceCopyClear()
         ' the register is kept in the common data file of a fresh data folder
         Dim dataHome = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
         Dim fresh = Path.Combine(Path.GetTempPath(), "pages-tests-" & Guid.NewGuid().ToString("N"))
@@ -146,7 +146,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job4_RegionDialogFindsRegionOfPrefecture()
+    Public Sub RegionDialogFindsRegionOfPrefecture()
         RunApp(Sub(root, ui)
                    Dim dlg As New DialogObjects.RegionDialog("沖縄県", "那覇市")
                    Assert.Equal(DialogResult.OK, dlg.ShowDialog())
@@ -158,7 +158,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job5_SelectionBoxesAllAndCopy()
+    Public Sub SelectionBoxesAllAndCopy()
         RunApp(Sub(root, ui)
                    FillHome(root, False)
                    Find(Of CheckBox)(root.ActiveWorkPage.WorkPageForm, "_constructionSelected").Checked = True
@@ -183,7 +183,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job5_ConstructionSelectionShowsItem2_3OfConstructionData()
+    Public Sub ConstructionSelectionShowsItem2_3OfConstructionData()
         RunApp(Sub(root, ui)
                    FillHome(root, False)
                    Find(Of CheckBox)(root.ActiveWorkPage.WorkPageForm, "_constructionSelected").Checked = True
@@ -203,7 +203,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job6_MeasurementChecksOnLeaving()
+    Public Sub MeasurementChecksOnLeaving()
         Dim w = RunApp(Sub(root, ui)
                            FillHome(root, False)
                            GoTo_(root, WorkPageKeys.申請内容の選択等)
@@ -222,7 +222,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job7_UseSituationStoresCertificates()
+    Public Sub UseSituationStoresCertificates()
         RunApp(Sub(root, ui)
                    Dim home = root.ActiveWorkPage.WorkPageForm
                    Find(Of ComboBox)(home, "_applicationDtStyle").SelectedIndex = 0
@@ -239,7 +239,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job7_UseSituationCertificateClearsOlderTypeNumbers()
+    Public Sub UseSituationCertificateClearsOlderTypeNumbers()
         RunApp(Sub(root, ui)
                    Find(Of ComboBox)(root.ActiveWorkPage.WorkPageForm, "_applicationDtStyle").SelectedIndex = 0
                    FillHome(root)
@@ -256,7 +256,7 @@ Public Class PagesTests
     End Sub
 
     <Fact>
-    Public Sub Job8_ZoomButtonsStepTheScale()
+    Public Sub ZoomButtonsStepTheScale()
         RunApp(Sub(root, ui)
                    FillHome(root, False)
                    ' the zoom buttons show with the 詳細情報 group
