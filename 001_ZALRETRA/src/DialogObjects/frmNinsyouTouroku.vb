@@ -186,13 +186,13 @@ Partial Public Class frmNinsyouTouroku
     ''' is Nothing until created. Rows may differ in length. The declaration itself does not use
     ''' REG_ARRNUM; that constant takes effect only where the arrays are sized.
     ''' </summary>
-    'Dim g_pHNinsyou()() As pHNinsyou ' .3.vb の宣言(要素数あり)を使う
+    'Dim g_pHNinsyou()() As pHNinsyou ' frmNinsyouTouroku.EventsAndInit.vb の宣言(要素数あり)を使う
 
     ''' <summary>
     ''' Same shape as g_pHNinsyou but with its own allocations. Sizing one does not size the other,
     ''' so each needs its own ReDim before use.
     ''' </summary>
-    'Dim g_pTNinsyou()() As pTNinsyou ' .3.vb の宣言(要素数あり)を使う
+    'Dim g_pTNinsyou()() As pTNinsyou ' frmNinsyouTouroku.EventsAndInit.vb の宣言(要素数あり)を使う
 
     Dim g_strIniFile As String
 
