@@ -1,6 +1,0 @@
-Namespace ZALRETRA
-Partial Public Class AboutPersonsWorkPage
-    Inherits WorkPageFormBase
-
-End Class
-End Namespace

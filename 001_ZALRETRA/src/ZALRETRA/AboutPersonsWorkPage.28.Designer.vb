@@ -1,6 +1,0 @@
-Namespace ZALRETRA
-Partial Class AboutPersonsWorkPage
-    Inherits ZALRETRA.WorkPageFormBase
-
-End Class
-End Namespace

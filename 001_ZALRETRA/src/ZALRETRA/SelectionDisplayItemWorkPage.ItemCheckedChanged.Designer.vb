@@ -1,6 +1,0 @@
-Namespace ZALRETRA
-Partial Class SelectionDisplayItemWorkPage
-    Inherits WorkPageFormBase
-
-End Class
-End Namespace
