@@ -88,7 +88,7 @@ Public Class OutputPDFSinglePageCommand : Inherits Command
                 End Select
                 _outputPdf.StartOutputPDF(pdfpath)
                 Dim isAddInitialSettings As Boolean = True
-                ' Template items become layouts and 見出し items become title rows, both in list
+                ' Template items become layouts and タイトル行 items become title rows, both in list
                 ' order. Any other item type is skipped.
                 For Each _templateItem As ZALRETRA.TemplateItem In _pageInfo.TemplateItems
                     Dim bbb As String = _templateItem.ToString
