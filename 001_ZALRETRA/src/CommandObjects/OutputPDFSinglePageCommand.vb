@@ -91,7 +91,6 @@ Public Class OutputPDFSinglePageCommand : Inherits Command
                 ' Template items become layouts and タイトル行 items become title rows, both in list
                 ' order. Any other item type is skipped.
                 For Each _templateItem As ZALRETRA.TemplateItem In _pageInfo.TemplateItems
-                    Dim bbb As String = _templateItem.ToString
                     If _templateItem.Type = ZALRETRA.TemplateItem.ItemType.テンプレート Then
                         Dim layoutManager As ExcelElements.ExcelLayoutManager = _templateItem.Layout
                         If isAddInitialSettings Then
