@@ -256,7 +256,7 @@ Namespace DocumentObjects
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             ' 1-1
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-            temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_1))
+            temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_1)
             ' -1:"等級の設定なし", 90:"等級")
             ' taishin1-1 = 0：等級の設定なし 1:等級(1) 2:等級(2) 3:等級(3)
             temp_int = If(temp_int = 90, 0, temp_int)
@@ -277,14 +277,14 @@ Namespace DocumentObjects
             End Select
             XmlTools.AppendElement(node, "TransitionalMeasure", temp_string, True)
 
-            temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_2))
+            temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_2)
             ' -1:"等級の設定なし", 90:"等級")
             ' taishin1-1 = 0：等級の設定なし 1:等級(1) 2:等級(2) 3:等級(3)
             temp_int = If(temp_int = 90, 0, temp_int)
             XmlTools.AppendElement(node, "taishin1-2", temp_int.ToString, True)
 
 
-            temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_3))
+            temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_3)
             ' - 1:"等級の設定なし", 11:"型式100または200", 12:"型式1000")
             ' other1-3 = 0：型式１００または２００ 1:型式１０００
             Select Case temp_int
@@ -297,14 +297,14 @@ Namespace DocumentObjects
             End Select
             XmlTools.AppendElement(node, "other1-3", temp_string, True)
 
-            temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_4))
+            temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_4)
             ' -1:"等級の設定なし", 93:"等級")
             ' taifuu1-4 = 0：等級の設定なし 1:等級(1) 2:等級(2) 3:等級(3)
             temp_int = If(temp_int = 93 OrElse temp_int = -1, 0, temp_int)
             XmlTools.AppendElement(node, "taifuu1-4", temp_int.ToString, True)
 
 
-            temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_5))
+            temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級1_5)
             ' -1:"等級の設定なし", 92:"等級")
             ' taisetsu1-5 = 0：等級の設定なし 1:等級(1) 2:等級(2) 3:等級(3)
             temp_int = If(temp_int = 92, 0, temp_int)
@@ -503,7 +503,7 @@ Namespace DocumentObjects
             ' for every construction method.
             If _root.ActiveDocument.Properties.ConstructionMethod = ConstructionMethodKeys.戸建て住宅 Then
 
-                temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級2_1))
+                temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級2_1)
                 ' -1 means no grade and is written as an empty element; any other value is written
                 ' as its number.
                 temp_string = If(temp_int = -1, "", (temp_int).ToString)
@@ -515,7 +515,7 @@ Namespace DocumentObjects
             End If
 
 
-            temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級2_5))
+            temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級2_5)
             ' 等級３　→　xmlの値は２となる
             ' 等級２　→　xmlの値は１となる
             ' 等級１　→　xmlの値は０となる
@@ -525,7 +525,7 @@ Namespace DocumentObjects
             temp_string = If(temp_int = -1, "", temp_string)
             XmlTools.AppendElement(node, "taika2-5", temp_string, True)
 
-            temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級2_6))
+            temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級2_6)
             ' 等級３　→　xmlの値は２となる
             ' 等級２　→　xmlの値は１となる
             ' 等級１　→　xmlの値は０となる
@@ -636,7 +636,7 @@ Namespace DocumentObjects
             node = XmlTools.AppendElement(groupNode, "rekka")
 
             ' 3-1
-            temp_int = CInt(Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級3_1))
+            temp_int = Me._document.Mearsurement.GetIntValue(DocumentMeasurementKeys.等級3_1)
             ' -1 means no grade and is written as an empty element; any other value is written as
             ' its number.
             temp_string = If(temp_int = -1, "", (temp_int).ToString)
