@@ -179,8 +179,8 @@ Namespace DocumentObjects
             uchi_ryokan_keshiki = hyouka821_sel & hyouka822_sel
             XmlTools.AppendElement(groupNode, "HYOUKA_8_2_SEL", uchi_ryokan_keshiki, True)
             If hyouka821_sel = "1" Then
-                uchi_ryokan_keshiki = Me._document.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法8_1)
-                uchi_ryokan_ninteisohusu = NumberConnection(DocumentMeasurementKeys.認定書番号8_1_1, DocumentMeasurementKeys.認定書番号8_1_2, False)
+                uchi_ryokan_keshiki = Me._document.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法8_2)
+                uchi_ryokan_ninteisohusu = NumberConnection(DocumentMeasurementKeys.認定書番号8_2_1, DocumentMeasurementKeys.認定書番号8_2_2, False)
             Else
                 uchi_ryokan_keshiki = "0000"
                 uchi_ryokan_ninteisohusu = ""
@@ -188,8 +188,8 @@ Namespace DocumentObjects
             XmlTools.AppendElement(groupNode, "HYOUKA_8_2_1", uchi_ryokan_keshiki, True)
             XmlTools.AppendElement(groupNode, "NINTEI_8_2_1", uchi_ryokan_ninteisohusu, True)
             If hyouka822_sel = "1" Then
-                uchi_ryokan_keshiki = Me._document.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法8_1)
-                uchi_ryokan_ninteisohusu = NumberConnection(DocumentMeasurementKeys.認定書番号8_1_1, DocumentMeasurementKeys.認定書番号8_1_2, False)
+                uchi_ryokan_keshiki = Me._document.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法8_2)
+                uchi_ryokan_ninteisohusu = NumberConnection(DocumentMeasurementKeys.認定書番号8_2_1, DocumentMeasurementKeys.認定書番号8_2_2, False)
             Else
                 uchi_ryokan_keshiki = "0000"
                 uchi_ryokan_ninteisohusu = ""
