@@ -191,6 +191,23 @@ Public Class DocumentTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OutputXmlOfChangedLongTermWritesOneSummary()
+        Run(Sub(rt, w)
+                FillHome(rt)
+                Mode(rt, "_modeLongTermToolStripButton")
+                ' a requester on the first page (二名用 form); the default style takes the 変更確認 summary
+                With rt.ActiveDocument
+                    .Properties.IsModifiedLontTerm = True
+                    .ApplicationSummary.SetValue(DocumentApplicationSummaryKeys.長期_依頼者1_第一面に表示, "True")
+                    .TemplateLongTerm.SetValue(DocumentLongTermKeys.変更依頼書_二名用_h28_4_4_変更の概要_1行目, "依頼書の概要")
+                    .TemplateLongTerm.SetValue(DocumentLongTermKeys.変更確認_第一面_変更の概要, "変更の概要")
+                End With
+                Dim summaries = XDocument.Load(OutputXml(rt)).Descendants("henkougaiyou").Select(Function(e) e.Value)
+                Assert.Equal({"変更の概要"}, summaries)
+            End Sub)
+    End Sub
+
     ''' <summary>Runs the message loop until cond holds (posted messages such as PostOpenDocument).</summary>
     Private Shared Sub Pump(cond As Func(Of Boolean))
         Dim until = Now.AddSeconds(10)
@@ -228,8 +245,14 @@ Public Class DocumentTests
                 Mode(rt, "_modeDesignToolStripButton")
                 ' 申請物件概要 (its 区分所有住宅 有 button) holds WPF date fields that Mono cannot load: store what it stores
                 rt.ActiveDocument.Overview.SetValue(DocumentOverviewKeys.区分所有住宅有, "1")
+                ' 8_2 graded 6 writes its own method and certificate into its first slot
+                rt.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.等級8_2, "6")
+                rt.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.評価方法8_2, "0100")
+                rt.ActiveDocument.Mearsurement.SetValue(DocumentMeasurementKeys.認定書番号8_2_1, "N82")
                 Assert.True(rt.MainWindow.OpenDocument(OutputXml(rt), False))
                 Assert.Equal("1", rt.ActiveDocument.Overview.GetValue(DocumentOverviewKeys.区分所有住宅有))
+                Assert.Equal("0100", rt.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.評価方法8_2))
+                Assert.Equal("N82", rt.ActiveDocument.Mearsurement.GetValue(DocumentMeasurementKeys.認定書番号8_2_1))
             End Sub)
     End Sub
 

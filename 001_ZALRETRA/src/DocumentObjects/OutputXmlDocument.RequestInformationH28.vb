@@ -420,8 +420,8 @@ Partial Public Class OutputXmlDocument
 
             Else
 
-                ' The 二名用 change details read their own keys. The summary is not switched by
-                ' application style here.
+                ' The 二名用 change details read their own keys. The summary is switched by
+                ' application style as in the 一名用 branch.
                 str = _document.TemplateLongTerm.GetValue(DocumentLongTermKeys.変更依頼書_二名用_h28_4_1_適合証交付番号)
                 AppendElement(root, "tekigousyo_no", str, True)
 
@@ -435,14 +435,16 @@ Partial Public Class OutputXmlDocument
 
 
                 str = _document.TemplateLongTerm.GetValue(DocumentLongTermKeys.変更依頼書_二名用_h28_4_4_変更の概要_1行目)
+                Select Case _document.Properties.ApplicationDtStyle
+                    Case ApplicationDtStyle.旧基準, ApplicationDtStyle.新基準2_1, ApplicationDtStyle.新基準2_2
+                    Case Else
+                        str = _document.TemplateLongTerm.GetValue(DocumentLongTermKeys.変更確認_第一面_変更の概要)
+                End Select
                 AppendElement(root, "henkougaiyou", str, True)
 
 
                 str = _document.TemplateLongTerm.GetValue(DocumentLongTermKeys.変更依頼書_二名用_h28_4建築工事着手予定年月日)
                 AppendElement(root, "chakusyu_Dt_h", str, True)
-
-                str = _document.TemplateLongTerm.GetValue(DocumentLongTermKeys.変更確認_第一面_変更の概要)
-                AppendElement(root, "henkougaiyou", str, True)
 
             End If
         End If
