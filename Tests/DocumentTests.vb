@@ -324,6 +324,23 @@ Public Class DocumentTests
         Assert.Contains(w.Messages, Function(m) m.Contains("上書きしますか"))
     End Sub
 
+    <Fact>
+    Public Sub OpenInLongTermModeAndOpensThatOpenNothingKeepSaveAndMode()
+        Dim a = NewPath("long-a.zalretra"), b = NewPath("long-b.zalretra")
+        Run(Sub(rt, w)
+                Dim item = Function(n As String) CType(rt.MainWindow.GetType().GetProperty(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(rt.MainWindow), ToolStripItem)
+                GoTo_(rt, WorkPageKeys.Home)
+                Find(Of CheckBox)(rt, "_longTermSelected").Checked = True
+                rt.Commands.SaveAs.Click()
+                rt.Commands.SaveAs.Click()
+                ' the open button in long-term mode opens a (long-term only): save stays on
+                Mode(rt, "_openToolStripButton")
+                Assert.Equal(a, rt.ActiveDocument.FilePath)
+                Assert.Equal(MainWindow.OperationModeKeys.長期優良, rt.MainWindow.OperationMode)
+                Assert.True(item("_saveToolStripButton").Enabled)
+            End Sub, Q(a, b, a))
+    End Sub
+
     ''' <summary>A tool-strip import (建築確認/BELS/省エネ) on 申請者等の概要 (menu group 基本情報), its OK/Cancel question answered OK; returns the messages.</summary>
     Private Shared Function Import(button As String, content As String, ext As String, check As Action(Of Document)) As List(Of String)
         Dim file = NewPath("import-" & Guid.NewGuid().ToString("N") & ext)

@@ -236,8 +236,6 @@ Partial Public Class MainWindow
 				If OperationMode.Equals(MainWindow.OperationModeKeys.長期優良) Then
 					_root.ActiveDocument.TemplateLongTerm.AfterEdit(Me._lastSelectedWorkPageKeys.Item(OperationMode))
 
-					Me.isOpenDocument = False
-
 					If _closed = False Then
 						Me.RefreshTitle()
 						RefreshOperationMode()
