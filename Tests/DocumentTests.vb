@@ -338,6 +338,14 @@ Public Class DocumentTests
                 Assert.Equal(a, rt.ActiveDocument.FilePath)
                 Assert.Equal(MainWindow.OperationModeKeys.長期優良, rt.MainWindow.OperationMode)
                 Assert.True(item("_saveToolStripButton").Enabled)
+                ' the menu open cancelled at the save question keeps save for the changed document
+                GoTo_(rt, WorkPageKeys.Home)
+                Find(Of TextBox)(rt, "_subjectName").Text = "変更"
+                w.Answer = DialogResult.Cancel
+                item("_openToolStripMenuItem").PerformClick()
+                Assert.Contains(w.Messages, Function(m) m.Contains("変更を保存しますか"))
+                Assert.Equal(a, rt.ActiveDocument.FilePath)
+                Assert.True(item("_saveToolStripMenuItem").Enabled)
             End Sub, Q(a, b, a))
     End Sub
 

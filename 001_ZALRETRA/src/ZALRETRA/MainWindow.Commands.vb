@@ -167,8 +167,8 @@ Partial Public Class MainWindow
 		End If
 
 		If cmd IsNot Nothing Then
-			' Save controls are turned off after "新規作成" or when no document was opened. Clicks
-			' from the save and save-as menu items are left out.
+			' Save controls are turned off after "新規作成" or when the last open left no document
+			' open. Clicks from the save and save-as menu items are left out.
 			If (cmd.Text = "新規作成" OrElse isOpenDocument = False) AndAlso sender.name <> "_saveToolStripMenuItem" AndAlso sender.name <> "_saveAsToolStripMenuItem" Then
 				enableSave(False)
 			End If
@@ -215,8 +215,8 @@ Partial Public Class MainWindow
 						_root.ActiveDocument.TemplateLongTerm.AfterEdit(Me._lastSelectedWorkPageKeys.Item(OperationMode))
 				End Select
 
-				' OpenDocument sets this to True on success. Clearing it before Click means that
-				' afterwards it shows whether this command opened a document.
+				' OpenDocument sets this to True when it ends with a document open. Clearing it before
+				' Click means that afterwards it shows whether this command ran such an open.
 				Me.isOpenDocument = False
 
 				''クリック処理
@@ -225,8 +225,8 @@ Partial Public Class MainWindow
 					Me.RefreshTitle()
 					RefreshOperationMode()
 					Me.RefreshToolStripItems()
-					' Save stays off after a new document or any command that opened nothing. The
-					' save button itself is left out.
+					' Save stays off after a new document, an open that left no document open, or any
+					' command that ran no open. The save button itself is left out.
 					If (sender Is _newToolStripButton Or Me.isOpenDocument = False) And Not sender Is _saveToolStripButton Then
 						enableSave(False)
 					End If
@@ -522,8 +522,8 @@ Partial Public Class MainWindow
 				Me.Cursor = Cursors.Default
 			End If
 		End If
-		' This is recorded even when the open was cancelled or failed.
-		isOpenDocument = result
+		' A cancelled or failed open still counts as open while the current document stays open.
+		isOpenDocument = result OrElse _root.ActiveDocument IsNot Nothing
 		Return result
 	End Function
 
