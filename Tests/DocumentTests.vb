@@ -346,6 +346,11 @@ Public Class DocumentTests
                 Assert.Contains(w.Messages, Function(m) m.Contains("変更を保存しますか"))
                 Assert.Equal(a, rt.ActiveDocument.FilePath)
                 Assert.True(item("_saveToolStripMenuItem").Enabled)
+                ' a queued open that opens nothing leaves the window in its mode
+                Dim nextPath = rt.MainWindow.GetType().GetProperty("NextOpenFilePath", BindingFlags.NonPublic Or BindingFlags.Instance)
+                rt.MainWindow.PostOpenDocument(a)
+                Pump(Function() "".Equals(nextPath.GetValue(rt.MainWindow)))
+                Assert.Equal(MainWindow.OperationModeKeys.長期優良, rt.MainWindow.OperationMode)
             End Sub, Q(a, b, a))
     End Sub
 

@@ -696,10 +696,13 @@ Partial Public Class MainWindow
 		ByRef m As System.Windows.Forms.Message)
 		Select Case m.Msg
 			Case WM_OPENDOCUMENT
-				' The window is reset to root with no project selected before the queued open
-				' runs.
-				Me.MainWindowState = MainWindowStateKeys.ルート
-				Me.OperationMode = MainWindow.OperationModeKeys.物件未選択
+				' With no document left open, the window is reset to root with no project selected
+				' before the queued open runs. An open document keeps its mode unless OpenDocument
+				' replaces it, which resets the window itself.
+				If _root.ActiveDocument Is Nothing Then
+					Me.MainWindowState = MainWindowStateKeys.ルート
+					Me.OperationMode = MainWindow.OperationModeKeys.物件未選択
+				End If
 				Me.OpenDocument(NextOpenFilePath, False)
 				' The path is cleared so a later message cannot reopen a stale file.
 				NextOpenFilePath = ""
